@@ -1,0 +1,27 @@
+Option Explicit On
+Public Class Define_units
+    Dim isunitsloaded As Boolean = False
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim childforce As Results.ForceUnit = New Results.ForceUnit
+        Dim childlength As Results.LengthUnit = New Results.LengthUnit
+        childforce = ComboBox1.SelectedItem
+        childlength = ComboBox2.SelectedItem
+        ' The chosen units are pushed to childform before hiding, and Hide keeps this instance so
+        ' it can be shown again.
+        childform.setunit(childforce, childlength)
+        Me.Hide()
+    End Sub
+
+
+    Private Sub Define_units_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        UnitSystemListBindingSource.DataSource = childform.SmartUnits
+        If Not isunitsloaded Then
+
+        End If
+        isunitsloaded = True
+        ' Selections are set only after the binding source points at SmartUnits, so the unit lists
+        ' exist to match against.
+        ComboBox1.SelectedItem = childform.childForce
+        ComboBox2.SelectedItem = childform.childLength
+    End Sub
+End Class

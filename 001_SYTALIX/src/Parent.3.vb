@@ -1,0 +1,5 @@
+Partial Public Class Parent
+    Inherits System.Windows.Forms.Form
+
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class Parent
+    Inherits System.Windows.Forms.Form
+
+End Class
