@@ -1,0 +1,47 @@
+' PUNCHK (job K1): $CDF$ + $PUN$ -> $PUNR$, the least of three capacities.
+Public Class PunchkTests
+
+    ' name, Beta1, Beta2, Bo, alpha (u), fcu, Ro1 (Env), Ro2 (I), SAxial (phi)
+    Private Shared ReadOnly Connection As Object() = {"C1", 0.5, 1.0, 2000, 4, 30, 0.01, 0.004, 0.5}
+
+    Private Shared Function Check(ByVal ParamArray cdf() As Object) As String()
+        Dim folder = NewRunFolder()
+        WriteLines(folder, "$CDF$", cdf)
+        WriteLines(folder, "$PUN$", New Object() {1}.Concat(Connection).ToArray())
+        Run(folder, "punchk.exe")
+        Return ReadLines(folder, "$PUNR$")
+    End Function
+
+    <Fact>
+    Public Sub EcpTakesTheLeastOfFlexuralShearAndRotation()
+        Dim r = Check(1, 1.5, 1.15, 0.003)
+        Assert.Equal({"1", "C1"}, r.Take(2))
+        ' flexural 0.316 (0.5 + 0.5) sqrt(30 / 1.5) governs; shear 0.8 (0.2 + 4 x 2000 / 1) sqrt(20) is far larger
+        Assert.Equal(0.316 * Math.Sqrt(20), Val(r(2)), 9)
+    End Sub
+
+    <Fact>
+    Public Sub AciWorksInPsiAndCapsNothingBelow10000Psi()
+        Dim r = Check(2, 0.9, 0.75, 0.003, 0.005)
+        Dim v1 = Math.Sqrt(30 / 0.0069)
+        ' B1 = 0.5 mm is 0.0197 in, so 2 + 4 / B1in is large; the rotation term 4 v1 governs
+        Assert.Equal(0.75 * 4 * v1 * 0.0069, Val(r(2)), 9)
+    End Sub
+
+    <Fact>
+    Public Sub Ec2UsesTheFlexuralValueWithItsMinimum()
+        Dim r = Check(3, 1.5, 1.15, 0.0035)
+        Dim k = 1 + Math.Sqrt(200 / 2000)
+        Dim rol = Math.Sqrt(0.01 * 0.004)
+        Dim flex = 0.18 / 1.5 * (k * (100 * rol * 30) ^ (1 / 3) + 0.15 * 0.5)
+        Dim vmin = 0.035 * k ^ 1.5 * Math.Sqrt(30)
+        Assert.Equal(Math.Max(flex, vmin), Val(r(2)), 9)
+    End Sub
+
+    <Fact>
+    Public Sub AnUnknownCodeGivesZero()
+        Dim r = Check(7)
+        Assert.Equal(0.0, Val(r(2)))
+    End Sub
+
+End Class
