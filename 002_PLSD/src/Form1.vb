@@ -186,16 +186,17 @@ Public Class Form1
                     Factor = Val(momenttype)
 
                     Dim Mom(,) As Double
-                    ' Rows run 0..Factor, so Factor + 1 lines are read. Columns 1..11 take fields
-                    ' 0..10, and column 0 stays unused. A line with fewer than 11 fields throws.
-                    ReDim Mom(Factor, 11)
+                    ' Rows run 0..Factor, so Factor + 1 lines are read. Columns 1..18 take fields
+                    ' 0..17 (SYTALIX writes 18, and its column numbers reach 18), and column 0
+                    ' stays unused. A line with fewer than 18 fields throws.
+                    ReDim Mom(Factor, 18)
                     Dim i As Integer
                     i = 0
                     For i = 0 To Factor
                         Dim sline As String = sd2.ReadLine
                         Dim mline() As String = Split(sline, vbTab)
                         Dim col As Integer = 1
-                        Do While (col <= 11)
+                        Do While (col <= 18)
                             Mom(i, col) = Val(mline(col - 1))
                             col = col + 1
                         Loop
@@ -205,7 +206,7 @@ Public Class Form1
                     ' Row 0 is read but never searched, so the first table line does not affect
                     ' the moments. The loop keeps the value of largest magnitude with its sign:
                     ' for 12, −30, 25 it keeps −30. Ties keep the first value, and all zeros give
-                    ' 0. majorminor_moment must lie in 1..11.
+                    ' 0. majorminor_moment must lie in 0..18.
                     For i = 1 To Factor
                         If Abs(Mom(i, majorminor_moment)) > Abs(XMaxMinor) Then
                             XMaxMinor = Mom(i, majorminor_moment)
@@ -511,7 +512,7 @@ Public Class Form1
                     myapp.Workbooks.Close()
                     myapp.Application.Workbooks.Close()
                     myapp.Quit()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(myapp)
+                    If System.Runtime.InteropServices.Marshal.IsComObject(myapp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(myapp)
                     mysheet = Nothing
                     mybook = Nothing
                     myapp = Nothing
@@ -786,7 +787,7 @@ Public Class Form1
                     myapp.Workbooks.Close()
                     myapp.Application.Workbooks.Close()
                     myapp.Quit()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(myapp)
+                    If System.Runtime.InteropServices.Marshal.IsComObject(myapp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(myapp)
                     mysheet = Nothing
                     mybook = Nothing
                     myapp = Nothing
@@ -1055,7 +1056,7 @@ Public Class Form1
                     myapp.Workbooks.Close()
                     myapp.Application.Workbooks.Close()
                     myapp.Quit()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(myapp)
+                    If System.Runtime.InteropServices.Marshal.IsComObject(myapp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(myapp)
                     mysheet = Nothing
                     mybook = Nothing
                     myapp = Nothing
@@ -1312,7 +1313,7 @@ Public Class Form1
                     myapp.Workbooks.Close()
                     myapp.Application.Workbooks.Close()
                     myapp.Quit()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(myapp)
+                    If System.Runtime.InteropServices.Marshal.IsComObject(myapp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(myapp)
                     mysheet = Nothing
                     mybook = Nothing
                     myapp = Nothing
@@ -1618,7 +1619,7 @@ Public Class Form1
                     myapp.Workbooks.Close()
                     myapp.Application.Workbooks.Close()
                     myapp.Quit()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(myapp)
+                    If System.Runtime.InteropServices.Marshal.IsComObject(myapp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(myapp)
                     mysheet = Nothing
                     mybook = Nothing
                     myapp = Nothing
@@ -1962,7 +1963,7 @@ Public Class Form1
                     myapp.Workbooks.Close()
                     myapp.Application.Workbooks.Close()
                     myapp.Quit()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(myapp)
+                    If System.Runtime.InteropServices.Marshal.IsComObject(myapp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(myapp)
                     mysheet = Nothing
                     mybook = Nothing
                     myapp = Nothing

@@ -200,7 +200,7 @@ Partial Public Class Form1
                     xlApp.Workbooks.Close()
                     xlApp.Application.Workbooks.Close()
                     xlApp.Quit()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
+                    If System.Runtime.InteropServices.Marshal.IsComObject(xlApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
                     xlWorkSheet = Nothing
                     xlWorkBook = Nothing
                     xlApp = Nothing
@@ -395,7 +395,7 @@ Partial Public Class Form1
                     xlApp.Workbooks.Close()
                     xlApp.Application.Workbooks.Close()
                     xlApp.Quit()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
+                    If System.Runtime.InteropServices.Marshal.IsComObject(xlApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
                     xlWorkSheet = Nothing
                     xlWorkBook = Nothing
                     xlApp = Nothing

@@ -212,7 +212,7 @@ Partial Public Class Form1
                     app.Workbooks.Close()
                     app.Application.Workbooks.Close()
                     app.Quit()
-                    Marshal.ReleaseComObject(app)
+                    If Marshal.IsComObject(app) Then Marshal.ReleaseComObject(app)
                     ws = Nothing
                     wb = Nothing
                     app = Nothing
@@ -439,7 +439,7 @@ Partial Public Class Form1
                     app.Workbooks.Close()
                     app.Application.Workbooks.Close()
                     app.Quit()
-                    Marshal.ReleaseComObject(app)
+                    If Marshal.IsComObject(app) Then Marshal.ReleaseComObject(app)
                     ws = Nothing
                     wb = Nothing
                     app = Nothing

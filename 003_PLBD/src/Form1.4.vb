@@ -189,7 +189,7 @@ Partial Public Class Form1
                     EC2Design.Workbooks.Close()
                     EC2Design.Application.Workbooks.Close()
                     EC2Design.Quit()
-                    Marshal.ReleaseComObject(EC2Design)
+                    If Marshal.IsComObject(EC2Design) Then Marshal.ReleaseComObject(EC2Design)
                     EC2DesignWS = Nothing
                     EC2DesignWB = Nothing
                     EC2Design = Nothing
@@ -399,7 +399,7 @@ Partial Public Class Form1
                     EC2Design.Workbooks.Close()
                     EC2Design.Application.Workbooks.Close()
                     EC2Design.Quit()
-                    Marshal.ReleaseComObject(EC2Design)
+                    If Marshal.IsComObject(EC2Design) Then Marshal.ReleaseComObject(EC2Design)
                     EC2DesignWS = Nothing
                     EC2DesignWB = Nothing
                     EC2Design = Nothing

@@ -120,7 +120,7 @@ Partial Public Class Form1
 			ExcelApp.Application.Workbooks.Close()
 			ExcelApp.Quit()
 
-			System.Runtime.InteropServices.Marshal.ReleaseComObject(ExcelApp)
+			If System.Runtime.InteropServices.Marshal.IsComObject(ExcelApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(ExcelApp)
 			xlWorkSheet = Nothing
 			xlWorkBook = Nothing
 			ExcelApp = Nothing
@@ -239,7 +239,7 @@ Partial Public Class Form1
 			ExcelApp.Application.Workbooks.Close()
 			ExcelApp.Quit()
 
-			System.Runtime.InteropServices.Marshal.ReleaseComObject(ExcelApp)
+			If System.Runtime.InteropServices.Marshal.IsComObject(ExcelApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(ExcelApp)
 			xlWorkSheet = Nothing
 			xlWorkBook = Nothing
 			ExcelApp = Nothing

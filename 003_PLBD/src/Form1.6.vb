@@ -135,7 +135,7 @@ Partial Public Class Form1
             xlapp.Workbooks.Close()
             xlapp.Application.Workbooks.Close()
             xlapp.Quit()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(xlapp)
+            If System.Runtime.InteropServices.Marshal.IsComObject(xlapp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlapp)
             thissheet = Nothing
             thisworkbook = Nothing
             xlapp = Nothing
@@ -317,7 +317,7 @@ Partial Public Class Form1
             xlapp.Workbooks.Close()
             xlapp.Application.Workbooks.Close()
             xlapp.Quit()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(xlapp)
+            If System.Runtime.InteropServices.Marshal.IsComObject(xlapp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlapp)
             thissheet = Nothing
             thisworkbook = Nothing
             xlapp = Nothing

@@ -195,7 +195,7 @@ Partial Public Class Form1
             ExcelApp.Workbooks.Close()
             ExcelApp.Application.Workbooks.Close()
             ExcelApp.Quit()
-            Mar.ReleaseComObject(ExcelApp)
+            If Mar.IsComObject(ExcelApp) Then Mar.ReleaseComObject(ExcelApp)
 
             ExcelWs = Nothing
             ExcelWb = Nothing
@@ -379,7 +379,7 @@ Partial Public Class Form1
             ExcelApp.Workbooks.Close()
             ExcelApp.Application.Workbooks.Close()
             ExcelApp.Quit()
-            Mar.ReleaseComObject(ExcelApp)
+            If Mar.IsComObject(ExcelApp) Then Mar.ReleaseComObject(ExcelApp)
 
             ExcelWs = Nothing
             ExcelWb = Nothing

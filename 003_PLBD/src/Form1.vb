@@ -217,4 +217,45 @@ jump:
 
     End Sub
 
+    ''' <summary>
+    ''' Writes $BDDR$: the beam count, then per beam its name and section count, then per section
+    ''' its name, ErrorFlexure with the top and bottom areas only when it is 0, ErrorShear with
+    ''' ShearReinf only when it is 0, and ErrorTorsion with the stirrup and longitudinal areas only
+    ''' when it is 0 (read back by SYTALIX, Geometry.14.vb:333-495).
+    ''' </summary>
+    Public Sub Export()
+
+        Dim s As New StreamWriter(My.Application.Info.DirectoryPath & "\" & "$BDDR$")
+
+        s.WriteLine(MyBeams.Count)
+        For Each dbeam As DesignBeam In MyBeams
+            s.WriteLine(dbeam.BeamName)
+            s.WriteLine(dbeam.Sections.Count)
+            For Each dsec As designsection In dbeam.Sections
+                s.WriteLine(dsec.SectionName)
+
+                s.WriteLine(dsec.ErrorFlexure)
+                If dsec.ErrorFlexure = 0 Then
+                    s.WriteLine(dsec.TopSteelAreaMajor)
+                    s.WriteLine(dsec.BotSteelAreaMajor)
+                End If
+
+                s.WriteLine(dsec.ErrorShear)
+                If dsec.ErrorShear = 0 Then
+                    s.WriteLine(dsec.ShearReinf)
+                End If
+
+                s.WriteLine(dsec.ErrorTorsion)
+                If dsec.ErrorTorsion = 0 Then
+                    s.WriteLine(dsec.TorsionStirReinf)
+                    s.WriteLine(dsec.TorsionLongReinf)
+                End If
+            Next
+            PLDesign_run_log.ListBox1.Items.Add("Beam " & MyBeams.IndexOf(dbeam) + 1 & "/" & MyBeams.Count & " design results exported")
+        Next
+
+        s.Close()
+
+    End Sub
+
 End Class

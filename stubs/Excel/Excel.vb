@@ -62,10 +62,9 @@ Namespace Microsoft.Office.Interop.Excel
 
         Friend Sub New(ByVal filename As String)
             path = filename
-            ' Read through a stream: the file may carry another extension than .xlsx.
-            Using input As New System.IO.MemoryStream(System.IO.File.ReadAllBytes(filename))
-                book = New XLWorkbook(input)
-            End Using
+            ' Read through a stream: the file may carry another extension than .xlsx. The stream
+            ' stays open: ClosedXML copies it again when the workbook is saved.
+            book = New XLWorkbook(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(filename)))
             ActiveSheet = New Worksheet(book.Worksheets.First())
         End Sub
 
@@ -80,10 +79,10 @@ Namespace Microsoft.Office.Interop.Excel
         End Sub
 
         Public Sub Save()
-            Using output As New System.IO.MemoryStream
-                book.SaveAs(output)
-                System.IO.File.WriteAllBytes(path, output.ToArray())
-            End Using
+            ' The stream stays open: ClosedXML reads the workbook from it again at the next save.
+            Dim output As New System.IO.MemoryStream
+            book.SaveAs(output)
+            System.IO.File.WriteAllBytes(path, output.ToArray())
         End Sub
 
         Friend Sub Close()
