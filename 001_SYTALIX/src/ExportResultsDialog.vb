@@ -111,7 +111,7 @@ Public Class ExportResultsDialog
     Private Sub ExportResultsDialog_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Every case starts on the left (not exported) side. Result arrays are indexed by a case's
         ' position in this same Cases list, not by its position in the export list.
-        For Each case1 As Results.LoadCase In MultipleFormsAccess.childform.Cases()
+        For Each case1 As Results.LoadCase In MultipleFormsAccess.childform.Cases
             CasesnottoExport.Add(case1)
         Next
         ' The binding sources are re-pointed at the live lists. Moving a case between them then

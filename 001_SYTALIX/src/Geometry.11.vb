@@ -102,6 +102,34 @@ Partial Public Class Geometry
         Next
     End Sub
 
+    ''' <summary>
+    ''' Reads the column reactions of one case from the .T file beside its .in file: line i belongs
+    ''' to columns(i), field 0 an index, fields 1..3 mx, my and fz per unit area (reaction rows
+    ''' 0..2 of this case).
+    ''' </summary>
+    Friend Sub ReaddotT(ByVal columns As List(Of Results.SmartColumn), ByVal aloadcase As Results.LoadCase)
+        Dim CcaseNo As Integer = Cases.IndexOf(aloadcase)
+
+        Dim FileName As String = Path.GetFileNameWithoutExtension(aloadcase.InputPath)
+        Dim FilePath As String = Path.GetDirectoryName(aloadcase.InputPath) + "\" + FileName + ".T"
+
+        Dim DirectoryReader As New FileIO.TextFieldParser(FilePath)
+        Dim tempstring = DirectoryReader.ReadToEnd
+        DirectoryReader.Close()
+        Dim splitstring = tempstring.Split(vbCr)
+
+        Dim truesplit(), finalstring As String
+        For i As Integer = 0 To columns.Count - 1
+            finalstring = System.Text.RegularExpressions.Regex.Replace(splitstring(i), " {2,}", " ")
+            finalstring = finalstring.Trim()
+            truesplit = finalstring.Split(" ")
+
+            For j As Integer = 1 To 3
+                columns(i).Reaction(j - 1, CcaseNo) = CType(truesplit(j), Single)
+            Next
+        Next
+    End Sub
+
     Friend Sub FetchSlabsnOpenings()
         Dim surfacesnos As Integer = MyDataset.Surfaces.Count
         Dim startpoint As New GripPoint

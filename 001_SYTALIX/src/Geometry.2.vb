@@ -6,10 +6,6 @@ Imports System.Drawing.Printing
 Partial Public Class Geometry
     Inherits System.Windows.Forms.Form
 
-    Friend nodesbool, Pointsbool, Elementsbool, Columnsbool, Cellsbool, IntPointsbool, IntPointsNosbool, AddIntPointsbool,
-        AddIntPointsNosbool, ElementsDirbool, ElementsNormalsbool, NodesNosbool, PointsNosbool, ElementsNosbool,
-        Axesbool, Gridbool, DrawBCbool, DrawBCLegendbool, ColumnsInfobool, AsmInfobool, CellsInfobool, Showlegend As Boolean
-
     Private Sub Geometry_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Other windows reach the active drawing through MultipleFormsAccess.childform, so it is
         ' reset each time this window is activated or focused.

@@ -209,42 +209,8 @@ Partial Public Class Geometry
 
 #End Region
 #Region "Windows Form Designer generated code"
-    Friend WithEvents Panel1 As Panel
-    Friend WithEvents ClosePlineButton As Button
-    Friend WithEvents DoneButton As Button
-    Friend WithEvents PanelContextMenu As ContextMenuStrip
-    Friend WithEvents ResultsContextMenuItem As ToolStripMenuItem
-    Friend WithEvents PathsManagerToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents CasesContextMenuItem As ToolStripMenuItem
-    Friend WithEvents FontsContextItem As ToolStripMenuItem
-    Friend WithEvents ColorsToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents ToolStripMenuAssemblies As ToolStripMenuItem
-    Friend WithEvents ToolStripMenuBeams As ToolStripMenuItem
-    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
-    Friend WithEvents DesignCodesToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents DefineUnitsToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents DesignMaterialsToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents DesignSlabsToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents DesignBeamsToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents PunchToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents DeflectionCheckToolStripMenuItem As ToolStripMenuItem
-
     ' Components
     Private components As System.ComponentModel.IContainer
-
-    Friend WithEvents ExtremePointsBinding As BindingSource
-    Friend WithEvents ElementNodesBinding As BindingSource
-    Friend WithEvents ElementconnectivityBinding As BindingSource
-    Friend WithEvents InternalPointsBinding As BindingSource
-    Friend WithEvents CellsBinding As BindingSource
-    Friend WithEvents ColumnsBinding As BindingSource
-    Friend WithEvents SurfacesBinding As BindingSource
-    Friend WithEvents RunFileBinding As BindingSource
-    Friend WithEvents AIPFileBinding As BindingSource
-    Friend WithEvents BoundaryConditionsBinding As BindingSource
-    Friend WithEvents NodesBinding As BindingSource
-    Friend WithEvents MyDataset As SYTALIXDataSet
-    Friend WithEvents ImportFileDialog As OpenFileDialog
 
     Friend mygraphics As Graphics
     Friend myBuffer As BufferedGraphics

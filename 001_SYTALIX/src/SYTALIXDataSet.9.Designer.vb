@@ -604,6 +604,235 @@ Partial Public Class SYTALIXDataSet
             End Set
         End Property
         
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Point3() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableCells.Point3Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Point3' in table 'Cells' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCells.Point3Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Point4() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableCells.Point4Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Point4' in table 'Cells' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCells.Point4Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Mx() As Single
+            Get
+                Try 
+                    Return CType(Me(Me.tableCells.MxColumn),Single)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Mx' in table 'Cells' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCells.MxColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property My() As Single
+            Get
+                Try 
+                    Return CType(Me(Me.tableCells.MyColumn),Single)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'My' in table 'Cells' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCells.MyColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property F() As Single
+            Get
+                Try 
+                    Return CType(Me(Me.tableCells.FColumn),Single)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'F' in table 'Cells' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCells.FColumn) = value
+            End Set
+        End Property
+        
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Public Class ColumnsRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tableColumns As ColumnsDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableColumns = CType(Me.Table,ColumnsDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Ibeta() As Single
+            Get
+                Try 
+                    Return CType(Me(Me.tableColumns.IbetaColumn),Single)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Ibeta' in table 'Columns' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableColumns.IbetaColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Point1() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableColumns.Point1Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Point1' in table 'Columns' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableColumns.Point1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Point2() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableColumns.Point2Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Point2' in table 'Columns' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableColumns.Point2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Point3() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableColumns.Point3Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Point3' in table 'Columns' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableColumns.Point3Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Point4() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableColumns.Point4Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Point4' in table 'Columns' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableColumns.Point4Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Kx() As Single
+            Get
+                Try 
+                    Return CType(Me(Me.tableColumns.KxColumn),Single)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Kx' in table 'Columns' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableColumns.KxColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Ky() As Single
+            Get
+                Try 
+                    Return CType(Me(Me.tableColumns.KyColumn),Single)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Ky' in table 'Columns' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableColumns.KyColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property K3() As Single
+            Get
+                Try 
+                    Return CType(Me(Me.tableColumns.K3Column),Single)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'K3' in table 'Columns' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableColumns.K3Column) = value
+            End Set
+        End Property
+        
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Public Class SurfacesRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tableSurfaces As SurfacesDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableSurfaces = CType(Me.Table,SurfacesDataTable)
+        End Sub
+        
     End Class
     
 End Class

@@ -36,7 +36,7 @@ Partial Public Class Geometry
         MultipleFormsAccess.childform.myColumnPlot = collection(6)
 
         If collection.Count = 7 Then
-            Dim combo1 As LoadCasesList = collection(7)
+            Dim combo1 As Results.LoadCasesList = collection(7)
             For Each combo As LoadCase In combo1
                 If combo.IsaCombo Then
                     Dim co As LoadCase = combo

@@ -45,6 +45,10 @@ Namespace GraphicsObjects
         Public Const ALTERNATE As Integer = 1
         Public Const RGN_XOR As Integer = 3
         Public Const RGN_AND As Integer = 1
+        Public Enum CombineRgnStyles
+            RGN_AND = 1
+            RGN_DIFF = 4
+        End Enum
 
 
         <DllImport("GDI32.DLL", CharSet:=System.Runtime.InteropServices.CharSet.Auto, SetLastError:=True)>

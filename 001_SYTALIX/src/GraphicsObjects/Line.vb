@@ -158,8 +158,8 @@ Public Class Line
     ''' A P3 that coincides with either end leaves the bulge unchanged.
     ''' </summary>
     Public Sub SetP3(ByVal P3 As PointF)
-        If SqrDistancebet(P3, Me.StartPointF) = 0 Or SqrDistancebet(P3, Me.EndPointF) = 0 Then Exit Sub
-		bulge = Bulgeof(Me, P3)
+        If GraphicsObjects.Geometry.SqrDistancebet(P3, Me.StartPointF) = 0 Or GraphicsObjects.Geometry.SqrDistancebet(P3, Me.EndPointF) = 0 Then Exit Sub
+		bulge = GraphicsObjects.Geometry.Bulgeof(Me, P3)
     End Sub
 
     ''' <summary>
@@ -347,7 +347,7 @@ Public Class Line
     End Property
 
     Public Function NearestPointof(ByVal apoint As PointF) As PointF
-        Dim dist1 As Single = LineDistance(apoint, Me)
+        Dim dist1 As Single = GraphicsObjects.Geometry.LineDistance(apoint, Me)
 		Return GraphicsObjects.Geometry.Intersectionof(Me, apoint)
     End Function
 

@@ -13,13 +13,13 @@ Namespace GraphicsObjects
         ''' </summary>
         Default Public Overloads Property value1(ByVal loadcase As String) As Single
             Get
-                For Each item In Me
+                For Each item As load In Me
                     If item.LoadCase = loadcase Then Return item.value1
                 Next
                 Return 0
             End Get
             Set(ByVal value As Single)
-                For Each item In Items
+                For Each item As load In Items
                     If item.LoadCase = loadcase Then item.value1 = value
                 Next
             End Set
@@ -27,13 +27,13 @@ Namespace GraphicsObjects
 
         Public Overloads Property value2(ByVal loadcase As String) As Single
             Get
-                For Each item In Me
+                For Each item As load In Me
                     If item.LoadCase = loadcase Then Return item.value2
                 Next
                 Return 0
             End Get
             Set(ByVal value As Single)
-                For Each item In Me
+                For Each item As load In Me
                     If item.LoadCase = loadcase Then item.value2 = value
                 Next
             End Set
@@ -41,13 +41,13 @@ Namespace GraphicsObjects
 
         Public Overloads Property value3(ByVal loadcase As String) As Single
             Get
-                For Each item In Me
+                For Each item As load In Me
                     If item.LoadCase = loadcase Then Return item.value3
                 Next
                 Return 0
             End Get
             Set(ByVal value As Single)
-                For Each item In Me
+                For Each item As load In Me
                     If item.LoadCase = loadcase Then item.value3 = value
                 Next
             End Set

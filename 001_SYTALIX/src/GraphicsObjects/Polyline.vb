@@ -117,6 +117,11 @@ Namespace GraphicsObjects
             End If
         End Get
     End Property
+    Public ReadOnly Property Item(ByVal indexer As Int32) As Line
+        Get
+            Return Line(indexer)
+        End Get
+    End Property
     ''' <summary>
     ''' Signed shoelace area: positive for counter-clockwise outlines, negative for clockwise ones.
     ''' Example: the unit square (0,0),(1,0),(1,1),(0,1) sums to 2, halved to 1. Arcs add the area

@@ -58,15 +58,15 @@ Public Class BeamDesignRegion
             If Index < 0 Then Index = 0
             ' DesignBeamElement is 1-based, hence the -1. Every access re-reads the analysis
             ' results rather than using a stored value.
-            Mi = Math.Abs(MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).Item(3, Index))
-            Mj = Math.Abs(MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).ToResult.Item(3, Index))
+            Mi = Math.Abs(MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).FromResult(3, Index))
+            Mj = Math.Abs(MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).ToResult(3, Index))
 
             ' Keeps the end with the larger absolute moment but returns it with its sign. Ties go
             ' to the ToResult end. For example, 40 at the start and -55 at the end gives -55.
             If Mi > Math.Abs(Mj) Then
-                DesignMoment = MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).Item(3, Index)
+                DesignMoment = MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).FromResult(3, Index)
             ElseIf Mi <= Math.Abs(Mj) Then
-                DesignMoment = MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).ToResult.Item(3, Index)
+                DesignMoment = MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).ToResult(3, Index)
             End If
 
             Return DesignMoment
@@ -77,12 +77,12 @@ Public Class BeamDesignRegion
             Dim Vi, Vj As Double
             Dim Index As Integer = MultipleFormsAccess.childform.Cases.IndexOf(LCShear)
             If Index < 0 Then Index = 0
-            Vi = Math.Abs(MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).Item(5, Index))
-            Vj = Math.Abs(MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).ToResult.Item(5, Index))
+            Vi = Math.Abs(MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).FromResult(5, Index))
+            Vj = Math.Abs(MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).ToResult(5, Index))
             If Vi > Math.Abs(Vj) Then
-                DesignShear = MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).Item(5, Index)
+                DesignShear = MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).FromResult(5, Index)
             ElseIf Math.Abs(Vi) <= Math.Abs(Vj) Then
-                DesignShear = MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).ToResult.Item(5, Index)
+                DesignShear = MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).ToResult(5, Index)
             End If
             Return DesignShear
         End Get
@@ -92,12 +92,12 @@ Public Class BeamDesignRegion
             Dim Ti, Tj As Double
             Dim Index As Integer = MultipleFormsAccess.childform.Cases.IndexOf(LCTorsion)
             If Index < 0 Then Index = 0
-            Ti = Math.Abs(MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).Item(4, Index))
-            Tj = Math.Abs(MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).ToResult.Item(4, Index))
+            Ti = Math.Abs(MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).FromResult(4, Index))
+            Tj = Math.Abs(MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).ToResult(4, Index))
             If Ti > Math.Abs(Tj) Then
-                DesignTorsion = MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).Item(4, Index)
+                DesignTorsion = MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).FromResult(4, Index)
             ElseIf Math.Abs(Ti) <= Math.Abs(Tj) Then
-                DesignTorsion = MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).ToResult.Item(4, Index)
+                DesignTorsion = MultipleFormsAccess.childform.myBeamsPlot.Elements(Me.DesignBeamElement - 1).ToResult(4, Index)
             End If
             Return DesignTorsion
         End Get

@@ -155,6 +155,11 @@ Public Class BeamsPlot
 
         End Get
     End Property
+    ReadOnly Property Value(ByVal result As Integer, ByVal caseindex As Integer) As Single
+        Get
+            Return Max(result, caseindex)
+        End Get
+    End Property
     ''' <summary>
     ''' This is the maximum ordinate pixels for plots
     ''' </summary>

@@ -148,7 +148,7 @@ Public Class DefinitionCheckStrip
             Dim ResultDeri(Strip.Npoints(), 3) As Double
             Dim NumOfPoints As Integer = Strip.Npoints
             Dim i = 0
-            Dim LoadCasa As SYTALIX.LoadCase = LC()
+            Dim LoadCasa As Results.LoadCase = LC()
             For Each sp As SmartPoint In myStrip.Points
                 ResultDeri(i, 0) = sp.Result(2, childform.Cases.IndexOf(LoadCasa))
                 i += 1

@@ -461,12 +461,12 @@ Public Class DesignBeam
             BeamCellList = value
         End Set
         Get
-            ' Rows come from My.Forms.child.MyDataset, not from childform as in the point getters.
+            ' Rows come from the active model window's dataset, as in the point getters.
             ' They are added to the list already held, so a list must have been set first or Add
             ' throws.
             For Each cellNo As Integer In BeamCellListNO
                 ' Cell number minus one gives the 0-based row index.
-                BeamCellList.Add(My.Forms.child.MyDataset.Columns.Item(cellNo - 1))
+                BeamCellList.Add(childform.MyDataset.Columns.Item(cellNo - 1))
             Next
             Return BeamCellList
         End Get

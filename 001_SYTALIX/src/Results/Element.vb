@@ -88,6 +88,12 @@ Public Class Element
         End Get
     End Property
 
+    Public ReadOnly Property Forces(ByVal myResultIndex, ByVal myCaseIndex) As Single
+        Get
+            Return FromResult(myResultIndex, myCaseIndex)
+        End Get
+    End Property
+
     Public ReadOnly Property ToResults() As Single(,)
         Get
             Return myToResults

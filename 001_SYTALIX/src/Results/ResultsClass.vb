@@ -276,6 +276,12 @@ Namespace Results
             End Get
         End Property
 
+        ReadOnly Property Maxs(ByVal CaseIndex As Integer) As Single
+            Get
+                Return ThetaMax(CaseIndex)
+            End Get
+        End Property
+
         Public ReadOnly Property theta() As Integer
             Get
 

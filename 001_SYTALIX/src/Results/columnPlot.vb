@@ -410,4 +410,18 @@ Public Class ColumnPlot
 
 
 End Class
+''' <summary>
+''' Reaction row of SmartColumn, in the order of Reaction.
+''' </summary>
+Public Enum ValueName
+    MX
+    MY
+    FZ
+End Enum
 End Namespace
+''' <summary>
+''' Line count a new ColumnPlot starts with.
+''' </summary>
+Public Enum EnumColumnPlotType
+    SLABANDREINF = 8
+End Enum
