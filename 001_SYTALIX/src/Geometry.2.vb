@@ -78,9 +78,9 @@ Partial Public Class Geometry
         Else
             MultipleFormsAccess.theparentform.loadcase(CurrentCase.Name)
         End If
-        ' The progress bar goes 0 to 100 and is hidden again at the end of each paint.
+        ' The progress bar goes 0 to 100 and is hidden at the end of each paint. It is not shown
+        ' here: showing it re-lays the status strip, which under Mono paints the window again.
         MultipleFormsAccess.theparentform.StatusProgressBar.Value = 0
-        MultipleFormsAccess.theparentform.StatusProgressBar.Visible = True
         MultipleFormsAccess.theparentform.StatusProgressBar.Value = 10
         ' While a second design region is being picked, the contours are replaced by
         ' drawBlueAndRed. Contours are also skipped whenever the envelope is shown.
