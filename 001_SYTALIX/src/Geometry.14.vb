@@ -250,9 +250,8 @@ Partial Public Class Geometry
 
 
                         If selectedBeam.IsEnvelopeDesign = True Then
-                            ' The load case count precedes the forces. With zero cases, the
-                            ' moment, shear and torsion all come out as 0.
-                            BDW.WriteLine(selectedBeam.Envelopee.Loadcases.Count)
+                            ' PLBD reads the forces straight after fcu, with no load case count.
+                            ' With zero cases, the moment, shear and torsion all come out as 0.
                             Dim Mmoment As New List(Of Double)
                             Dim Vshear As New List(Of Double)
                             Dim Ttorsion As New List(Of Double)
