@@ -21,6 +21,8 @@ Public Module Runner
                 Thread.Sleep(50)
             End While
         End Using
+        ' Closed on its own thread before the process ends: Mono's finalizers fail on its controls.
+        OnUi(Sub() Global.SYTALIX.My.MyProject.Forms.Parent.Dispose())
         Console.WriteLine(passed & " passed, " & failed & " failed")
         Return If(failed = 0, 0, 1)
     End Function

@@ -16,8 +16,8 @@ Partial Public Class Geometry
         textWidth = CInt(myFont.SizeInPoints * 1.3333 * 16)
         ' The legend rows sit at odd multiples of the font height (1, 3, 5, 7), so 9 heights plus
         ' half a text height holds all four.
-        mygraph.DrawRectangle(New Pen(System.Drawing.Color.Red, 2), Panel1.Width - textWidth - 10, (1.5) * textHeight, textWidth - 4, 9 * Me.myFont.Height + textHeight / 2)
-        mygraph.FillRectangle(New SolidBrush(Color.FromArgb(120, 255, 255, 0)), Panel1.Width - textWidth - 10, (1.5) * textHeight, textWidth - 4, 9 * Me.myFont.Height + textHeight / 2)
+        mygraph.DrawRectangle(New Pen(System.Drawing.Color.Red, 2), Panel1.Width - textWidth - 10, 1.5F * textHeight, textWidth - 4, 9 * Me.myFont.Height + textHeight / 2.0F)
+        mygraph.FillRectangle(New SolidBrush(Color.FromArgb(120, 255, 255, 0)), Panel1.Width - textWidth - 10, 1.5F * textHeight, textWidth - 4, 9 * Me.myFont.Height + textHeight / 2.0F)
 
 
         Me.DrawSimpleSupport(New Point(Panel1.Width - textWidth + 5, Me.myFont.Height + textHeight), mygraph)

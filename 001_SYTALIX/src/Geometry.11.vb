@@ -199,7 +199,7 @@ Partial Public Class Geometry
             Dim temparray() As String
             ' Drops the last folder of the application directory. Example: "C:\A\B\bin" gives
             ' "C:\A\B\$drop$".
-            temparray = DirName.Split("\"c)
+            temparray = DirName.Split("\"c, "/"c)
             DirName = ""
             For PY2 = 0 To temparray.Length - 2
                 DirName = DirName & temparray(PY2) & "\"
@@ -310,10 +310,10 @@ Partial Public Class Geometry
             FileClose(1)
             Dim C2 As Integer = 0
 
-            ' Second pass over each case's "$run$." file. It uses the same path rewrite but has no
+            ' Second pass over each case's "$run$" file. It uses the same path rewrite but has no
             ' leading count line.
             While C2 <= NC - 1
-                FN_run = FN3 & CaseNames(C2) & "\" & "$run$" & "."
+                FN_run = FN3 & CaseNames(C2) & "\" & "$run$"
 
 
                 S = ""

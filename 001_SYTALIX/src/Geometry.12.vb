@@ -28,7 +28,7 @@ Partial Public Class Geometry
         ' "C:\runs\a.xy" gives "a". With no dot in the name, LastIndexOf returns -1 and Remove
         ' throws.
         str = str.Remove(str.LastIndexOf("."), 3)
-        str = str.Remove(0, str.LastIndexOf("\") + 1)
+        str = str.Remove(0, str.LastIndexOfAny("\/".ToCharArray) + 1)
         'Write title File
         Me.Text = str
 

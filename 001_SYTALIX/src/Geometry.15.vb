@@ -261,10 +261,12 @@ Partial Public Class Geometry
         fcu = fcu / (childLength.ConvFactor * childLength.ConvFactor)
         slabexportWriter.WriteLine(fcu)
         slabexportWriter.WriteLine("Envelope")
-        slabexportWriter.WriteLine(EnvPindex(0).Result(aDStrip.MajorDesignParameterID, childform.Cases.IndexOf(EnvCasesCR(0).Lcase)) * EnvCasesCR(0).factor)
-        slabexportWriter.WriteLine(EnvPindex(1).Result(aDStrip.MajorDesignParameterID, childform.Cases.IndexOf(EnvCasesCR(1).Lcase)) * EnvCasesCR(1).factor)
-        slabexportWriter.WriteLine(EnvPindex(2).Result(aDStrip.MajorDesignParameterID, childform.Cases.IndexOf(EnvCasesCR(2).Lcase)) * EnvCasesCR(2).factor)
-        slabexportWriter.WriteLine(EnvPindex(3).Result(aDStrip.MajorDesignParameterID, childform.Cases.IndexOf(EnvCasesCR(3).Lcase)) * EnvCasesCR(3).factor)
+        ' PLSD reads major, minor, major, minor: max major, max minor, min major, min minor, in
+        ' the units of the moment tables.
+        slabexportWriter.WriteLine(EnvPindex(0).Result(aDStrip.MajorDesignParameterID, childform.Cases.IndexOf(EnvCasesCR(0).Lcase)) * EnvCasesCR(0).factor * childForce.ConvFactor * childLength.ConvFactor)
+        slabexportWriter.WriteLine(EnvPindex(2).Result(aDStrip.MinorDesignParameterID, childform.Cases.IndexOf(EnvCasesCR(2).Lcase)) * EnvCasesCR(2).factor * childForce.ConvFactor * childLength.ConvFactor)
+        slabexportWriter.WriteLine(EnvPindex(1).Result(aDStrip.MajorDesignParameterID, childform.Cases.IndexOf(EnvCasesCR(1).Lcase)) * EnvCasesCR(1).factor * childForce.ConvFactor * childLength.ConvFactor)
+        slabexportWriter.WriteLine(EnvPindex(3).Result(aDStrip.MinorDesignParameterID, childform.Cases.IndexOf(EnvCasesCR(3).Lcase)) * EnvCasesCR(3).factor * childForce.ConvFactor * childLength.ConvFactor)
     End Sub
 
 #End Region

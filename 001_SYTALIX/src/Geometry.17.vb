@@ -374,32 +374,32 @@ Partial Public Class Geometry
 
 #End Region
 
-    Private Sub DesignCodesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub DesignCodesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DesignCodesToolStripMenuItem.Click
         Design_Codes.ShowDialog()
     End Sub
 
-    Private Sub DefineUnitsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub DefineUnitsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DefineUnitsToolStripMenuItem.Click
         Define_units.ShowDialog()
     End Sub
 
-    Private Sub DesignMaterialsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub DesignMaterialsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DesignMaterialsToolStripMenuItem.Click
         Design_Materials.ShowDialog()
     End Sub
 
 
-    Private Sub DesignSlabsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub DesignSlabsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DesignSlabsToolStripMenuItem.Click
         Design_Slabs.ShowDialog()
     End Sub
 
-    Private Sub DesignBeamsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub DesignBeamsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DesignBeamsToolStripMenuItem.Click
         Design_Beams.ShowDialog()
     End Sub
 
-    Private Sub PunchToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub PunchToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PunchToolStripMenuItem.Click
         Punching_check.ShowDialog()
     End Sub
 
-    Private Sub DeflectionCheckToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub DeflectionCheckToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DeflectionCheckToolStripMenuItem.Click
         Deflection_Strips_Manager.ShowDialog()
 
     End Sub

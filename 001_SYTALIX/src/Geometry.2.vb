@@ -60,7 +60,7 @@ Partial Public Class Geometry
         End Try
     End Sub
 
-    Private Sub Geometry_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub Geometry_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint, Panel1.Paint
 
         ' All Draw calls below write into the off-screen buffer; it reaches Panel1 in one Render
         ' at the end. A new buffer is allocated on every paint.
@@ -300,7 +300,7 @@ Partial Public Class Geometry
         Panel1.Cursor = Cursors.Hand
     End Sub
 
-    Private Sub Panel1_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Panel1_MouseClick(sender As Object, e As MouseEventArgs) Handles Panel1.MouseClick
         If drawinginternalpoints = True Then
             ' The new row is the last one, so its index is Count - 1. The third column (Z) is
             ' always 0 for a clicked point.
@@ -325,7 +325,7 @@ Partial Public Class Geometry
         Create_slab_design_region.ShowDialog()
     End Sub
 
-    Private Sub Panel1_MouseDoubleClick(sender As Object, e As MouseEventArgs)
+    Private Sub Panel1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles Panel1.MouseDoubleClick
     End Sub
 
     ''' <summary>
@@ -390,7 +390,7 @@ Partial Public Class Geometry
         drawBlueAndRed(mygraphics)
     End Sub
 
-    Private Sub Panel1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Panel1_MouseDown(sender As Object, e As MouseEventArgs) Handles Panel1.MouseDown
 
         ' Middle button switches panning on and leaves it on; nothing in this handler resets it.
         If MouseButtons = MouseButtons.Middle Then

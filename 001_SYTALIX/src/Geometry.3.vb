@@ -18,7 +18,7 @@ Partial Public Class Geometry
 #Region "New Graphics"
 
 
-    Private Sub Panel1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Panel1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseMove
         If shift Then
             Dim tippoint As PointF
             tippoint.X = Math.Round(mypoint(Control.MousePosition).x, 2)

@@ -235,7 +235,7 @@ Partial Public Class Geometry
         offsetX = offsetX * scaledelta + Me.PointToClient(mousecoordinates).X * (1 - scaledelta)
         offsetY = offsetY * scaledelta + Me.PointToClient(mousecoordinates).Y * (1 - scaledelta)
     End Sub
-    Private Sub Panel1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Panel1_MouseUp(sender As Object, e As MouseEventArgs) Handles Panel1.MouseUp
         If panning Then
             mylastPoint = Panel1.PointToClient(System.Windows.Forms.Control.MousePosition)
             getoffsetspan()
@@ -335,14 +335,14 @@ Partial Public Class Geometry
     End Function
 
     'View Options Menu
-    Private Sub FontToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FontToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FontsContextItem.Click
         If MultipleFormsAccess.theparentform.FontDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             myFont = MultipleFormsAccess.theparentform.FontDialog1.Font
             Invalidate()
         End If
     End Sub
 
-    Private Sub ColorsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ColorsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ColorsToolStripMenuItem.Click
         ViewOptions.Show()
     End Sub
 #End Region

@@ -462,6 +462,7 @@ Partial Public Class Parent
 		childform.Reactionsbool = Not (childform.Reactionsbool)
 		ReactionButton.Checked = childform.Reactionsbool
 		ReactionsMenuItem.Checked = childform.Reactionsbool
+		childform.Invalidate()
 	End Sub
 
 	''' <summary>
@@ -471,6 +472,7 @@ Partial Public Class Parent
 		childform.AsmInfobool = Not (childform.AsmInfobool)
 		AsmButton.Checked = childform.AsmInfobool
 		AsmMenuItem.Checked = childform.AsmInfobool
+		childform.Invalidate()
 
 	End Sub
 	Friend Sub loadcase(acase As String)

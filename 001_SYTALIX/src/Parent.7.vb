@@ -266,7 +266,7 @@ Partial Public Class Parent
 
 #End Region
 
-    Private Sub ShowHideAssembliesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AsmMenuItem.Click
+    Private Sub ShowHideAssembliesToolStripMenuItem_Click(sender As Object, e As EventArgs)
 
         ' The flag on childform is flipped first and then copied into the Checked state of each
         ' control that shows it. The controls therefore mirror the flag instead of toggling
@@ -283,6 +283,7 @@ Partial Public Class Parent
         childform.Showlegend = Not childform.Showlegend
         Legend.Checked = childform.Showlegend
         LegendMenuItem.Checked = childform.Showlegend
+        childform.Invalidate()
     End Sub
     Private Sub DesignCodeButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DesignCodesToolStripMenuItem.Click, DesignCodeButton.Click
         ' Nothing is designed here. This window only views results, which come from a .des or
@@ -309,6 +310,7 @@ Partial Public Class Parent
         childform.SlabShowbool = Not childform.SlabShowbool
         SlabsShowButton.Checked = childform.SlabShowbool
         SlabMenuItem.Checked = childform.SlabShowbool
+        childform.Invalidate()
     End Sub
 
     Private Sub DesigBeamsButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DesignBeamsManagerToolStripMenuItem.Click, DesigBeamsButton.Click
@@ -320,6 +322,7 @@ Partial Public Class Parent
         childform.BeamShowbool = Not childform.BeamShowbool
         BeamsShowButton.Checked = childform.BeamShowbool
         BeamMenuItem.Checked = childform.BeamShowbool
+        childform.Invalidate()
     End Sub
 
     Private Sub DeflectionStripsButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DeflectionStripsManagerToolStripMenuItem.Click, DeflectionStripsButton.Click
@@ -338,12 +341,14 @@ Partial Public Class Parent
         childform.SlabRFTShowbool = Not childform.SlabRFTShowbool
         SlabRFT.Checked = childform.SlabRFTShowbool
         SlabRFTMenuItem.Checked = childform.SlabRFTShowbool
+        childform.Invalidate()
     End Sub
 
     Private Sub BeamRFT_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BeamRFT.Click, BeamRFTMenuItem.Click
         childform.BeamRFTShowbool = Not childform.BeamRFTShowbool
         BeamRFT.Checked = childform.BeamRFTShowbool
         BeamRFTMenuItem.Checked = childform.BeamRFTShowbool
+        childform.Invalidate()
     End Sub
 
     Private Sub ToolStripButton2_Click_2(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2.Click
@@ -389,6 +394,7 @@ Partial Public Class Parent
         childform.PunchCRSShowBool = Not childform.PunchCRSShowBool
         ToolStripButton7.Checked = childform.PunchCRSShowBool
         ShowHidePasms.Checked = childform.PunchCRSShowBool
+        childform.Invalidate()
     End Sub
 
     Private Sub StartDetailingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StartDetailingToolStripMenuItem.Click, ToolStripButton8.Click

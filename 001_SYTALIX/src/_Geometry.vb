@@ -91,11 +91,11 @@ Partial Public Class Geometry
         isResultsLoaded = True
         reader.Close()
     End Sub
-    Private Sub ResultsContextMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ResultsContextMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResultsContextMenuItem.Click
         Dim MyResultsManager As New Results_Manager()
         MyResultsManager.ShowDialog()
     End Sub
-    Private Sub CasesContextMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CasesContextMenuItem_Click(sender As Object, e As EventArgs) Handles CasesContextMenuItem.Click
         selectcase()
     End Sub
 
@@ -194,10 +194,10 @@ Partial Public Class Geometry
             End If
         Next
     End Sub
-    Private Sub ToolStripMenuAssemblies_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuAssemblies_Click(sender As Object, e As EventArgs) Handles ToolStripMenuAssemblies.Click
         MultipleFormsAccess.childform.Assemble()
     End Sub
-    Private Sub ToolStripMenuBeams_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuBeams_Click(sender As Object, e As EventArgs) Handles ToolStripMenuBeams.Click
         MultipleFormsAccess.childform.BeamsResults()
     End Sub
 
@@ -264,7 +264,7 @@ Partial Public Class Geometry
 
         'changing the paths to result files
         For i = 0 To nload - 1
-            CurrentFile = nome2 & scenario(i) & "\" & "$run$" & "."
+            CurrentFile = nome2 & scenario(i) & "\" & "$run$"
             primaparte = ""
             FileSystem.FileOpen(2, CurrentFile, OpenMode.Input, OpenAccess.Read, OpenShare.[Default])
             FileSystem.FileOpen(3, "$P11$" & ".temp", OpenMode.Output, OpenAccess.Write, OpenShare.[Default])
@@ -352,7 +352,7 @@ Partial Public Class Geometry
                     Temp = x(UBound(x))
                 End If
             Case 1, 2
-                x = Split(FullPath, "\")
+                x = FullPath.Split("\"c, "/"c)
                 Temp = x(UBound(x))
                 If WhichPart = 1 Then
                     x = Split(Temp, ".")
@@ -371,7 +371,7 @@ Partial Public Class Geometry
 
     End Sub
 
-    Private Sub PathsManagerToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PathsManagerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PathsManagerToolStripMenuItem.Click
         PathForm.ShowDialog()
     End Sub
 

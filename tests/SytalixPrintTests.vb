@@ -1,0 +1,54 @@
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.Windows.Forms
+
+' SYTALIX print preview (job M13) and Help > About (M14).
+Public Class SytalixPrintTests
+
+    ' The page is the model window's back buffer copied by BitBlt (stubs/gdi32 under Mono).
+    ' Print preview needs an installed printer, as on Windows (.ci/run adds a CUPS queue).
+    <Fact>
+    Public Sub PrintPreviewMakesOnePageCopiedFromTheModelWindow()
+        OnUi(Sub()
+                 Dim model = ImportedExample()
+                 Dim document = SYTALIX.My.MyProject.Forms.Parent.myPrintDocument
+                 model.Refresh()
+                 Dim shown As New Bitmap(model.Panel1.Width, model.Panel1.Height)
+                 Using g = Graphics.FromImage(shown)
+                     model.myBuffer.Render(g)
+                 End Using
+                 Dim preview As New PreviewPrintController()
+                 document.PrintController = preview
+                 Try
+                     document.Print()
+                 Finally
+                     document.PrintController = Nothing
+                 End Try
+                 Dim pages = preview.GetPreviewPageInfo()
+                 Assert.Single(pages)
+                 Dim page = CType(pages(0).Image, Bitmap)
+                 Dim drawn = 0
+                 For x = 0 To Math.Min(shown.Width, page.Width) - 1 Step 2
+                     For y = 0 To Math.Min(shown.Height, page.Height) - 1 Step 2
+                         Assert.Equal(shown.GetPixel(x, y).ToArgb(), page.GetPixel(x, y).ToArgb())
+                         If shown.GetPixel(x, y).ToArgb() <> model.PanelBackColor.ToArgb() Then drawn += 1
+                     Next
+                 Next
+                 Assert.True(drawn > 100)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutOpensTheSplashWindowAndAClickClosesIt()
+        OnUi(Sub()
+                 SYTALIX.My.MyProject.Forms.Parent.AboutToolStripMenuItem.PerformClick()
+                 Dim splash = SYTALIX.My.MyProject.Forms.SplashScreen
+                 Assert.True(splash.Visible)
+                 Assert.True(splash.Label1.Visible)
+                 Assert.StartsWith("Version ", splash.Label1.Text)
+                 splash.Label1.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(splash.Label1, New Object() {EventArgs.Empty})
+                 Assert.True(splash.IsDisposed)
+             End Sub)
+    End Sub
+
+End Class
