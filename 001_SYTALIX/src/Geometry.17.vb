@@ -427,7 +427,7 @@ Partial Public Class Geometry
         Dim AlphaReader As New IO.StreamReader(My.Application.Info.DirectoryPath & "\$ALPHA$")
 
         Dim Alphabetter As New List(Of String)
-        ' Only the first nine lines of $ALPHA$ are read, and only items 0 to 2 are used.
+        ' $ALPHA$ holds three lines per code (ACI, EC2, ECP): interior, exterior, corner.
         For i = 1 To 9
             Alphabetter.Add(AlphaReader.ReadLine)
         Next
@@ -452,24 +452,24 @@ Partial Public Class Geometry
                 Case "EC2"
                     Select Case apasm.Type
                         Case "Interior"
-                            apasm.Alpha = Val(Alphabetter.Item(0))
+                            apasm.Alpha = Val(Alphabetter.Item(3))
                         Case "Exterior - X"
-                            apasm.Alpha = Val(Alphabetter.Item(1))
+                            apasm.Alpha = Val(Alphabetter.Item(4))
                         Case "Exterior - Y"
-                            apasm.Alpha = Val(Alphabetter.Item(1))
+                            apasm.Alpha = Val(Alphabetter.Item(4))
                         Case "Corner"
-                            apasm.Alpha = Val(Alphabetter.Item(2))
+                            apasm.Alpha = Val(Alphabetter.Item(5))
                     End Select
                 Case "ECP"
                     Select Case apasm.Type
                         Case "Interior"
-                            apasm.Alpha = Val(Alphabetter.Item(0))
+                            apasm.Alpha = Val(Alphabetter.Item(6))
                         Case "Exterior - X"
-                            apasm.Alpha = Val(Alphabetter.Item(1))
+                            apasm.Alpha = Val(Alphabetter.Item(7))
                         Case "Exterior - Y"
-                            apasm.Alpha = Val(Alphabetter.Item(1))
+                            apasm.Alpha = Val(Alphabetter.Item(7))
                         Case "Corner"
-                            apasm.Alpha = Val(Alphabetter.Item(2))
+                            apasm.Alpha = Val(Alphabetter.Item(8))
                     End Select
             End Select
         Catch ex As Exception

@@ -802,24 +802,24 @@ Namespace Results
                     Case "EC2"
                         Select Case myType
                             Case "Interior"
-                                myAlpha = Val(myfilelines(0))
+                                myAlpha = Val(myfilelines(3))
                             Case "Exterior - X"
-                                myAlpha = Val(myfilelines(1))
+                                myAlpha = Val(myfilelines(4))
                             Case "Exterior - Y"
-                                myAlpha = Val(myfilelines(1))
+                                myAlpha = Val(myfilelines(4))
                             Case "Corner"
-                                myAlpha = Val(myfilelines(2))
+                                myAlpha = Val(myfilelines(5))
                         End Select
                     Case "ECP"
                         Select Case myType
                             Case "Interior"
-                                myAlpha = Val(myfilelines(0))
+                                myAlpha = Val(myfilelines(6))
                             Case "Exterior - X"
-                                myAlpha = Val(myfilelines(1))
+                                myAlpha = Val(myfilelines(7))
                             Case "Exterior - Y"
-                                myAlpha = Val(myfilelines(1))
+                                myAlpha = Val(myfilelines(7))
                             Case "Corner"
-                                myAlpha = Val(myfilelines(2))
+                                myAlpha = Val(myfilelines(8))
                         End Select
                 End Select
             Catch ex As Exception
