@@ -19,9 +19,9 @@ Public Class Add_a_deflection_check_strip
 
         Next
 
-        ' Hide keeps this instance, and Load runs only on first show, so the list keeps its first
-        ' data source.
-        Hide()
+        ' Ending the modal show hides this instance (Hide does not end it under Mono), and Load
+        ' runs only on first show, so the list keeps its first data source.
+        DialogResult = DialogResult.OK
 
     End Sub
 

@@ -444,7 +444,7 @@ Partial Class Assembly_Manager
         '
         'CGIsUserDefinedCheckBox
         '
-        Me.CGIsUserDefinedCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ResultsAssemblyBindingSource, "CGIsUserDefined", True))
+        Me.CGIsUserDefinedCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.ResultsAssemblyBindingSource, "CGIsUserDefined", True))
         Me.CGIsUserDefinedCheckBox.Location = New System.Drawing.Point(313, 100)
         Me.CGIsUserDefinedCheckBox.Name = "CGIsUserDefinedCheckBox"
         Me.CGIsUserDefinedCheckBox.Size = New System.Drawing.Size(69, 24)

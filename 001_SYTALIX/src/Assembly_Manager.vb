@@ -62,8 +62,9 @@ Public Class Assembly_Manager
     End Sub
 
     Private Sub ResultsAssembliesBindingSource_PositionChanged(sender As Object, e As EventArgs) Handles ResultsAssembliesBindingSource.PositionChanged
-        ' With an empty list Current is Nothing, so the detail source keeps its last object.
-        If theassemblies.Count = 0 Then
+        ' With an empty list Current is Nothing, so the detail source keeps its last object. The
+        ' designer's binding raises this before the constructor sets the list.
+        If theassemblies Is Nothing OrElse theassemblies.Count = 0 Then
 
             '"Object reference not set to an instance of an object" Exception will thrown when you try to get item if list is empty.
         Else
@@ -90,6 +91,8 @@ Public Class Assembly_Manager
 
         Dim export As New ExportResultsDialog(currentassembly)
         export.ShowDialog()
+        ' The export steps the group through the exported cases; the drawing shows this case.
+        currentassembly.Currentcase = thecurrentcase
     End Sub
 
     Private Sub DeleteButton_Click(sender As Object, e As EventArgs) Handles DeleteButton.Click
@@ -183,6 +186,9 @@ Public Class Assembly_Manager
     Private Sub ExportAllButton_Click(sender As Object, e As EventArgs) Handles ExportAllButton.Click
         Dim export As New ExportResultsDialog(theassemblies)
         export.ShowDialog()
+        For Each localassembly As Results.ResultsAssembly In theassemblies
+            localassembly.Currentcase = thecurrentcase
+        Next
     End Sub
 
 End Class

@@ -145,7 +145,7 @@ Partial Class BeamsManager
         '
         'Show_ResultCheckBox
         '
-        Me.Show_ResultCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.BeamsPlotBindingSource, "Show_Result", True))
+        Me.Show_ResultCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.BeamsPlotBindingSource, "Show_Result", True))
         Me.Show_ResultCheckBox.Location = New System.Drawing.Point(380, 107)
         Me.Show_ResultCheckBox.Name = "Show_ResultCheckBox"
         Me.Show_ResultCheckBox.Size = New System.Drawing.Size(22, 24)
@@ -157,7 +157,7 @@ Partial Class BeamsManager
         '
         'Show_NodesCheckBox
         '
-        Me.Show_NodesCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.BeamsPlotBindingSource, "Show_Nodes", True))
+        Me.Show_NodesCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.BeamsPlotBindingSource, "Show_Nodes", True))
         Me.Show_NodesCheckBox.Location = New System.Drawing.Point(380, 17)
         Me.Show_NodesCheckBox.Name = "Show_NodesCheckBox"
         Me.Show_NodesCheckBox.Size = New System.Drawing.Size(22, 24)
@@ -165,7 +165,7 @@ Partial Class BeamsManager
         '
         'Show_ElementsCheckBox
         '
-        Me.Show_ElementsCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.BeamsPlotBindingSource, "Show_Elements", True))
+        Me.Show_ElementsCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.BeamsPlotBindingSource, "Show_Elements", True))
         Me.Show_ElementsCheckBox.Location = New System.Drawing.Point(380, 47)
         Me.Show_ElementsCheckBox.Name = "Show_ElementsCheckBox"
         Me.Show_ElementsCheckBox.Size = New System.Drawing.Size(22, 24)
@@ -173,7 +173,7 @@ Partial Class BeamsManager
         '
         'Show_DirectionsCheckBox
         '
-        Me.Show_DirectionsCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.BeamsPlotBindingSource, "Show_Directions", True))
+        Me.Show_DirectionsCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.BeamsPlotBindingSource, "Show_Directions", True))
         Me.Show_DirectionsCheckBox.Location = New System.Drawing.Point(380, 77)
         Me.Show_DirectionsCheckBox.Name = "Show_DirectionsCheckBox"
         Me.Show_DirectionsCheckBox.Size = New System.Drawing.Size(22, 24)
@@ -190,7 +190,7 @@ Partial Class BeamsManager
         '
         'Show_ElementsNosCheckBox
         '
-        Me.Show_ElementsNosCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.BeamsPlotBindingSource, "Show_ElementsNos", True))
+        Me.Show_ElementsNosCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.BeamsPlotBindingSource, "Show_ElementsNos", True))
         Me.Show_ElementsNosCheckBox.Location = New System.Drawing.Point(514, 47)
         Me.Show_ElementsNosCheckBox.Name = "Show_ElementsNosCheckBox"
         Me.Show_ElementsNosCheckBox.Size = New System.Drawing.Size(20, 24)
@@ -198,7 +198,7 @@ Partial Class BeamsManager
         '
         'Show_NodesNosCheckBox
         '
-        Me.Show_NodesNosCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.BeamsPlotBindingSource, "Show_NodesNos", True))
+        Me.Show_NodesNosCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.BeamsPlotBindingSource, "Show_NodesNos", True))
         Me.Show_NodesNosCheckBox.Location = New System.Drawing.Point(514, 17)
         Me.Show_NodesNosCheckBox.Name = "Show_NodesNosCheckBox"
         Me.Show_NodesNosCheckBox.Size = New System.Drawing.Size(23, 24)
@@ -206,7 +206,7 @@ Partial Class BeamsManager
         '
         'Show_ResultValueCheckBox
         '
-        Me.Show_ResultValueCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.BeamsPlotBindingSource, "Show_ResultValue", True))
+        Me.Show_ResultValueCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.BeamsPlotBindingSource, "Show_ResultValue", True))
         Me.Show_ResultValueCheckBox.Location = New System.Drawing.Point(380, 143)
         Me.Show_ResultValueCheckBox.Name = "Show_ResultValueCheckBox"
         Me.Show_ResultValueCheckBox.Size = New System.Drawing.Size(22, 24)

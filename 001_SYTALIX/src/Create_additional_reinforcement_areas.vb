@@ -31,7 +31,8 @@ Public Class Create_additional_reinforcement_areas
     ''' the fourth.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Hide()
+        ' Closed, not hidden: Mono leaves the windows a modal dialog disabled when it is only hidden.
+        Me.Close()
         childform.Panel1.Focus()
         childform.DrawDesRegion2(Me)
     End Sub

@@ -31,8 +31,9 @@ Public Class Create_slab_design_region
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Hide()
-        Design_Slabs.Hide()
+        ' Closed, not hidden: Mono leaves the windows a modal dialog disabled when it is only hidden.
+        Me.Close()
+        Design_Slabs.Close()
         childform.Panel1.Focus()
         childform.DrawDesRegion()
     End Sub
@@ -166,11 +167,13 @@ Public Class Create_slab_design_region
             ' strips created here.
             childform.SmartSlabRegions.Add(newslabregion)
             childform.Solve(strplist)
-            Me.Hide()
+            Me.Close()
             Dim EditSlab As New Edit_Design_Slab(newslabregion)
             childform.EditSlabWindows.Add(EditSlab)
             For Each designarea As Results.DesignSlabArea In newslabregion.myDesignAreas
-                EditSlab.ListBox1.SelectedIndex = newslabregion.myDesignAreas.IndexOf(designarea)
+                ' The window is not shown yet, so its list box holds no items: the area is picked through
+                ' the binding source the list box follows.
+                EditSlab.DesignSlabAreasListBindingSource.Position = newslabregion.myDesignAreas.IndexOf(designarea)
                 EditSlab.up()
                 EditSlab.DesignSlabAreasListBindingSource.ResetBindings(False)
                 EditSlab.DesignSlabAreasListBindingSource.ResetCurrentItem()
@@ -229,7 +232,7 @@ Public Class Create_slab_design_region
 
             childform.SmartSlabRegions.Add(newslabregion)
             childform.Solve(contours)
-            Me.Hide()
+            Me.Close()
             Dim EditSlab As New Edit_Design_Slab(newslabregion)
             childform.EditSlabWindows.Add(EditSlab)
         End If

@@ -45,6 +45,10 @@ Partial Class Define_beam_design_regions
         Me.Button3 = New System.Windows.Forms.Button()
         Me.Button4 = New System.Windows.Forms.Button()
         Me.Button5 = New System.Windows.Forms.Button()
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.CheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.TextBox5 = New System.Windows.Forms.TextBox()
         Me.BreaksBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.StartBreakBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.EndBreakBindingSource = New System.Windows.Forms.BindingSource(Me.components)
@@ -269,12 +273,50 @@ Partial Class Define_beam_design_regions
         '
         Me.RegionsBindingSource.DataSource = GetType(SYTALIX.Results.BeamDesignRegion)
         '
+        'CheckBox1
+        '
+        Me.CheckBox1.AutoSize = True
+        Me.CheckBox1.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.RegionsBindingSource, "IsSinglyRFT", True))
+        Me.CheckBox1.Location = New System.Drawing.Point(12, 280)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.TabIndex = 22
+        Me.CheckBox1.Text = "Singly reinforced"
+        '
+        'CheckBox2
+        '
+        Me.CheckBox2.AutoSize = True
+        Me.CheckBox2.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.RegionsBindingSource, "IsForcedDouble", True))
+        Me.CheckBox2.Location = New System.Drawing.Point(12, 303)
+        Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.TabIndex = 23
+        Me.CheckBox2.Text = "Force double reinforcement"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Location = New System.Drawing.Point(12, 329)
+        Me.Label10.Name = "Label10"
+        Me.Label10.TabIndex = 24
+        Me.Label10.Text = "Alpha:"
+        '
+        'TextBox5
+        '
+        Me.TextBox5.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.RegionsBindingSource, "Alpha", True))
+        Me.TextBox5.Location = New System.Drawing.Point(130, 326)
+        Me.TextBox5.Name = "TextBox5"
+        Me.TextBox5.Size = New System.Drawing.Size(100, 20)
+        Me.TextBox5.TabIndex = 25
+        '
         'Define_beam_design_regions
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(512, 375)
         Me.ControlBox = False
+        Me.Controls.Add(Me.TextBox5)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.CheckBox2)
+        Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Button5)
         Me.Controls.Add(Me.Button4)
         Me.Controls.Add(Me.Button3)
@@ -339,4 +381,8 @@ Partial Class Define_beam_design_regions
     Friend WithEvents StartBreakBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents EndBreakBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents RegionsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
 End Class

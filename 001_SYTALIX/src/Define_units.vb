@@ -6,10 +6,11 @@ Public Class Define_units
         Dim childlength As Results.LengthUnit = New Results.LengthUnit
         childforce = ComboBox1.SelectedItem
         childlength = ComboBox2.SelectedItem
-        ' The chosen units are pushed to childform before hiding, and Hide keeps this instance so
-        ' it can be shown again.
+        ' The chosen units are pushed to childform before closing; a dialog shown modally is kept
+        ' when closed, so it can be shown again (Mono leaves the windows a modal dialog disabled
+        ' when it is only hidden).
         childform.setunit(childforce, childlength)
-        Me.Hide()
+        Me.Close()
     End Sub
 
 

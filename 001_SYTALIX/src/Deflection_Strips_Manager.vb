@@ -20,7 +20,8 @@ Public Class Deflection_Strips_Manager
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Me.Hide()
+        ' Ends the modal show (Hide does not under Mono); the form is hidden, not disposed.
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

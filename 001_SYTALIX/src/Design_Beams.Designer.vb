@@ -28,6 +28,7 @@ Partial Class Design_Beams
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
+        Me.Button3 = New System.Windows.Forms.Button()
         Me.Button4 = New System.Windows.Forms.Button()
         Me.Button5 = New System.Windows.Forms.Button()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
@@ -85,6 +86,15 @@ Partial Class Design_Beams
         Me.Button2.TabIndex = 3
         Me.Button2.Text = "Start beam design"
         Me.Button2.UseVisualStyleBackColor = True
+        '
+        'Button3
+        '
+        Me.Button3.Location = New System.Drawing.Point(25, 203)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(135, 27)
+        Me.Button3.TabIndex = 4
+        Me.Button3.Text = "Edit design beam"
+        Me.Button3.UseVisualStyleBackColor = True
         '
         'Button4
         '
@@ -218,6 +228,7 @@ Partial Class Design_Beams
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Button4)
+        Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label1)
@@ -233,6 +244,7 @@ Partial Class Design_Beams
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents DesignBeamListBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents Button5 As System.Windows.Forms.Button

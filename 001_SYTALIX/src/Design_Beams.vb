@@ -1,8 +1,9 @@
 Public Class Design_Beams
     Private isloaded As Boolean = False
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        ' Hides rather than closes, so this form instance and its bound list stay in use.
-        Me.Hide()
+        ' Ending the modal dialog only hides it, so this form instance and its bound list stay in use
+        ' (under Mono a Hide leaves the main window disabled).
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub Design_Beams_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -19,6 +20,7 @@ Public Class Design_Beams
 
         Try
             If MultipleFormsAccess.childform.SmartBeams.Count > 0 Then Button1.Enabled = False
+            Button2.Enabled = MultipleFormsAccess.childform.SmartBeams.Count > 0
         Catch ex As Exception
 
         End Try
@@ -27,9 +29,10 @@ Public Class Design_Beams
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         MultipleFormsAccess.childform.readBeamAssemblies()
+        Button2.Enabled = MultipleFormsAccess.childform.SmartBeams.Count > 0
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs)
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Edit_Design_Beam.ShowDialog()
     End Sub
 

@@ -18,6 +18,7 @@ Public Class Design_Codes
         ' Nothing when no code is selected.
         tempcode = CType(ListBox2.SelectedItem, Results.DesignCode)
         MultipleFormsAccess.childform.setcode(tempcode)
-        Me.Hide()
+        ' Closed, not hidden: Mono leaves the windows a modal dialog disabled when it is only hidden.
+        Me.Close()
     End Sub
 End Class

@@ -42,7 +42,7 @@ Partial Class Design_Slabs
         '
         'Button1
         '
-        Me.Button1.Enabled = False
+        Me.Button1.Enabled = True
         Me.Button1.Location = New System.Drawing.Point(156, 12)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(119, 34)
@@ -52,7 +52,7 @@ Partial Class Design_Slabs
         '
         'Button4
         '
-        Me.Button4.Enabled = False
+        Me.Button4.Enabled = True
         Me.Button4.Location = New System.Drawing.Point(54, 259)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(106, 28)
@@ -75,7 +75,7 @@ Partial Class Design_Slabs
         '
         'Button6
         '
-        Me.Button6.Enabled = False
+        Me.Button6.Enabled = True
         Me.Button6.Location = New System.Drawing.Point(156, 52)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(119, 28)

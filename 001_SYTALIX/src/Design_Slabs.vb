@@ -10,7 +10,8 @@ Public Class Design_Slabs
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        Me.Hide()
+        ' Closed, not hidden: Mono leaves the windows a modal dialog disabled when it is only hidden.
+        Me.Close()
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click

@@ -1,9 +1,10 @@
 Public Class Edit_Design_Beam
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' Hide keeps this instance and its bindings for reuse; with ControlBox off, this button is
+        ' Ending the modal dialog only hides it, so this instance and its bindings are kept for reuse
+        ' (under Mono a Hide leaves the windows below disabled); with ControlBox off, this button is
         ' the only way to close.
-        Hide()
+        DialogResult = DialogResult.Cancel
     End Sub
 
     Dim isloaded As Boolean = False

@@ -416,6 +416,9 @@ Partial Public Class Geometry
                     childform.EditSlabWindows = asdfa
                 End Try
             Next
+            ' The main model region is saved first; the window's own reference follows the loaded one.
+            childform.MainModelSlabRegion = childform.SmartSlabRegions(0)
+            childform.MainModelSlabRegionEditWindow = childform.EditSlabWindows(0)
         Catch ex As Exception
         End Try
 

@@ -320,8 +320,9 @@ Partial Public Class Geometry
         Next
 
         BDW.Close()
-        ' The solver runs hidden. Results are read only after it exits.
-        Dim bdp As String = My.Application.Info.DirectoryPath & "\plbd.exe"
+        ' The solver runs hidden. Results are read only after it exits. The path is joined with the
+        ' system's separator: Mono looks for plbd's dlls beside the path it is started with.
+        Dim bdp As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "plbd.exe")
 
         Dim sii As New ProcessStartInfo(bdp)
         sii.WindowStyle = ProcessWindowStyle.Hidden

@@ -492,6 +492,9 @@ Partial Public Class Geometry
             myeraseregion.AddLine(ScPoint(aline.StartPointF), ScPoint(aline.EndPointF))
             maxdist = Math.Max(maxdist, GraphicsObjects.Geometry.Distancebet(aline.StartPointF, aline.EndPointF))
         Next
+        ' The outline is closed before it becomes a region: libgdiplus makes an open figure an empty
+        ' region once an opening is excluded from it.
+        myeraseregion.CloseFigure()
         mysolveregion.Intersect(myeraseregion)
         For Each apolyline As Polyline In Openings
             Dim myexcludepath As New Drawing2D.GraphicsPath
@@ -557,6 +560,9 @@ Partial Public Class Geometry
             myeraseregion.AddLine(ScPoint(aline.StartPointF), ScPoint(aline.EndPointF))
             maxdist = Math.Max(maxdist, GraphicsObjects.Geometry.Distancebet(aline.StartPointF, aline.EndPointF))
         Next
+        ' The outline is closed before it becomes a region: libgdiplus makes an open figure an empty
+        ' region once an opening is excluded from it.
+        myeraseregion.CloseFigure()
         mysolveregion.Intersect(myeraseregion)
         For Each apolyline As Polyline In Openings
             Dim myexcludepath As New Drawing2D.GraphicsPath
@@ -591,6 +597,7 @@ Partial Public Class Geometry
                     ' passed to BoundaryRepelPoints.
                     maxdist = Math.Max(maxdist, GraphicsObjects.Geometry.Distancebet(aline.StartPointF, aline.EndPointF))
                 Next
+                myeraseregion.CloseFigure()
                 ' With OffsetBoundary set, the halo passed to BoundaryRepelPoints holds the outer
                 ' outline as well as the openings.
                 If acont.OffsetBoundary = True Then

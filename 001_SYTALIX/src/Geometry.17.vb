@@ -175,7 +175,6 @@ Partial Public Class Geometry
                 ' Moments return in solver units and are divided by force factor times length
                 ' factor. With factors 1000 and 0.001, a returned 50 stays 50.
                 mySlabArea.MMajorP = CDbl(CheckValue) / (childForce.ConvFactor * childLength.ConvFactor)
-                mySlabArea.MMajorP = CDbl(mySlabArea.MMajorP) - (Math.PI * mySlabArea.PhiBotSteelMinor ^ 2 * mySlabArea.NoREQTopMajor)
         End Select
         ' $MCALCRES$ lines are read in a fixed order: MMajorP, MMajorN, MMinorP, MMinorN.
         CheckValue = Val(MCALC.ReadLine)
@@ -192,7 +191,6 @@ Partial Public Class Geometry
                 mySlabArea.MMajorN = "Use larger cover values"
             Case Else
                 mySlabArea.MMajorN = CDbl(CheckValue) / (childForce.ConvFactor * childLength.ConvFactor)
-                mySlabArea.MMajorN = CDbl(mySlabArea.MMajorN) - (Math.PI * mySlabArea.PhiTopSteelMinor ^ 2 * mySlabArea.NoREQTopMinor)
         End Select
 
         CheckValue = Val(MCALC.ReadLine)
@@ -209,7 +207,6 @@ Partial Public Class Geometry
                 mySlabArea.MMinorP = "Use larger cover values"
             Case Else
                 mySlabArea.MMinorP = CDbl(CheckValue) / (childForce.ConvFactor * childLength.ConvFactor)
-                mySlabArea.MMinorP = CDbl(mySlabArea.MMinorP) - (Math.PI * mySlabArea.PhiBotSteelMajor ^ 2 * mySlabArea.NoREQBotMajor)
         End Select
 
         CheckValue = Val(MCALC.ReadLine)
@@ -226,7 +223,6 @@ Partial Public Class Geometry
                 mySlabArea.MMinorN = "Use larger cover values"
             Case Else
                 mySlabArea.MMinorN = CDbl(CheckValue) / (childForce.ConvFactor * childLength.ConvFactor)
-                mySlabArea.MMinorN = CDbl(mySlabArea.MMinorN) - (Math.PI * mySlabArea.PhiBotSteelMinor ^ 2 * mySlabArea.NoUserBotMinor)
         End Select
 
         MCALC.Close()
@@ -261,7 +257,7 @@ Partial Public Class Geometry
     ''' Both drawing modes are cleared and the Done button hidden before the punching dialog opens
     ''' modally.
     ''' </summary>
-    Private Sub DoneButton_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub DoneButton_Click(sender As System.Object, e As System.EventArgs) Handles DoneButton.Click
         DrawingPunchSection = False
         DrawingPunchSection2 = False
         MultipleFormsAccess.childform.DoneButton.Visible = False

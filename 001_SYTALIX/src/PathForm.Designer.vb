@@ -132,11 +132,11 @@ Partial Class PathForm
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(46, 365)
+        Me.Button1.Location = New System.Drawing.Point(315, 61)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(75, 23)
         Me.Button1.TabIndex = 9
-        Me.Button1.Text = "checker"
+        Me.Button1.Text = "Save"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'Label2

@@ -171,8 +171,9 @@ Public Class PathForm
     End Sub
 
     Private Sub PTcloseButton_Click(sender As Object, e As EventArgs) Handles PTcloseButton.Click
-        ' Hiding keeps the loaded paths and form state for the next show.
-        Me.Hide()
+        ' Ends the modal show (Hide does not under Mono); the form is hidden, not disposed, so the
+        ' loaded paths and form state stay for the next show.
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub CurrentPathTextBox_TextChanged(sender As Object, e As EventArgs) Handles CurrentPathTextBox.TextChanged

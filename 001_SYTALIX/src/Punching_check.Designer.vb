@@ -368,7 +368,6 @@ Partial Class Punching_check
         '
         'Button5
         '
-        Me.Button5.Enabled = False
         Me.Button5.Location = New System.Drawing.Point(625, 229)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(154, 28)
@@ -378,7 +377,6 @@ Partial Class Punching_check
         '
         'Button6
         '
-        Me.Button6.Enabled = False
         Me.Button6.Location = New System.Drawing.Point(625, 263)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(154, 28)
@@ -590,7 +588,6 @@ Partial Class Punching_check
         '
         'Button4
         '
-        Me.Button4.Enabled = False
         Me.Button4.Location = New System.Drawing.Point(148, 19)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(100, 34)
@@ -857,7 +854,6 @@ Partial Class Punching_check
         '
         'Button10
         '
-        Me.Button10.Enabled = False
         Me.Button10.Location = New System.Drawing.Point(6, 249)
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(164, 31)

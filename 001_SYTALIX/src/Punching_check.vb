@@ -16,6 +16,9 @@ Public Class Punching_check
         DesignMaterialListBindingSource.DataSource = childform.SmartMaterials
 
         EnvelopeListBindingSource.DataSource = childform.SmartEnvelopeList
+        ' With no envelope chosen the box holds Nothing, which goes back as Nothing; leaving it
+        ' (or closing the dialog) otherwise fails validation.
+        ComboBox6.DataBindings("SelectedItem").DataSourceNullValue = Nothing
 
         Try
             ' Any failure reading the code name leaves the EC2 fields at their designer state,
@@ -265,10 +268,15 @@ Public Class Punching_check
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         childform.startPunchAnalysis()
+        ' Shows the capacities and safe/unsafe just read back.
+        PunchingAssembliesBindingSource.ResetBindings(False)
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
-        Dim tempA As Results.PunchingAssembly = ListBox2.SelectedItem
+        ' The binding's current check, not the list's selection: the binding sets this box while
+        ' the list has no selection yet. The chosen type is written to it before its alpha is read.
+        Dim tempA As Results.PunchingAssembly = PunchingAssembliesBindingSource.Current
+        ComboBox1.DataBindings("SelectedItem").WriteValue()
         tempA.updateAlpha()
 
     End Sub

@@ -398,7 +398,7 @@ Partial Class Results_Manager
         '
         'EnabledCheckBox
         '
-        Me.EnabledCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.StripsListBindingSource, "Enabled", True))
+        Me.EnabledCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.StripsListBindingSource, "Enabled", True))
         Me.EnabledCheckBox.Location = New System.Drawing.Point(404, 18)
         Me.EnabledCheckBox.Name = "EnabledCheckBox"
         Me.EnabledCheckBox.Size = New System.Drawing.Size(32, 24)
@@ -591,7 +591,7 @@ Partial Class Results_Manager
         '
         'EnabledCheckBox1
         '
-        Me.EnabledCheckBox1.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ContoursListBindingSource, "Enabled", True))
+        Me.EnabledCheckBox1.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.ContoursListBindingSource, "Enabled", True))
         Me.EnabledCheckBox1.Location = New System.Drawing.Point(405, 17)
         Me.EnabledCheckBox1.Name = "EnabledCheckBox1"
         Me.EnabledCheckBox1.Size = New System.Drawing.Size(67, 24)
@@ -650,7 +650,7 @@ Partial Class Results_Manager
         '
         'MaxIsUserdefinedCheckBox
         '
-        Me.MaxIsUserdefinedCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ContoursListBindingSource, "MaxIsUserdefined", True))
+        Me.MaxIsUserdefinedCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.ContoursListBindingSource, "MaxIsUserdefined", True))
         Me.MaxIsUserdefinedCheckBox.Location = New System.Drawing.Point(287, 108)
         Me.MaxIsUserdefinedCheckBox.Name = "MaxIsUserdefinedCheckBox"
         Me.MaxIsUserdefinedCheckBox.Size = New System.Drawing.Size(21, 24)
@@ -658,7 +658,7 @@ Partial Class Results_Manager
         '
         'MinIsUserdefinedCheckBox
         '
-        Me.MinIsUserdefinedCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ContoursListBindingSource, "MinIsUserdefined", True))
+        Me.MinIsUserdefinedCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.ContoursListBindingSource, "MinIsUserdefined", True))
         Me.MinIsUserdefinedCheckBox.Location = New System.Drawing.Point(287, 82)
         Me.MinIsUserdefinedCheckBox.Name = "MinIsUserdefinedCheckBox"
         Me.MinIsUserdefinedCheckBox.Size = New System.Drawing.Size(17, 24)
@@ -738,7 +738,7 @@ Partial Class Results_Manager
         '
         'TotalEnabledCheckBox
         '
-        Me.TotalEnabledCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ColumnPlotBindingSource, "TotalEnabled", True))
+        Me.TotalEnabledCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.ColumnPlotBindingSource, "TotalEnabled", True))
         Me.TotalEnabledCheckBox.Location = New System.Drawing.Point(318, 98)
         Me.TotalEnabledCheckBox.Name = "TotalEnabledCheckBox"
         Me.TotalEnabledCheckBox.Size = New System.Drawing.Size(104, 24)
@@ -767,7 +767,7 @@ Partial Class Results_Manager
         '
         'MinIsUserdefinedCheckBox1
         '
-        Me.MinIsUserdefinedCheckBox1.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ColumnPlotBindingSource, "MinIsUserdefined", True))
+        Me.MinIsUserdefinedCheckBox1.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.ColumnPlotBindingSource, "MinIsUserdefined", True))
         Me.MinIsUserdefinedCheckBox1.Location = New System.Drawing.Point(318, 65)
         Me.MinIsUserdefinedCheckBox1.Name = "MinIsUserdefinedCheckBox1"
         Me.MinIsUserdefinedCheckBox1.Size = New System.Drawing.Size(18, 24)
@@ -783,7 +783,7 @@ Partial Class Results_Manager
         '
         'MaxIsUserdefinedCheckBox1
         '
-        Me.MaxIsUserdefinedCheckBox1.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ColumnPlotBindingSource, "MaxIsUserdefined", True))
+        Me.MaxIsUserdefinedCheckBox1.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.ColumnPlotBindingSource, "MaxIsUserdefined", True))
         Me.MaxIsUserdefinedCheckBox1.Location = New System.Drawing.Point(318, 23)
         Me.MaxIsUserdefinedCheckBox1.Name = "MaxIsUserdefinedCheckBox1"
         Me.MaxIsUserdefinedCheckBox1.Size = New System.Drawing.Size(28, 24)
@@ -799,7 +799,7 @@ Partial Class Results_Manager
         '
         'EnabledCheckBox2
         '
-        Me.EnabledCheckBox2.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ColumnPlotBindingSource, "Enabled", True))
+        Me.EnabledCheckBox2.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.ColumnPlotBindingSource, "Enabled", True))
         Me.EnabledCheckBox2.Location = New System.Drawing.Point(66, 25)
         Me.EnabledCheckBox2.Name = "EnabledCheckBox2"
         Me.EnabledCheckBox2.Size = New System.Drawing.Size(27, 24)

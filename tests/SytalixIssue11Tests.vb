@@ -1,0 +1,163 @@
+Imports System.Drawing
+Imports System.Xml.Linq
+Imports System.Windows.Forms
+Imports SYTALIX.Results
+
+' SYTALIX design file, assemblies, paths and deflection strips on the example model (jobs M5,
+' M10, M12, D7).
+Public Class SytalixIssue11Tests
+
+    ' Types fileName into the next file dialog (Mono shows it as a form of its own) and accepts it.
+    Private Shared Sub AnswerFile(ByVal fileName As String)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim shown = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Visible And f.GetType().Namespace = "System.Windows.Forms" And f.AcceptButton IsNot Nothing And f.Controls.OfType(Of ComboBox)().Any(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown))
+                                   If shown Is Nothing Then Return
+                                   timer.Stop()
+                                   shown.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                                   shown.AcceptButton.PerformClick()
+                               End Sub
+        timer.Start()
+    End Sub
+
+    <Fact>
+    Public Sub DesignFileRoundTripKeepsRegionsSpansBeamsAndCombinations()
+        OnUi(Sub()
+                 Dim model = ImportedExample()
+                 Dim parent = SYTALIX.My.MyProject.Forms.Parent
+                 Dim strip As New Strip(New PointF(0.5F, 2), New PointF(5.5F, 2), "R1 - Area 1", model.Cases, 6)
+                 Dim area As New DesignSlabArea(False, "Area 1", strip, 0.8)
+                 area.myDesignSlabs = New List(Of DesignSlab) From {New DesignSlab("Span 1", New PointF(0.5F, 1.6F), New PointF(3, 1.6F), New PointF(3, 2.4F), New PointF(0.5F, 2.4F)),
+                                                                    New DesignSlab("Span 2", New PointF(3, 1.6F), New PointF(5.5F, 1.6F), New PointF(5.5F, 2.4F), New PointF(3, 2.4F))}
+                 Dim region As New DesignSlabRegion("R1", New PointF(0.5F, 1.6F), New PointF(5.5F, 1.6F), New PointF(5.5F, 2.4F), New PointF(0.5F, 2.4F))
+                 region.myDesignAreas = New List(Of DesignSlabArea) From {area}
+                 model.SmartSlabRegions.Add(region)
+                 Dim names = model.SmartSlabRegions.Select(Function(r) r.Name).ToList()
+                 model.SmartBeams.Add(New DesignBeam("B1", New List(Of Integer) From {5, 6, 7}))
+                 Dim combo As New LoadCase With {.Name = "C1+C2", .IsaCombo = True}
+                 combo.ComboEntries.Add(New ComboEntry(model.Cases(0), 1.4))
+                 combo.ComboEntries.Add(New ComboEntry(model.Cases(1), 1.6))
+                 model.Cases.Add(combo)
+                 Dim file = Path.Combine(ExampleFolder, "Example.des0")
+                 AnswerFile(file)
+                 parent.SaveToolStripMenuItem.PerformClick()
+
+                 ' Reopened into the window with its design taken away again.
+                 model.Cases.Remove(combo)
+                 model.SmartSlabRegions.Clear()
+                 model.SmartBeams.Clear()
+                 AnswerFile(file)
+                 parent.Opendes0ToolStripMenuItem.PerformClick()
+                 SYTALIX.My.MyProject.Forms.Design_Beams.Button1.Enabled = True
+
+                 ' The model's main region comes back first and stays the window's main region.
+                 Assert.Equal(names, model.SmartSlabRegions.Select(Function(r) r.Name))
+                 Assert.Same(model.SmartSlabRegions(0), model.MainModelSlabRegion)
+                 Dim reopened = model.SmartSlabRegions.Single(Function(r) r.Name = "R1")
+                 Assert.NotSame(region, reopened)
+                 Assert.Equal({"Span 1", "Span 2"}, reopened.myDesignAreas.Single().myDesignSlabs.Select(Function(s) s.Name))
+                 Assert.Equal(New PointF(5.5F, 2.4F), reopened.myDesignAreas(0).myDesignSlabs(1).Point3)
+                 Assert.Equal({5, 6, 7}, model.SmartBeams.Last().CellsNumbers)
+                 ' The combination comes back and its entries point at the window's own cases.
+                 Dim loaded = model.Cases.Last()
+                 Assert.True(loaded.IsaCombo)
+                 Assert.Same(model.Cases(0), loaded.ComboEntries(0).Loadcase)
+                 Assert.Same(model.Cases(1), loaded.ComboEntries(1).Loadcase)
+                 model.Cases.Remove(loaded)
+                 model.SmartSlabRegions.Remove(reopened)
+                 model.SmartBeams.RemoveAt(model.SmartBeams.Count - 1)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AssembliesLoadedFromAFileGetTheColumnsForces()
+        OnUi(Sub()
+                 Dim model = ImportedExample()
+                 model.Assemblies.Clear()
+                 WhenShown(Of SYTALIX.Assembly_Manager)(Sub(manager)
+                                                            AnswerFile(Path.Combine(ExampleFolder, "Example.asm"))
+                                                            manager.LoadButton.PerformClick()
+                                                            manager.OK_Button.PerformClick()
+                                                        End Sub)
+                 SYTALIX.My.MyProject.Forms.Parent.ToolStripButton5.PerformClick()
+                 ' Example.asm: assembly 1 = columns 1, 2 about (3, 1); 2 = columns 3, 4 about (3, 3).
+                 ' The window's case's .T gives them fz per m2 on 0.4 m x 0.4 m (C1: 250.625 and
+                 ' 288.125, C2: 130.625 and 149.375).
+                 Dim fz = {{250.625, 288.125}, {130.625, 149.375}}
+                 Dim c = model.Cases.IndexOf(model.CurrentCase)
+                 Assert.Equal({"1", "2"}, model.Assemblies.Select(Function(a) a.ID))
+                 Assert.Equal(2 * fz(c, 0) * 0.16, model.Assemblies(0).Fz, 2)
+                 Assert.Equal(2 * fz(c, 1) * 0.16, model.Assemblies(1).Fz, 2)
+                 Assert.Equal("3,4", model.Assemblies(1).Assemblycells)
+                 Assert.Equal(3.0, model.Assemblies(1).CG.y)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PathFileLoadedHasItsPointsAndIsSaved()
+        OnUi(Sub()
+                 ImportedExample()
+                 Dim saved = Path.Combine(ExampleFolder, "saved.pth")
+                 Dim first = SYTALIX.MultipleFormsAccess.totalPTno
+                 WhenShown(Of SYTALIX.PathForm)(Sub(paths)
+                                                    AnswerFile(Path.Combine(ExampleFolder, "Example.pth"))
+                                                    paths.LoadPathButton.PerformClick()
+                                                    Assert.Equal("9.039999", paths.TotalValueTextBox.Text)
+                                                    Assert.Equal("6", paths.MaxValueTextBox.Text)
+                                                    AnswerFile(saved)
+                                                    paths.Button1.PerformClick()
+                                                    Assert.True(SYTALIX.MultipleFormsAccess.DrawPathsFlag)
+                                                    ' Unticked, the path is no longer drawn (the other tests' drawings stay as they were).
+                                                    paths.EnabledCheckBox.Checked = False
+                                                    Assert.False(SYTALIX.MultipleFormsAccess.DrawPathsFlag)
+                                                    paths.PTcloseButton.PerformClick()
+                                                End Sub)
+                 SYTALIX.My.MyProject.Forms.Parent.PathsManagerToolStripMenuItem.PerformClick()
+                 Dim points = SYTALIX.MultipleFormsAccess.AllDataArray
+                 Assert.Equal(first + 5, SYTALIX.MultipleFormsAccess.totalPTno)
+                 Assert.Equal({1.0F, 2.0F, -3.1F}, {points(1, first), points(2, first), points(3, first)})
+                 Assert.Equal({3.0F, 2.0F, 6.0F}, {points(1, first + 2), points(2, first + 2), points(3, first + 2)})
+                 Dim lines = File.ReadAllLines(saved)
+                 Assert.Equal("1" & vbTab & "2" & vbTab & "-3.1", lines(5))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeflectionStripShowsItsLeastDeflectionAndEffectiveLength()
+        OnUi(Sub()
+                 Dim model = ImportedExample()
+                 ' The tests run in Tests.exe, so the solver setting of SYTALIX.exe.config is set by hand.
+                 SYTALIX.My.MySettings.Default.SolverPath = XDocument.Load(Path.Combine(OutDir, "SYTALIX.exe.config")).Descendants("setting").First(Function(s) s.@name = "SolverPath").Value
+                 Environment.CurrentDirectory = OutDir
+                 Dim strip As New Strip(New PointF(0.5F, 2), New PointF(5.5F, 2), "Deflection y=2", model.Cases, 11)
+                 model.SmartStrips.Add(strip)
+                 model.Solve(New StripsList From {strip})
+                 Dim uz = strip.Points.Select(Function(p) p.Result(2, 0)).ToList()
+                 Dim shown, length As String
+                 WhenShown(Of SYTALIX.Deflection_Strips_Manager)(Sub(manager)
+                                                                     WhenShown(Of SYTALIX.Add_a_deflection_check_strip)(Sub(add)
+                                                                                                                             add.ListBox1.ClearSelected()
+                                                                                                                             add.ListBox1.SelectedItem = strip
+                                                                                                                             add.Button1.PerformClick()
+                                                                                                                         End Sub)
+                                                                     manager.Button1.PerformClick()
+                                                                     manager.ListBox1.SelectedIndex = manager.ListBox1.Items.Count - 1
+                                                                     shown = manager.Label3.Text
+                                                                     length = manager.Label4.Text
+                                                                     manager.Button3.PerformClick()
+                                                                 End Sub)
+                 SYTALIX.My.MyProject.Forms.Parent.DeflectionStripsButton.PerformClick()
+                 Dim check = model.SmartDefinitionCheckStrips.Last()
+                 Assert.Same(strip, check.Strip)
+                 Assert.Equal(uz.Min(), check.CRDeflection, 6)
+                 Assert.Equal(check.CRDeflection, CDbl(shown), 12)
+                 ' Moment based (the default, on Mxx): the points where Mxx is negative, at the points' spacing.
+                 Dim counted = strip.Points.Where(Function(p) p.Result(3, 0) < 0).Count()
+                 Assert.Equal(counted * strip.Length / 10, check.EffectiveLength, 4)
+                 Assert.Equal(check.EffectiveLength, CDbl(length), 12)
+                 model.SmartDefinitionCheckStrips.Remove(check)
+                 model.SmartStrips.Remove(strip)
+             End Sub)
+    End Sub
+
+End Class
