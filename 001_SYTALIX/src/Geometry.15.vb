@@ -380,8 +380,7 @@ Partial Public Class Geometry
         ' partly written file.
         sw.Close()
         '3.OPEN *plsd.exe
-        Dim DesignPath As String = My.Application.Info.DirectoryPath
-        DesignPath = DesignPath & "\plsd.exe"
+        Dim DesignPath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "plsd.exe")
         Dim psi As New ProcessStartInfo(DesignPath)
         psi.WindowStyle = ProcessWindowStyle.Hidden
         Dim result As Process = Process.Start(psi)
