@@ -2,7 +2,7 @@
 ' the way SYTALIX starts it: the exchange files beside the executable.
 Public Module Programs
 
-    Public ReadOnly OutDir As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, ".."))
+    Public ReadOnly OutDir As String = Path.GetFullPath(AppDomain.CurrentDomain.BaseDirectory)
 
     Public Function NewRunFolder() As String
         Dim folder = Path.Combine(Path.GetTempPath(), "suite-" & Guid.NewGuid().ToString("N"))

@@ -18,12 +18,8 @@ Public Class SytalixIssue10Tests
     Public Sub InteriorAndEdgeColumnsCheckedThroughPunchk()
         OnUi(Sub()
                  Dim model = ImportedExample()
-                 ' SYTALIX starts punchk.exe from its own folder (out/tests here) and, as started from
-                 ' out/, the solver ./pl.exe of its config (the tests run in Tests.exe).
-                 Dim app = AppDomain.CurrentDomain.BaseDirectory
-                 For Each name In {"punchk.exe", "punchk.exe.config"}
-                     System.IO.File.Copy(Path.Combine(OutDir, name), Path.Combine(app, name), True)
-                 Next
+                 ' SYTALIX starts punchk.exe from its own folder (out/) and, as started from out/, the
+                 ' solver ./pl.exe of its config (the tests run in Tests.exe).
                  SYTALIX.My.MySettings.Default.SolverPath = "./pl.exe"
                  Dim folder = Environment.CurrentDirectory
                  Environment.CurrentDirectory = OutDir
@@ -74,8 +70,8 @@ Public Class SytalixIssue10Tests
                      SYTALIX.My.MyProject.Forms.Parent.ToolStripButton6.PerformClick()
 
                      Dim checks = model.PunchAsms.Cast(Of SYTALIX.Results.PunchingAssembly)().ToList()
-                     Dim pun = ReadLines(app, "$PUN$")
-                     Dim punr = ReadLines(app, "$PUNR$")
+                     Dim pun = ReadLines(OutDir, "$PUN$")
+                     Dim punr = ReadLines(OutDir, "$PUNR$")
                      Assert.Equal("3", pun(0))
                      ' ACI alpha from $ALPHA$: 40 interior, 30 edge; lengths in mm.
                      Assert.Equal({"40", "30", "40"}, {pun(5), pun(14), pun(23)})

@@ -6,15 +6,11 @@ Imports SYTALIX.Results
 ' (job D3), on a region of the example model, in the example's units (kN, m).
 Public Class SytalixIssue8Tests
 
-    ' Runs test in kN and m with the programs SYTALIX starts beside it in its folder (out/tests)
+    ' Runs test in kN and m with the programs SYTALIX starts beside it in its folder (out/)
     ' and the solver setting of SYTALIX.exe.config, as a user started from out/ has them.
     Private Shared Sub InExampleUnits(ByVal test As Action(Of SYTALIX.Geometry))
         OnUi(Sub()
                  Dim model = ImportedExample()
-                 For Each file In Directory.GetFiles(OutDir)
-                     Dim target = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Path.GetFileName(file))
-                     If Not System.IO.File.Exists(target) Then System.IO.File.Copy(file, target)
-                 Next
                  Dim force = model.childForce, length = model.childLength, material = model.DefaultMaterial
                  Dim solver = SYTALIX.My.MySettings.Default.SolverPath, folder = Environment.CurrentDirectory
                  model.setunit(model.SmartUnits(0).myForceList.First(Function(u) u.UnitName = "KN"), model.SmartUnits(0).myLengthList.First(Function(u) u.UnitName = "m"))

@@ -28,11 +28,8 @@ Public Class SytalixIssue9Tests
 
     ' Opens Design beams from the model's panel menu, reads the example's beam data the first
     ' time, runs edit (inside Design beams) and then Start beam design with no calculation notes;
-    ' plbd.exe is started from the app folder (out/tests here), so it is copied there first.
+    ' plbd.exe is started from the app folder (out/).
     Private Shared Function DesignBeam(ByVal model As SYTALIX.Geometry, ByVal edit As Action(Of SYTALIX.Design_Beams)) As SYTALIX.Results.DesignBeam
-        For Each f In {"plbd.exe", "plbd.exe.config"}
-            File.Copy(Path.Combine(OutDir, f), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, f), True)
-        Next
         WhenShown(Of SYTALIX.Design_Beams)(Sub(beams)
                                                If model.SmartBeams.Count = 0 Then
                                                    AnswerFileDialog(model.ImportFileDialog.Title, Path.Combine(ExampleFolder, "Example.basm"))
