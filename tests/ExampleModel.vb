@@ -21,7 +21,8 @@ Public Module ExampleModel
             CopyFolder(Path.Combine(OutDir, "..", "example"), ExampleFolder)
             ' The window the import goes to is made the active one first, as a user's click on it
             ' does: the program follows the active window (MdiChildActivate sets childform).
-            Dim window = SYTALIX.MultipleFormsAccess.childform
+            ' The program's first window (a test's File > New may have opened others).
+            Dim window As SYTALIX.Geometry = SYTALIX.MultipleFormsAccess.childForms(0)
             window.Activate()
             SYTALIX.MultipleFormsAccess.childform = window
             AnswerFileDialog(window.ImportFileDialog.Title, Path.Combine(ExampleFolder, "Example.LC"))

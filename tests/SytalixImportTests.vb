@@ -27,8 +27,17 @@ Public Class SytalixImportTests
                                                    End Sub)
                  parent.SelectCaseMenuItem.PerformClick()
                  Application.DoEvents()
-                 Assert.Equal("C2", model.CurrentCase.Name)
-                 Assert.Equal("C2", parent.CaseStatusLabel.Text)
+                 Try
+                     Assert.Equal("C2", model.CurrentCase.Name)
+                     Assert.Equal("C2", parent.CaseStatusLabel.Text)
+                 Finally
+                     ' The other tests work on the first case.
+                     WhenShown(Of SYTALIX.CasesDialog)(Sub(dialog)
+                                                           dialog.ListBox1.SelectedIndex = 0
+                                                           dialog.Button1.PerformClick()
+                                                       End Sub)
+                     parent.SelectCaseMenuItem.PerformClick()
+                 End Try
              End Sub)
     End Sub
 
