@@ -63,8 +63,9 @@ Public Class Assembly_Manager
 
     Private Sub ResultsAssembliesBindingSource_PositionChanged(sender As Object, e As EventArgs) Handles ResultsAssembliesBindingSource.PositionChanged
         ' With an empty list Current is Nothing, so the detail source keeps its last object. The
-        ' designer's binding raises this before the constructor sets the list.
-        If theassemblies Is Nothing OrElse theassemblies.Count = 0 Then
+        ' designer's binding raises this before the constructor sets the list. Mono raises it at
+        ' position -1 while a non-empty list is being bound, where Current throws.
+        If theassemblies Is Nothing OrElse theassemblies.Count = 0 OrElse ResultsAssembliesBindingSource.Position < 0 Then
 
             '"Object reference not set to an instance of an object" Exception will thrown when you try to get item if list is empty.
         Else
