@@ -3,8 +3,8 @@ Imports System.Xml.Linq
 Imports System.Windows.Forms
 Imports SYTALIX.Results
 
-' SYTALIX design file, assemblies, paths and deflection strips on the example model (jobs M5,
-' M10, M12, D7).
+' SYTALIX design file, assemblies, beams results, paths, deflection strips and design data
+' export on the example model (jobs M5, M10, M11, M12, D7, D8).
 Public Class SytalixIssue11Tests
 
     ' Types fileName into the next file dialog (Mono shows it as a form of its own) and accepts it.
@@ -64,6 +64,8 @@ Public Class SytalixIssue11Tests
                  Assert.Same(model.Cases(0), loaded.ComboEntries(0).Loadcase)
                  Assert.Same(model.Cases(1), loaded.ComboEntries(1).Loadcase)
                  model.Cases.Remove(loaded)
+                 ' The reopened file gave every region its edit window, in the regions' order.
+                 model.EditSlabWindows.RemoveAt(model.SmartSlabRegions.IndexOf(reopened))
                  model.SmartSlabRegions.Remove(reopened)
                  model.SmartBeams.RemoveAt(model.SmartBeams.Count - 1)
              End Sub)
@@ -157,6 +159,78 @@ Public Class SytalixIssue11Tests
                  Assert.Equal(check.EffectiveLength, CDbl(length), 12)
                  model.SmartDefinitionCheckStrips.Remove(check)
                  model.SmartStrips.Remove(strip)
+             End Sub)
+    End Sub
+
+    ' File > Export design data: the model's main region (no design areas yet) and a region with
+    ' one span of 5 bars of 0.012 on top, major direction. The Revit slab file holds the span's
+    ' corners and bars in feet (model length to mm, / 304.8) and the larger covers; the slab
+    ' table, a copy of the template beside the program (an .xlsx named .xls), one row per span
+    ' from row 15.
+    <Fact>
+    Public Sub DesignDataExportWritesTheRevitSlabFileAndTheSlabTable()
+        OnUi(Sub()
+                 Dim model = ImportedExample()
+                 Dim span As New DesignSlab("Span 1", New PointF(0.5F, 1.5F), New PointF(3, 1.5F), New PointF(3, 2.5F), New PointF(0.5F, 2.5F)) With {.PhiSteelTopMajor = 0.012, .NoUserTopMajor = 5, .Cover = 0.025, .CoverD = 0.03}
+                 Dim area As New DesignSlabArea(False, "Area 1", New Strip(New PointF(0.5F, 2), New PointF(3, 2), "R9 - Area 1", model.Cases, 6), 0.8)
+                 area.myDesignSlabs = New List(Of DesignSlab) From {span}
+                 Dim region As New DesignSlabRegion("R9") With {.myDesignAreas = New List(Of DesignSlabArea) From {area}}
+                 model.SmartSlabRegions.Add(region)
+                 Dim file = Path.Combine(ExampleFolder, "Level 1")
+                 WhenShown(Of SYTALIX.Export_to_revit)(Sub(export)
+                                                           export.ListBox1.ClearSelected()
+                                                           export.ListBox1.SetSelected(0, True)
+                                                           export.ListBox1.SetSelected(export.ListBox1.Items.IndexOf(region), True)
+                                                           export.ListBox2.ClearSelected()
+                                                           export.CheckBox1.Checked = False
+                                                           export.CheckBox3.Checked = False
+                                                           export.TextBox1.Text = "Level 1"
+                                                           AnswerFile(file)
+                                                           export.Button7.PerformClick()
+                                                           AnswerFile(file)
+                                                           export.Button6.PerformClick()
+                                                       End Sub)
+                 SYTALIX.My.MyProject.Forms.Parent.ExportDesignDataToRevitToolStripMenuItem.PerformClick()
+                 model.SmartSlabRegions.Remove(region)
+                 Dim ft = model.childLength.ConvFactor / 304.8
+                 Dim expected = {0.5, 1.5, 3, 1.5, 3, 2.5, 0.5, 2.5, 1, 0.012, 1 / 5, 0, 0, 0, 0.025, 0.03}.Select(Function(v, i) If(i = 8 Or i > 10 And i < 14, v, v * ft))
+                 Dim lines = IO.File.ReadAllLines(file & ".SRFMT")
+                 Assert.Equal({"Level 1", "1"}, lines.Take(2))
+                 Assert.Equal(expected.Select(Function(v) Math.Round(v, 12)), lines.Skip(2).Select(Function(l) Math.Round(Val(l), 12)))
+                 Using book As New ClosedXML.Excel.XLWorkbook(New MemoryStream(IO.File.ReadAllBytes(file & "-Slabs.xls")))
+                     Dim sheet = book.Worksheet("sheet1")
+                     Assert.Equal({"R9", "Area 1", "Span 1", "5 Φ 0.012"}, {1, 2, 4, 5}.Select(Function(c) sheet.Cell(15, c).GetString()))
+                 End Using
+             End Sub)
+    End Sub
+
+    ' Beams manager (panel menu > Beams): the grid lists the design beams read from the example's
+    ' beam data, and ticking ShowResult there shows the beam's results on the model.
+    <Fact>
+    Public Sub BeamsManagerGridShowsAndSetsTheDesignBeams()
+        OnUi(Sub()
+                 Dim model = ImportedExample()
+                 Dim read = model.SmartBeams.Count = 0
+                 If read Then
+                     WhenShown(Of SYTALIX.Design_Beams)(Sub(beams)
+                                                            AnswerFileDialog(model.ImportFileDialog.Title, Path.Combine(ExampleFolder, "Example.basm"))
+                                                            beams.Button1.PerformClick()
+                                                            beams.Button4.PerformClick()
+                                                        End Sub)
+                     model.DesignBeamsToolStripMenuItem.PerformClick()
+                 End If
+                 Dim beam = model.SmartBeams(0)
+                 Dim shown As Object = Nothing
+                 WhenShown(Of SYTALIX.BeamsManager)(Sub(manager)
+                                                        shown = manager.DataGridView1.Rows(0).Cells(0).Value
+                                                        manager.DataGridView1.Rows(0).Cells(1).Value = True
+                                                        manager.OK_Button.PerformClick()
+                                                    End Sub)
+                 model.ToolStripMenuBeams.PerformClick()
+                 Assert.Equal(beam.Name, shown)
+                 Assert.True(beam.ShowResult)
+                 beam.ShowResult = False
+                 If read Then model.SmartBeams.Clear()
              End Sub)
     End Sub
 

@@ -148,4 +148,58 @@ Public Class SytalixIssue7Tests
              End Sub)
     End Sub
 
+    ' Define units and Design materials from the panel menu: the units picked in the lists (under
+    ' Mono they were empty) and the material added become the model's.
+    <Fact>
+    Public Sub UnitsAndMaterialPickedFromThePanelMenuBecomeTheModels()
+        OnUi(Sub()
+                 Dim model = ImportedExample()
+                 Dim force = model.childForce, length = model.childLength, material = model.DefaultMaterial
+                 WhenShown(Of SYTALIX.Define_units)(Sub(units)
+                                                        units.ComboBox1.SelectedIndex = units.ComboBox1.FindStringExact("N")
+                                                        units.ComboBox2.SelectedIndex = units.ComboBox2.FindStringExact("mm")
+                                                        units.Button1.PerformClick()
+                                                    End Sub)
+                 model.DefineUnitsToolStripMenuItem.PerformClick()
+                 Dim picked = {model.childForce.UnitName, model.childLength.UnitName}
+                 ' A material of the list (a design file opened by another test replaces the list).
+                 model.DefaultMaterial = model.SmartMaterials.Cast(Of SYTALIX.Results.DesignMaterial)().First(Function(m) m.MatName = "Default KN-m")
+                 Dim copied = model.DefaultMaterial
+                 WhenShown(Of SYTALIX.Design_Materials)(Sub(materials)
+                                                            materials.Button1.PerformClick()
+                                                            materials.Button3.PerformClick()
+                                                        End Sub)
+                 model.DesignMaterialsToolStripMenuItem.PerformClick()
+                 Dim added = model.DefaultMaterial
+                 ' The other tests share this model: its units and material go back.
+                 model.SmartMaterials.Remove(added)
+                 model.setunit(force, length)
+                 model.DefaultMaterial = material
+                 Assert.Equal({"N", "mm"}, picked)
+                 Assert.Equal("Material " & model.SmartMaterials.Count + 1, added.MatName)
+                 Assert.Equal(copied.fcuConcrete, added.fcuConcrete)
+             End Sub)
+    End Sub
+
+    ' Results manager, column plot: checking it reads the cases' .T files (ReaddotT) and the max
+    ' and min boxes show the reactions' range; a box left without typing keeps the range automatic.
+    <Fact>
+    Public Sub ColumnPlotReadsTheReactionsAndAnUntouchedBoxKeepsTheRangeAutomatic()
+        OnUi(Sub()
+                 Dim model = ImportedExample()
+                 Dim fz = File.ReadAllLines(Path.Combine(ExampleFolder, "C1", "Example.C1.T")).Select(Function(l) CSng(Val(l.Split(" "c)(3))))
+                 WhenShown(Of SYTALIX.Results_Manager)(Sub(manager)
+                                                           manager.EnabledCheckBox2.Checked = True
+                                                           Assert.Equal(fz.Max().ToString(), manager.MaxTextBox1.Text)
+                                                           ' The box is validated as when the focus leaves it (Mono validates every box of the group).
+                                                           GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(manager.MaxTextBox1, {New System.ComponentModel.CancelEventArgs()})
+                                                           manager.OK_Button.PerformClick()
+                                                       End Sub)
+                 model.ResultsContextMenuItem.PerformClick()
+                 Assert.False(model.myColumnPlot.MaxIsUserdefined)
+                 Assert.Equal(fz.Min(), model.myColumnPlot.min)
+                 model.myColumnPlot.Enabled = False
+             End Sub)
+    End Sub
+
 End Class

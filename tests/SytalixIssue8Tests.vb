@@ -139,6 +139,37 @@ Public Class SytalixIssue8Tests
                        End Sub)
     End Sub
 
+    ' Design slabs > Edit on the designed region: the dialog shows the area selected and its span's
+    ' PLSD area; a new major parameter and Refresh rebuild the span, and the dialog shows the new one.
+    <Fact>
+    Public Sub EditDesignSlabShowsTheDesignedSpanAndAfterRefreshTheRebuiltOne()
+        InExampleUnits(Sub(model)
+                           Dim area = SolvedArea(model, 0.12)
+                           Design(model, False)
+                           Dim region = model.SmartSlabRegions.Last(), edit = model.EditSlabWindows.Last()
+                           Dim shown As New List(Of String)
+                           WhenShown(Of SYTALIX.Design_Slabs)(Sub(slabs)
+                                                                  WhenShown(Of SYTALIX.Edit_Design_Slab)(Sub(dialog)
+                                                                                                             shown.AddRange({dialog.ListBox1.Text, dialog.TextBox2.Text, dialog.Label14.Text})
+                                                                                                             dialog.ComboBox2.SelectedItem = SmartPoint.AResult.Myy
+                                                                                                             dialog.Button1.PerformClick()
+                                                                                                             shown.AddRange({dialog.TextBox2.Text, dialog.Label14.Text})
+                                                                                                             dialog.Button2.PerformClick()
+                                                                                                         End Sub)
+                                                                  slabs.ListBox2.SelectedIndex = model.SmartSlabRegions.IndexOf(region)
+                                                                  slabs.Button7.PerformClick()
+                                                                  slabs.Button5.PerformClick()
+                                                              End Sub)
+                           Dim designed = area.myDesignSlabs(0).TopSteelAreaMajor
+                           model.DesignSlabsToolStripMenuItem.PerformClick()
+                           model.SmartSlabRegions.Remove(region)
+                           model.EditSlabWindows.Remove(edit)
+                           model.SmartStrips.Remove(area.Strip)
+                           Assert.Equal({"Area 1", designed.ToString(), "No errors.", "0", ""}, shown)
+                           Assert.Equal(SolStatus.ToBeSolved, area.myDesignSlabs(0).Status)
+                       End Sub)
+    End Sub
+
     <Fact>
     Public Sub CalculateMomentShowsTheCapacitiesOfTheBasicMesh()
         InExampleUnits(Sub(model)

@@ -23,6 +23,9 @@ Public Class BeamsManager
         ' The beam grid edits the objects in the child form's SmartBeams list directly, so changes
         ' stay even if the dialog is not confirmed with OK.
         Me.DesignBeamListBindingSource.DataSource = MultipleFormsAccess.childform.SmartBeams
+        ' Mono fills the grid's cells only when the grid is bound again once the list is set.
+        Me.DataGridView1.DataSource = Nothing
+        Me.DataGridView1.DataSource = Me.DesignBeamListBindingSource
         Me.BeamsPlotBindingSource.DataSource = mybeamsplot
         Dim options = [Enum].GetNames(GetType(BeamResult))
         ResultComboBox.Items.AddRange(options)

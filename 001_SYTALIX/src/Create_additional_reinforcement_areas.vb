@@ -32,7 +32,11 @@ Public Class Create_additional_reinforcement_areas
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Closed, not hidden: Mono leaves the windows a modal dialog disabled when it is only hidden.
+        ' The edit window and the slab manager are modal too and would keep the model window from
+        ' taking the clicks, so they close as well (as Create_slab_design_region's Draw does).
         Me.Close()
+        parentW.Close()
+        Design_Slabs.Close()
         childform.Panel1.Focus()
         childform.DrawDesRegion2(Me)
     End Sub

@@ -16,6 +16,10 @@ Public Class Define_units
 
     Private Sub Define_units_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         UnitSystemListBindingSource.DataSource = childform.SmartUnits
+        ' Mono's BindingSource clears DataMember when DataSource is set (the designer sets it
+        ' first), so the force and length lists are named again once the unit systems are set.
+        MyForceListBindingSource.DataMember = "myForceList"
+        MyLengthListBindingSource.DataMember = "myLengthList"
         If Not isunitsloaded Then
 
         End If

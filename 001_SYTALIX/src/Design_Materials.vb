@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Lists the design materials of the active model window. The boxes edit the material picked in
-''' the list; Add appends a copy of it and Delete removes it.
+''' the list; Add appends a copy of it and Delete removes it; Close makes the one picked the model's.
 ''' </summary>
 Public Class Design_Materials
 
@@ -10,6 +10,8 @@ Public Class Design_Materials
     ''' </summary>
     Private Sub Design_Materials_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Me.Visible Then DesignMaterialListBindingSource.DataSource = childform.SmartMaterials
+        ' The list opens at the model's material.
+        If Me.Visible Then DesignMaterialListBindingSource.Position = childform.SmartMaterials.IndexOf(childform.DefaultMaterial)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -30,6 +32,9 @@ Public Class Design_Materials
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        ' The material picked (added or edited) becomes the model's: new design areas take it.
+        DesignMaterialListBindingSource.EndEdit()
+        If DesignMaterialListBindingSource.Current IsNot Nothing Then childform.DefaultMaterial = CType(DesignMaterialListBindingSource.Current, Results.DesignMaterial)
         Me.Close()
     End Sub
 End Class

@@ -68,6 +68,8 @@ Public Class Edit_Design_Slab
         loads()
         loads()
         loads()
+        ' Mono's list box drops its selection on loads' resets; it shows the current area again.
+        ListBox1.SelectedIndex = DesignSlabAreasListBindingSource.Position
     End Sub
     Public Sub loads()
         DesignSlabAreasListBindingSource.DataSource = myRegion.myDesignAreas
@@ -100,7 +102,9 @@ Public Class Edit_Design_Slab
 
     Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
         Dim myCurrent As Results.DesignSlabArea = CType(Me.ListBox1.SelectedItem, Results.DesignSlabArea)
-        If myCurrent.ContourBasedBool = False Then
+        ' Nothing while the bindings fill the dialog, before ListBox1 has a selection (Mono
+        ' raises an exception from here out of the binding).
+        If myCurrent IsNot Nothing AndAlso myCurrent.ContourBasedBool = False Then
             ' Changing the major parameter on an area that is not contour based marks its spans as
             ' stale, so the next Refresh reruns up().
             updone = False
@@ -306,6 +310,9 @@ Public Class Edit_Design_Slab
         Catch ex As Exception
 
         End Try
+        ' Hide and Show below reload the bindings through Activated on Windows; Mono raises no
+        ' Activated there, so the rebuilt spans are loaded here.
+        Edit_Design_Slab_Load(Me, EventArgs.Empty)
         Me.Hide()
         MyBase.Show()
     End Sub

@@ -51,6 +51,7 @@ Public Class Export_to_revit
             Dim NoOfTotalSlabs As Integer = 0
             For Each item In ListBox1.SelectedItems
                 Dim mySlabRegion As Results.DesignSlabRegion = item
+                If mySlabRegion.myDesignAreas Is Nothing Then Continue For
                 For Each designArea As Results.DesignSlabArea In mySlabRegion.myDesignAreas
                     NoOfTotalSlabs += designArea.myDesignSlabs.Count
                 Next
@@ -64,6 +65,7 @@ Public Class Export_to_revit
             Dim MaxCoverD As Double = 0
             For Each item In ListBox1.SelectedItems
                 Dim mySlabRegion As Results.DesignSlabRegion = item
+                If mySlabRegion.myDesignAreas Is Nothing Then Continue For
                 For Each designArea As Results.DesignSlabArea In mySlabRegion.myDesignAreas
                     For Each Designslab As Results.DesignSlab In designArea.myDesignSlabs
                         If Designslab.Cover > MaxCover Then MaxCover = Designslab.Cover
@@ -165,7 +167,8 @@ Public Class Export_to_revit
                 End Try
 
                 ' Each list below is written as a count line followed by that many fixed size
-                ' records. Breaks take 3 lines, layers 4, long bars 3 and stirrups 3.
+                ' records. Breaks take 3 lines, layers 4, long bars 3 and stirrups 3. A region whose
+                ' reinforcement details were never opened has no bar lists and writes counts of 0.
                 writer.WriteLine(singleSmartBeam.Breaks.Count) 'beam breaks
                 For Each singleBkreak In singleSmartBeam.Breaks
                     writer.WriteLine(singleBkreak.Name)
@@ -186,8 +189,8 @@ Public Class Export_to_revit
                     ' the section point is taken as metres.
                     writer.WriteLine(singleDesignRegion.SectionPoint.X / 0.3048)
                     writer.WriteLine(singleDesignRegion.SectionPoint.Y / 0.3048)
-                    writer.WriteLine(singleDesignRegion.ReinforcementLayers.Count) 'layers
-                    For Each myLayer In singleDesignRegion.ReinforcementLayers
+                    writer.WriteLine(If(singleDesignRegion.ReinforcementLayers, New List(Of Results.ReinforcementLayer)).Count) 'layers
+                    For Each myLayer In If(singleDesignRegion.ReinforcementLayers, New List(Of Results.ReinforcementLayer))
                         writer.WriteLine(myLayer.BarDiameter * childform.childLength.ConvFactor / 304.8)
                         writer.WriteLine(myLayer.NoOfBars)
                         ' The layer flag is 1 for a bottom layer and 0 for a top layer.
@@ -198,14 +201,14 @@ Public Class Export_to_revit
                         End If
                         writer.WriteLine(myLayer.depth * childform.childLength.ConvFactor / 304.8)
                     Next
-                    writer.WriteLine(singleDesignRegion.LongBars.Count) ' longbars
-                    For Each myLongBar In singleDesignRegion.LongBars
+                    writer.WriteLine(If(singleDesignRegion.LongBars, New List(Of Results.LongitudinalBar)).Count) ' longbars
+                    For Each myLongBar In If(singleDesignRegion.LongBars, New List(Of Results.LongitudinalBar))
                         writer.WriteLine(myLongBar.BarDiameter * childform.childLength.ConvFactor / 304.8)
                         writer.WriteLine(myLongBar.Xbar * childform.childLength.ConvFactor / 304.8)
                         writer.WriteLine(myLongBar.Ybar * childform.childLength.ConvFactor / 304.8)
                     Next
-                    writer.WriteLine(singleDesignRegion.Stirrups.Count) ' stirrups
-                    For Each mystirr In singleDesignRegion.Stirrups
+                    writer.WriteLine(If(singleDesignRegion.Stirrups, New List(Of Results.Stirrup)).Count) ' stirrups
+                    For Each mystirr In If(singleDesignRegion.Stirrups, New List(Of Results.Stirrup))
                         writer.WriteLine(mystirr.BarDiameter * childform.childLength.ConvFactor / 304.8)
                         writer.WriteLine(mystirr.BarSpacing * childform.childLength.ConvFactor / 304.8)
                         writer.WriteLine(mystirr.Width * childform.childLength.ConvFactor / 304.8)
@@ -396,6 +399,7 @@ Public Class Export_to_revit
                     Dim rowCounter As Integer = 15
                     Dim myCellRange As Microsoft.Office.Interop.Excel.Range
                     For Each myslabregion As Results.DesignSlabRegion In Me.ListBox1.SelectedItems
+                        If myslabregion.myDesignAreas Is Nothing Then Continue For
                         With ws.Cells(rowCounter, 1)
                             .value = myslabregion.Name
                         End With

@@ -37,6 +37,11 @@ Public Class Results_Manager
         HelpProvider1.SetHelpKeyword(Me, "15")
         HelpProvider1.SetShowHelp(Me, True)
         topicID = "15"
+        ' The result and status lists are filled after the bindings first showed their values,
+        ' so the values are shown again now that the lists hold them.
+        StripsListBindingSource.ResetBindings(False)
+        ContoursListBindingSource.ResetBindings(False)
+        ColumnPlotBindingSource.ResetBindings(False)
     End Sub
     Private topicID As String
 
@@ -100,6 +105,9 @@ Public Class Results_Manager
                     End If
                 Next
                 childform.myColumnPlot.IsRead = True
+                ' max and min show the range of the reactions just read, not the one before.
+                MaxTextBox1.DataBindings(0).ReadValue()
+                MinTextBox1.DataBindings(0).ReadValue()
             End If
         End If
     End Sub
@@ -128,6 +136,16 @@ Public Class Results_Manager
         ' Theta was set directly on the strip, so the bound controls are refreshed to show it.
         StripsListBindingSource.ResetBindings(False)
 
+    End Sub
+
+    ''' <summary>
+    ''' Mono validates every box of a group that the focus leaves, and each bound box then writes
+    ''' its text back; a max or min written back becomes user-defined. So a max or min box writes
+    ''' only when the user typed in it.
+    ''' </summary>
+    Private Sub MaxMin_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MaxTextBox.Validating, MinTextBox.Validating, MaxTextBox1.Validating, MinTextBox1.Validating
+        Dim box As TextBox = CType(sender, TextBox)
+        box.DataBindings(0).DataSourceUpdateMode = If(box.Modified, DataSourceUpdateMode.OnValidation, DataSourceUpdateMode.Never)
     End Sub
 
     Private Sub StripsBox_Enter(sender As Object, e As EventArgs) Handles StripsBox.Enter
