@@ -145,4 +145,43 @@ Public Class SytalixIssue9Tests
              End Sub)
     End Sub
 
+    ' Define design regions > Reinforcement details: the number of bars typed into the layers grid
+    ' is the region's layer; the region's lists are put back after.
+    <Fact>
+    Public Sub LayerTypedInReinforcementDetailsReachesTheRegion()
+        OnUi(Sub()
+                 Dim model = ImportedExample()
+                 Dim region As SYTALIX.Results.BeamDesignRegion = Nothing
+                 Dim layers, stirrups, bars As Object
+                 WhenShown(Of SYTALIX.Design_Beams)(Sub(beams)
+                                                        If model.SmartBeams.Count = 0 Then
+                                                            AnswerFileDialog(model.ImportFileDialog.Title, Path.Combine(ExampleFolder, "Example.basm"))
+                                                            beams.Button1.PerformClick()
+                                                        End If
+                                                        region = model.SmartBeams(0).DesignRegions(0)
+                                                        layers = region.ReinforcementLayers : stirrups = region.Stirrups : bars = region.LongBars
+                                                        WhenShown(Of SYTALIX.Define_beam_design_regions)(Sub(regions)
+                                                                                                             WhenShown(Of SYTALIX.Define_reinforcement_details)(Sub(details)
+                                                                                                                                                                    Dim grid = details.DataGridView1
+                                                                                                                                                                    grid.CurrentCell = grid(0, 0)
+                                                                                                                                                                    grid.BeginEdit(True)
+                                                                                                                                                                    grid.EditingControl.Text = "3"
+                                                                                                                                                                    grid.EndEdit()
+                                                                                                                                                                    details.Button3.PerformClick()
+                                                                                                                                                                End Sub)
+                                                                                                             regions.Button4.PerformClick()
+                                                                                                             regions.Button5.PerformClick()
+                                                                                                         End Sub)
+                                                        beams.Button5.PerformClick()
+                                                        beams.Button4.PerformClick()
+                                                    End Sub)
+                 model.DesignBeamsToolStripMenuItem.PerformClick()
+                 Try
+                     Assert.Equal(3, region.ReinforcementLayers(0).NoOfBars)
+                 Finally
+                     region.ReinforcementLayers = layers : region.Stirrups = stirrups : region.LongBars = bars
+                 End Try
+             End Sub)
+    End Sub
+
 End Class

@@ -51,6 +51,11 @@ Public Class Define_reinforcement_details
 
         myindex = mybeam.DesignRegions.IndexOf(section)
         DesignRegionsBindingSource.DataSource = mySection
+        ' Mono's BindingSource drops a DataMember set before its DataSource (the designer's order),
+        ' so the grids' sources are pointed at the region's lists again.
+        ReinforcementLayersBindingSource.DataMember = "ReinforcementLayers"
+        StirrupsBindingSource.DataMember = "Stirrups"
+        LongBarsBindingSource.DataMember = "LongBars"
         LoadCasesListBindingSource.DataSource = MultipleFormsAccess.childform.Cases
         LoadCasesListBindingSource1.DataSource = MultipleFormsAccess.childform.Cases
         LoadCasesListBindingSource2.DataSource = MultipleFormsAccess.childform.Cases
