@@ -1,3 +1,4 @@
+Imports System.Xml.Linq
 Imports System.Windows.Forms
 
 ' SYTALIX tests share one UI thread; a test waiting in a modal dialog runs the others' calls in
@@ -34,12 +35,19 @@ Public Module ExampleModel
         Return Model
     End Function
 
-    ' Types fileName into the next file dialog titled title and presses its Open button (Mono
-    ' shows a file dialog as a form of its own).
+    ' SYTALIX as a user started from out/ has it: the solver setting of SYTALIX.exe.config (the
+    ' tests run in Tests.exe) and out/ as the current folder.
+    Public Sub AsStartedFromOut()
+        SYTALIX.My.MySettings.Default.SolverPath = XDocument.Load(Path.Combine(OutDir, "SYTALIX.exe.config")).Descendants("setting").First(Function(s) s.@name = "SolverPath").Value
+        Environment.CurrentDirectory = OutDir
+    End Sub
+
+    ' Types fileName into the next file dialog titled title (any file dialog when title is
+    ' Nothing) and presses its Open button (Mono shows a file dialog as a form of its own).
     Public Sub AnswerFileDialog(ByVal title As String, ByVal fileName As String)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim shown = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Visible And f.Text = title)
+                                   Dim shown = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Visible And If(title Is Nothing, f.GetType().Namespace = "System.Windows.Forms" And f.AcceptButton IsNot Nothing And f.Controls.OfType(Of ComboBox)().Any(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown), f.Text = title))
                                    If shown Is Nothing Then Return
                                    timer.Stop()
                                    shown.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName

@@ -20,9 +20,8 @@ Public Class SytalixIssue10Tests
                  Dim model = ImportedExample()
                  ' SYTALIX starts punchk.exe from its own folder (out/) and, as started from out/, the
                  ' solver ./pl.exe of its config (the tests run in Tests.exe).
-                 SYTALIX.My.MySettings.Default.SolverPath = "./pl.exe"
                  Dim folder = Environment.CurrentDirectory
-                 Environment.CurrentDirectory = OutDir
+                 AsStartedFromOut()
                  Dim code = model.childCode, force = model.childForce, length = model.childLength, material = model.DefaultMaterial
                  Dim units = model.SmartUnits(0)
                  model.setcode(model.SmartCodes.Cast(Of SYTALIX.Results.DesignCode)().First(Function(c) c.Name = "ACI"))

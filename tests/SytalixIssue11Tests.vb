@@ -1,24 +1,10 @@
 Imports System.Drawing
-Imports System.Xml.Linq
 Imports System.Windows.Forms
 Imports SYTALIX.Results
 
 ' SYTALIX design file, assemblies, beams results, paths, deflection strips and design data
 ' export on the example model (jobs M5, M10, M11, M12, D7, D8).
 Public Class SytalixIssue11Tests
-
-    ' Types fileName into the next file dialog (Mono shows it as a form of its own) and accepts it.
-    Private Shared Sub AnswerFile(ByVal fileName As String)
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim shown = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Visible And f.GetType().Namespace = "System.Windows.Forms" And f.AcceptButton IsNot Nothing And f.Controls.OfType(Of ComboBox)().Any(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown))
-                                   If shown Is Nothing Then Return
-                                   timer.Stop()
-                                   shown.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                                   shown.AcceptButton.PerformClick()
-                               End Sub
-        timer.Start()
-    End Sub
 
     <Fact>
     Public Sub DesignFileRoundTripKeepsRegionsSpansBeamsAndCombinations()
@@ -39,14 +25,14 @@ Public Class SytalixIssue11Tests
                  combo.ComboEntries.Add(New ComboEntry(model.Cases(1), 1.6))
                  model.Cases.Add(combo)
                  Dim file = Path.Combine(ExampleFolder, "Example.des0")
-                 AnswerFile(file)
+                 AnswerFileDialog(Nothing, file)
                  parent.SaveToolStripMenuItem.PerformClick()
 
                  ' Reopened into the window with its design taken away again.
                  model.Cases.Remove(combo)
                  model.SmartSlabRegions.Clear()
                  model.SmartBeams.Clear()
-                 AnswerFile(file)
+                 AnswerFileDialog(Nothing, file)
                  parent.Opendes0ToolStripMenuItem.PerformClick()
                  SYTALIX.My.MyProject.Forms.Design_Beams.Button1.Enabled = True
 
@@ -77,7 +63,7 @@ Public Class SytalixIssue11Tests
                  Dim model = ImportedExample()
                  model.Assemblies.Clear()
                  WhenShown(Of SYTALIX.Assembly_Manager)(Sub(manager)
-                                                            AnswerFile(Path.Combine(ExampleFolder, "Example.asm"))
+                                                            AnswerFileDialog(Nothing, Path.Combine(ExampleFolder, "Example.asm"))
                                                             manager.LoadButton.PerformClick()
                                                             manager.OK_Button.PerformClick()
                                                         End Sub)
@@ -102,11 +88,11 @@ Public Class SytalixIssue11Tests
                  Dim saved = Path.Combine(ExampleFolder, "saved.pth")
                  Dim first = SYTALIX.MultipleFormsAccess.totalPTno
                  WhenShown(Of SYTALIX.PathForm)(Sub(paths)
-                                                    AnswerFile(Path.Combine(ExampleFolder, "Example.pth"))
+                                                    AnswerFileDialog(Nothing, Path.Combine(ExampleFolder, "Example.pth"))
                                                     paths.LoadPathButton.PerformClick()
                                                     Assert.Equal("9.039999", paths.TotalValueTextBox.Text)
                                                     Assert.Equal("6", paths.MaxValueTextBox.Text)
-                                                    AnswerFile(saved)
+                                                    AnswerFileDialog(Nothing, saved)
                                                     paths.Button1.PerformClick()
                                                     Assert.True(SYTALIX.MultipleFormsAccess.DrawPathsFlag)
                                                     ' Unticked, the path is no longer drawn (the other tests' drawings stay as they were).
@@ -128,9 +114,7 @@ Public Class SytalixIssue11Tests
     Public Sub DeflectionStripShowsItsLeastDeflectionAndEffectiveLength()
         OnUi(Sub()
                  Dim model = ImportedExample()
-                 ' The tests run in Tests.exe, so the solver setting of SYTALIX.exe.config is set by hand.
-                 SYTALIX.My.MySettings.Default.SolverPath = XDocument.Load(Path.Combine(OutDir, "SYTALIX.exe.config")).Descendants("setting").First(Function(s) s.@name = "SolverPath").Value
-                 Environment.CurrentDirectory = OutDir
+                 AsStartedFromOut()
                  Dim strip As New Strip(New PointF(0.5F, 2), New PointF(5.5F, 2), "Deflection y=2", model.Cases, 11)
                  model.SmartStrips.Add(strip)
                  model.Solve(New StripsList From {strip})
@@ -185,9 +169,9 @@ Public Class SytalixIssue11Tests
                                                            export.CheckBox1.Checked = False
                                                            export.CheckBox3.Checked = False
                                                            export.TextBox1.Text = "Level 1"
-                                                           AnswerFile(file)
+                                                           AnswerFileDialog(Nothing, file)
                                                            export.Button7.PerformClick()
-                                                           AnswerFile(file)
+                                                           AnswerFileDialog(Nothing, file)
                                                            export.Button6.PerformClick()
                                                        End Sub)
                  SYTALIX.My.MyProject.Forms.Parent.ExportDesignDataToRevitToolStripMenuItem.PerformClick()

@@ -1,4 +1,3 @@
-Imports System.Xml.Linq
 Imports System.Windows.Forms
 
 ' SYTALIX slab design regions solved through the pl.exe stand-in, design codes and units, and
@@ -22,9 +21,7 @@ Public Class SytalixIssue7Tests
     ' Design_Slabs > Create new region from the model's panel menu: a strip region over the
     ' corners given, solved through the solver SYTALIX is set to (started from out/).
     Private Shared Function StripRegion(ByVal model As SYTALIX.Geometry, ByVal corners As Single(,)) As SYTALIX.Results.DesignSlabRegion
-        ' The tests run in Tests.exe, so the solver setting of SYTALIX.exe.config is set by hand.
-        SYTALIX.My.MySettings.Default.SolverPath = XDocument.Load(Path.Combine(OutDir, "SYTALIX.exe.config")).Descendants("setting").First(Function(s) s.@name = "SolverPath").Value
-        Environment.CurrentDirectory = OutDir
+        AsStartedFromOut()
         WhenShown(Of SYTALIX.Design_Slabs)(Sub(slabs)
                                                WhenShown(Of SYTALIX.Create_slab_design_region)(Sub(region)
                                                                                                    For i = 0 To 3

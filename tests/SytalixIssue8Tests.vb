@@ -15,8 +15,7 @@ Public Class SytalixIssue8Tests
                  Dim solver = SYTALIX.My.MySettings.Default.SolverPath, folder = Environment.CurrentDirectory
                  model.setunit(model.SmartUnits(0).myForceList.First(Function(u) u.UnitName = "KN"), model.SmartUnits(0).myLengthList.First(Function(u) u.UnitName = "m"))
                  model.DefaultMaterial = model.SmartMaterials.First(Function(m) m.MatName = "Default KN-m")
-                 SYTALIX.My.MySettings.Default.SolverPath = Path.Combine(OutDir, "pl.exe")
-                 Environment.CurrentDirectory = OutDir
+                 AsStartedFromOut()
                  Try
                      test(model)
                  Finally
