@@ -18,10 +18,11 @@ Public Class PlsdTests
         Return String.Join(vbTab, fields)
     End Function
 
-    ' Two spans: an envelope (major -40e6 bottom and 25e6 top, minor 15e6 and 10e6 top) and a
+    ' Two spans: an envelope (major -40e6 bottom and 25e6 top, minor 15e6 top and -10e6 bottom,
+    ' a bottom moment designed after top ones, with the bottom cover) and a
     ' two-row table whose largest magnitudes are -45e6 (major, bottom) and 12e6 (minor, top).
     Private Shared ReadOnly TwoSpans As Object() = New Object() {2}.
-        Concat(Span("S1:1", 7, 9, "Envelope", -40000000.0, 15000000.0, 25000000.0, 10000000.0)).
+        Concat(Span("S1:1", 7, 9, "Envelope", -40000000.0, 15000000.0, 25000000.0, -10000000.0)).
         Concat(Span("S1:2", 15, 16, 2, String.Join(vbTab, Enumerable.Repeat("Loadcase", 18)), Row(30000000.0, -10000000.0), Row(-45000000.0, 12000000.0))).ToArray()
 
     Private Shared Function Design(ByVal sdd As Object(), ByVal pathTxt As Object(), ByVal ParamArray cdf() As Object) As String()
@@ -36,7 +37,7 @@ Public Class PlsdTests
     ' Expected $SDDR$ of TwoSpans: top areas with d = 200 - 30, bottom areas with d = 200 - 25.
     Private Shared Sub CheckTwoSpans(ByVal r As String(), ByVal area As Func(Of Double, Double, Double))
         Dim expected = New Object() {2,
-            "S1:1", 0, area(25000000.0, 170), area(40000000.0, 175), 0, area(15000000.0, 170), 0,
+            "S1:1", 0, area(25000000.0, 170), area(40000000.0, 175), 0, area(15000000.0, 170), area(10000000.0, 175),
             "S1:2", 0, 0, area(45000000.0, 175), 0, area(12000000.0, 170), 0}
         Assert.Equal(expected.Length, r.Length)
         For i = 0 To r.Length - 1

@@ -111,7 +111,7 @@ Public Class SytalixIssue11Tests
     End Sub
 
     <Fact>
-    Public Sub DeflectionStripShowsItsLeastDeflectionAndEffectiveLength()
+    Public Sub DeflectionStripShowsItsLargestDeflectionAndEffectiveLength()
         OnUi(Sub()
                  Dim model = ImportedExample()
                  AsStartedFromOut()
@@ -135,10 +135,12 @@ Public Class SytalixIssue11Tests
                  SYTALIX.My.MyProject.Forms.Parent.DeflectionStripsButton.PerformClick()
                  Dim check = model.SmartDefinitionCheckStrips.Last()
                  Assert.Same(strip, check.Strip)
-                 Assert.Equal(uz.Min(), check.CRDeflection, 6)
+                 ' the largest deflection, along the load: the most negative Uz
+                 Assert.Equal(-uz.Max(Function(u) Math.Abs(u)), check.CRDeflection, 6)
                  Assert.Equal(check.CRDeflection, CDbl(shown), 12)
                  ' Moment based (the default, on Mxx): the points where Mxx is negative, at the points' spacing.
                  Dim counted = strip.Points.Where(Function(p) p.Result(3, 0) < 0).Count()
+                 Assert.True(counted > 0)
                  Assert.Equal(counted * strip.Length / 10, check.EffectiveLength, 4)
                  Assert.Equal(check.EffectiveLength, CDbl(length), 12)
                  model.SmartDefinitionCheckStrips.Remove(check)

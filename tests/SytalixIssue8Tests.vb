@@ -94,13 +94,13 @@ Public Class SytalixIssue8Tests
                            Dim span = area.myDesignSlabs(0)
                            Assert.Equal(SolStatus.Solved, span.Status)
                            Assert.Equal("No errors.", span.ErrMsgMajor)
-                           ' Mxx major, Myy minor of the load case C1; positive moments put steel on top
+                           ' Mxx major, Myy minor of the load case C1; sagging (negative) moments put steel at the bottom
                            Dim major = Note(notes, "mxx"), minor = Note(notes, "myy")
-                           Assert.Equal(Moments(model, area, 3, {1}).Max(), major(0), 0)
-                           Assert.Equal(Moments(model, area, 5, {1}).Max(), minor(0), 0)
-                           Assert.Equal(major(1), span.TopSteelAreaMajor * 1000000.0, 1)
-                           Assert.Equal(minor(1), span.TopSteelAreaMinor * 1000000.0, 1)
-                           Assert.Equal(0.0, span.BotSteelAreaMajor)
+                           Assert.Equal(-Moments(model, area, 3, {1}).Min(), major(0), 0)
+                           Assert.Equal(-Moments(model, area, 5, {1}).Min(), minor(0), 0)
+                           Assert.Equal(major(1), span.BotSteelAreaMajor * 1000000.0, 1)
+                           Assert.Equal(minor(1), span.BotSteelAreaMinor * 1000000.0, 1)
+                           Assert.Equal(0.0, span.TopSteelAreaMajor)
                            Assert.Equal(2, Directory.GetFiles(notes).Length)
                        End Sub)
     End Sub
@@ -115,12 +115,13 @@ Public Class SytalixIssue8Tests
                            Dim notes = Design(model, True)
                            Dim span = area.myDesignSlabs(0)
                            ' values 1 and 3 are designed as major, 2 and 4 as minor
-                           Assert.Equal(Moments(model, area, 3, factors).Max(), Note(notes, "mxx")(0), 0)
-                           Assert.Equal(Moments(model, area, 5, factors).Max(), Note(notes, "myy")(0), 0)
-                           Assert.Equal(Moments(model, area, 3, factors).Min(), Note(notes, "mxx2")(0), 0)
-                           Assert.Equal(Moments(model, area, 5, factors).Min(), Note(notes, "myy2")(0), 0)
-                           Assert.Equal(Math.Max(Note(notes, "mxx")(1), Note(notes, "mxx2")(1)), span.TopSteelAreaMajor * 1000000.0, 1)
-                           Assert.Equal(Math.Max(Note(notes, "myy")(1), Note(notes, "myy2")(1)), span.TopSteelAreaMinor * 1000000.0, 1)
+                           Assert.Equal(Math.Abs(Moments(model, area, 3, factors).Max()), Note(notes, "mxx")(0), 0)
+                           Assert.Equal(Math.Abs(Moments(model, area, 5, factors).Max()), Note(notes, "myy")(0), 0)
+                           Assert.Equal(Math.Abs(Moments(model, area, 3, factors).Min()), Note(notes, "mxx2")(0), 0)
+                           Assert.Equal(Math.Abs(Moments(model, area, 5, factors).Min()), Note(notes, "myy2")(0), 0)
+                           ' all sagging: both extremes at the bottom
+                           Assert.Equal(Math.Max(Note(notes, "mxx")(1), Note(notes, "mxx2")(1)), span.BotSteelAreaMajor * 1000000.0, 1)
+                           Assert.Equal(Math.Max(Note(notes, "myy")(1), Note(notes, "myy2")(1)), span.BotSteelAreaMinor * 1000000.0, 1)
                        End Sub)
     End Sub
 

@@ -7,6 +7,7 @@ Public Class DesignSlab
     Public Thickness As Double
     Public Cover As Double
     Public CoverTop As Double
+    Public CoverBottom As Double
     Public dm As Double
     Public SinglyRFdBool As Boolean
     Public IsForcedDouble As Boolean

@@ -140,6 +140,7 @@ Public Class Form1
             mslab.Thickness = Val(sd2.ReadLine)
             mslab.Cover = Val(sd2.ReadLine)
             mslab.CoverTop = Val(sd2.ReadLine)
+            mslab.CoverBottom = mslab.Cover
 
             Dim singlydouble As Integer = Val(sd2.ReadLine)
             ' Only 1 means singly reinforced. Any other value takes the doubly path in the Solve
@@ -285,13 +286,13 @@ Public Class Form1
 
             If isbottom = True Then
                 aslab2.Istopp = False
-                aslab2.Cover = aslab2.Cover
+                aslab2.Cover = aslab2.CoverBottom
                 aslab2.dm = aslab2.CoverTop
 
             Else
                 aslab2.Istopp = True
                 aslab2.Cover = aslab2.CoverTop
-                aslab2.dm = aslab2.Cover
+                aslab2.dm = aslab2.CoverBottom
 
             End If
 
@@ -850,13 +851,13 @@ Public Class Form1
 
             If isbottom = True Then
                 aslab1.Istopp = False
-                aslab1.Cover = aslab1.Cover
+                aslab1.Cover = aslab1.CoverBottom
                 aslab1.dm = aslab1.CoverTop
 
             Else
                 aslab1.Istopp = True
                 aslab1.Cover = aslab1.CoverTop
-                aslab1.dm = aslab1.Cover
+                aslab1.dm = aslab1.CoverBottom
 
             End If
 
@@ -1374,13 +1375,13 @@ Public Class Form1
 
             If isbottom = True Then
                 aslab.Istopp = False
-                aslab.Cover = aslab.Cover
+                aslab.Cover = aslab.CoverBottom
                 aslab.dm = aslab.CoverTop
 
             Else
                 aslab.Istopp = True
                 aslab.Cover = aslab.CoverTop
-                aslab.dm = aslab.Cover
+                aslab.dm = aslab.CoverBottom
 
             End If
 

@@ -4,7 +4,8 @@
 ' .ips (index Mxx Mxy Myy Qx Qy) and the .ipu (index Rx Ry Uz). The values are the Navier
 ' double-series solution of a simply supported rectangular plate over the model's extent (the
 ' bounding box of its extreme points) under the model's uniform load Q, with its thickness T,
-' modulus E and Poisson's ratio XNU.
+' modulus E and Poisson's ratio XNU, with z up as SYTALIX reads them: the load deflects to
+' negative Uz, sagging moments are negative and hogging ones positive.
 Imports System.IO
 Imports System.Globalization
 
@@ -74,10 +75,10 @@ Module Solver
                     qy += d * wmn * k * bn * sx * cy
                 Next
             Next
-            ' Mxx = -D(w,xx + XNU w,yy), Myy likewise, Mxy = -D(1 - XNU) w,xy, Qx = -D (Laplacian w),x,
-            ' Qy likewise; Rx = -w,x, Ry = -w,y; Uz = w, positive along the load.
-            ips.Append(String.Format(inv, "{0} {1:E6} {2:E6} {3:E6} {4:E6} {5:E6}", p, mx, mxy, my, qx, qy) & vbCrLf)
-            ipu.Append(String.Format(inv, "{0} {1:E6} {2:E6} {3:E6}", p, -wx, -wy, w) & vbCrLf)
+            ' With w along the load: Mxx = D(w,xx + XNU w,yy), Myy likewise, Mxy = D(1 - XNU) w,xy,
+            ' Qx = D (Laplacian w),x, Qy likewise; Rx = w,x, Ry = w,y; Uz = -w.
+            ips.Append(String.Format(inv, "{0} {1:E6} {2:E6} {3:E6} {4:E6} {5:E6}", p, -mx, -mxy, -my, -qx, -qy) & vbCrLf)
+            ipu.Append(String.Format(inv, "{0} {1:E6} {2:E6} {3:E6}", p, wx, wy, -w) & vbCrLf)
         Next
         File.WriteAllText(run(2), ips.ToString())
         File.WriteAllText(run(3), ipu.ToString())
