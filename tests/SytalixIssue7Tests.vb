@@ -103,11 +103,14 @@ Public Class SytalixIssue7Tests
         OnUi(Sub()
                  Dim model = ImportedExample()
                  Dim before = model.childCode
+                 Dim listed As Object() = Nothing
                  WhenShown(Of SYTALIX.Design_Codes)(Sub(codes)
                                                         codes.ListBox2.SelectedIndex = codes.ListBox2.FindStringExact("ACI")
+                                                        listed = codes.ListBox1.Items.Cast(Of Object)().ToArray()
                                                         codes.Button1.PerformClick()
                                                     End Sub)
                  model.DesignCodesToolStripMenuItem.PerformClick()
+                 Dim picked = model.childCode
                  model.CDFExporter()
                  Dim cdf = File.ReadAllLines(Path.Combine(SYTALIX.My.MyProject.Application.Info.DirectoryPath, "$CDF$"))
                  Assert.Equal("2", cdf(0))
@@ -115,6 +118,8 @@ Public Class SytalixIssue7Tests
                  ' The other tests share this model: its code goes back to the one chosen at start.
                  model.setcode(before)
                  Assert.True(SYTALIX.My.MyProject.Forms.Parent.Enabled)
+                 ' the parameter list showed the picked code's parameters
+                 Assert.Equal(picked.myParams.Cast(Of Object)(), listed)
              End Sub)
     End Sub
 

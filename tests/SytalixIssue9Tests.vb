@@ -146,7 +146,7 @@ Public Class SytalixIssue9Tests
     End Sub
 
     ' Define design regions > Reinforcement details: the number of bars typed into the layers grid
-    ' is the region's layer; the region's lists are put back after.
+    ' (Tab to the next cell) is the region's layer; the region's lists are put back after.
     <Fact>
     Public Sub LayerTypedInReinforcementDetailsReachesTheRegion()
         OnUi(Sub()
@@ -166,7 +166,9 @@ Public Class SytalixIssue9Tests
                                                                                                                                                                     grid.CurrentCell = grid(0, 0)
                                                                                                                                                                     grid.BeginEdit(True)
                                                                                                                                                                     grid.EditingControl.Text = "3"
-                                                                                                                                                                    grid.EndEdit()
+                                                                                                                                                                    ' Tab to the next cell, as a user leaves the cell
+                                                                                                                                                                    grid.GetType().GetMethod("ProcessTabKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, New Object() {Keys.Tab})
+                                                                                                                                                                    Application.DoEvents()
                                                                                                                                                                     details.Button3.PerformClick()
                                                                                                                                                                 End Sub)
                                                                                                              regions.Button4.PerformClick()

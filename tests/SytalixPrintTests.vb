@@ -18,11 +18,12 @@ Public Class SytalixPrintTests
                      model.myBuffer.Render(g)
                  End Using
                  Dim preview As New PreviewPrintController()
+                 Dim controller = document.PrintController
                  document.PrintController = preview
                  Try
                      document.Print()
                  Finally
-                     document.PrintController = Nothing
+                     document.PrintController = controller
                  End Try
                  Dim pages = preview.GetPreviewPageInfo()
                  Assert.Single(pages)
@@ -35,6 +36,38 @@ Public Class SytalixPrintTests
                      Next
                  Next
                  Assert.True(drawn > 100)
+             End Sub)
+    End Sub
+
+    ' The jobs of the CUPS queues, done or not.
+    Private Shared Function QueuedJobs() As Integer
+        Using lpstat = Process.Start(New ProcessStartInfo("lpstat", "-W all -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim listed = lpstat.StandardOutput.ReadToEnd()
+            lpstat.WaitForExit()
+            Return listed.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+        End Using
+    End Function
+
+    ' File > Print > OK after a Print Preview sends the page to the printer (a job reaches the
+    ' queue, .ci/run's "Virtual").
+    <Fact>
+    Public Sub PrintAfterPrintPreviewReachesThePrinter()
+        OnUi(Sub()
+                 ImportedExample()
+                 Dim parent = SYTALIX.My.MyProject.Forms.Parent
+                 WhenShown(Of PrintPreviewDialog)(Sub(preview) preview.Close())
+                 parent.PrintPreviewToolStripMenuItem.PerformClick()
+                 Dim jobs = QueuedJobs()
+                 Dim timer As New Timer With {.Interval = 50}
+                 AddHandler timer.Tick, Sub()
+                                            Dim dialog = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Visible And f.Text = "Print" And f.AcceptButton IsNot Nothing)
+                                            If dialog Is Nothing Then Return
+                                            timer.Stop()
+                                            dialog.AcceptButton.PerformClick()
+                                        End Sub
+                 timer.Start()
+                 parent.PrintToolStripMenuItem.PerformClick()
+                 Assert.Equal(jobs + 1, QueuedJobs())
              End Sub)
     End Sub
 

@@ -62,4 +62,21 @@ Public Class SytalixViewTests
              End Sub)
     End Sub
 
+    ' A wheel notch over the model scales its view by 1 + 120 / 2000 (Mono hands the wheel to the
+    ' main window with the focus, and it reaches the active model window's MouseWheel).
+    <Fact>
+    Public Sub WheelNotchOverTheModelZoomsIt()
+        OnUi(Sub()
+                 Dim model = ImportedExample()
+                 Dim scale = model.scalefactor
+                 Try
+                     Raise(model, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 400, 300, 120))
+                     Assert.Equal(1.06, model.scalefactor / scale, 5)
+                 Finally
+                     model.scalefactor = scale
+                     model.getoffsets0()
+                 End Try
+             End Sub)
+    End Sub
+
 End Class

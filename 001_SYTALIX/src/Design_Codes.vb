@@ -5,6 +5,9 @@ Public Class Design_Codes
         'of listbox2, retrieve user selected code and show params
         'accordingly in listbox1
         Me.DesignCodeListBindingSource.DataSource = MultipleFormsAccess.childform.SmartCodes
+        ' Mono's BindingSource clears DataMember when DataSource is set (the designer sets it
+        ' first), so the parameters are named again once the codes are set.
+        Me.MyParamsBindingSource.DataMember = "myParams"
         ' Must follow the DataSource assignment: selecting the code moves the binding position, so
         ' ListBox1 shows that code's parameters.
         Me.ListBox2.SelectedItem = MultipleFormsAccess.childform.childCode

@@ -137,7 +137,11 @@ Partial Public Class Parent
 		PrintPreviewDialog1.Document = myPrintDocument
 		PrintPreviewDialog1.Document.PrinterSettings = myPrintDocument.PrinterSettings
 
+		' The preview leaves its own controller on the document under Mono; printing takes the one
+		' it had before again.
+		Dim controller As PrintController = myPrintDocument.PrintController
 		PrintPreviewDialog1.ShowDialog()
+		myPrintDocument.PrintController = controller
 	End Sub
 
 	''' <summary>
