@@ -8,7 +8,7 @@ Public Class SytalixIssue8Tests
 
     ' Runs test in kN and m with the programs SYTALIX starts beside it in its folder (out/)
     ' and the solver setting of SYTALIX.exe.config, as a user started from out/ has them.
-    Private Shared Sub InExampleUnits(ByVal test As Action(Of SYTALIX.Geometry))
+    Friend Shared Sub InExampleUnits(ByVal test As Action(Of SYTALIX.Geometry))
         OnUi(Sub()
                  Dim model = ImportedExample()
                  Dim force = model.childForce, length = model.childLength, material = model.DefaultMaterial

@@ -43,7 +43,9 @@ Public Class Create_additional_reinforcement_areas
 
     ''' <summary>
     ''' The corners become a contour that is solved at the given point spacing, and the contour a
-    ''' design area (not basic, so Edit_Design_Slab can delete it) with one span over the corners.
+    ''' design area (not basic, so Edit_Design_Slab can delete it) with two spans over the corners:
+    ''' the region is designed on top of its basic mesh, so startslabdesign gives the first span of
+    ''' every area that mesh and designs the second for the steel beyond it.
     ''' It is designed for the same load case and material as the area selected in the edit window.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -76,6 +78,7 @@ Public Class Create_additional_reinforcement_areas
             designarea.Material = basicarea.Material
         End If
         designarea.addslab(New Results.DesignSlab("Span 1", p(0), p(1), p(2), p(3)))
+        designarea.addslab(New Results.DesignSlab("Span 2", p(0), p(1), p(2), p(3)))
         myRegion.myDesignAreas.Add(designarea)
 
         childform.Solve(New List(Of Results.Contour) From {contour})
