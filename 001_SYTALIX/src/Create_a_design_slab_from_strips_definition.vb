@@ -44,7 +44,7 @@ Public Class Create_a_design_slab_from_strips_definition
         Dim editwindow As Edit_Design_Slab = childform.MainModelSlabRegionEditWindow
         editwindow.loads()
         Try
-            editwindow.ListBox1.SelectedIndex = region.myDesignAreas.IndexOf(da)
+            editwindow.DesignSlabAreasListBindingSource.Position = region.myDesignAreas.IndexOf(da)
             editwindow.up()
         Catch ex As Exception
         End Try
