@@ -153,6 +153,7 @@ Public Class SytalixIssue9Tests
                  Dim model = ImportedExample()
                  Dim region As SYTALIX.Results.BeamDesignRegion = Nothing
                  Dim layers, stirrups, bars As Object
+                 Dim column As Integer
                  WhenShown(Of SYTALIX.Design_Beams)(Sub(beams)
                                                         If model.SmartBeams.Count = 0 Then
                                                             AnswerFileDialog(model.ImportFileDialog.Title, Path.Combine(ExampleFolder, "Example.basm"))
@@ -169,6 +170,7 @@ Public Class SytalixIssue9Tests
                                                                                                                                                                     ' Tab to the next cell, as a user leaves the cell
                                                                                                                                                                     grid.GetType().GetMethod("ProcessTabKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, New Object() {Keys.Tab})
                                                                                                                                                                     Application.DoEvents()
+                                                                                                                                                                    column = grid.CurrentCell.ColumnIndex
                                                                                                                                                                     details.Button3.PerformClick()
                                                                                                                                                                 End Sub)
                                                                                                              regions.Button4.PerformClick()
@@ -180,6 +182,8 @@ Public Class SytalixIssue9Tests
                  model.DesignBeamsToolStripMenuItem.PerformClick()
                  Try
                      Assert.Equal(3, region.ReinforcementLayers(0).NoOfBars)
+                     ' the next cell is current once the totals are re-read
+                     Assert.Equal(1, column)
                  Finally
                      region.ReinforcementLayers = layers : region.Stirrups = stirrups : region.LongBars = bars
                  End Try

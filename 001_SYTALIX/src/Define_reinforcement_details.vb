@@ -310,11 +310,16 @@ Public Class Define_reinforcement_details
 
     ''' <summary>
     ''' Redraws the sketch first, then resets the bindings so the required and actual totals show
-    ''' the edited cell, once the grid has moved to the next cell (Tab).
+    ''' the edited cell, once the grid has moved to the next cell (Tab), which stays current.
     ''' </summary>
     Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit, DataGridView2.CellEndEdit, DataGridView3.CellEndEdit
         drawbeamRein()
-        BeginInvoke(New MethodInvoker(AddressOf refreshh))
+        BeginInvoke(New MethodInvoker(Sub()
+                                          Dim grid As DataGridView = sender
+                                          Dim cell As Point = grid.CurrentCellAddress
+                                          refreshh()
+                                          If cell.X >= 0 Then grid.CurrentCell = grid(cell.X, cell.Y)
+                                      End Sub))
     End Sub
 
     Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged, TextBox5.TextChanged, TextBox3.TextChanged, TextBox2.TextChanged
