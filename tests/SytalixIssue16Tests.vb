@@ -70,6 +70,25 @@ Public Class SytalixIssue16Tests
                                                                                           End Sub)
                                                     slabs.Button4.PerformClick()
                                                 End Sub)
+                           ' Edit: Area 2 and its Span 2 picked, then Area 1 and its span; the span list follows the area
+                           Dim listed As String() = Nothing
+                           Dim failure As Exception = Nothing
+                           InDesignSlabs(model, Sub(slabs)
+                                                    WhenShown(Of SYTALIX.Edit_Design_Slab)(Sub(edit)
+                                                                                               Try
+                                                                                                   edit.ListBox1.SelectedIndex = 1
+                                                                                                   edit.ListBox2.SelectedIndex = 1
+                                                                                                   edit.ListBox1.SelectedIndex = 0
+                                                                                                   edit.ListBox2.SelectedIndex = 0
+                                                                                                   listed = edit.ListBox2.Items.Cast(Of DesignSlab)().Select(Function(s) s.Name).ToArray()
+                                                                                               Catch ex As Exception
+                                                                                                   failure = ex
+                                                                                               End Try
+                                                                                               edit.Button2.PerformClick()
+                                                                                           End Sub)
+                                                    slabs.ListBox2.SelectedIndex = model.SmartSlabRegions.IndexOf(region)
+                                                    slabs.Button7.PerformClick()
+                                                End Sub)
                            model.SmartSlabRegions.Remove(region)
                            model.EditSlabWindows.RemoveAt(model.EditSlabWindows.Count - 1)
                            model.SmartContours.Remove(basic.Contour)
@@ -97,6 +116,8 @@ Public Class SytalixIssue16Tests
                            Assert.Equal(meshBot, basic.myDesignSlabs(0).BotSteelAreaMajor, 9)
                            Assert.Equal(meshTop, basic.myDesignSlabs(0).TopSteelAreaMajor, 9)
                            Assert.Equal(SolStatus.ToBeSolved, basic.myDesignSlabs(0).Status)
+                           Assert.Null(failure)
+                           Assert.Equal(basic.myDesignSlabs.Select(Function(s) s.Name), listed)
                        End Sub)
     End Sub
 

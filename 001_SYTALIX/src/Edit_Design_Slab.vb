@@ -358,6 +358,8 @@ Public Class Edit_Design_Slab
         ' exception is swallowed.
         Dim myDS As Results.DesignSlabArea = CType(DesignSlabAreasListBindingSource.Current, Results.DesignSlabArea)
         Try
+            ' Mono keeps the span position over the rebind, past the end of a shorter span list.
+            MyDesignSlabsBindingSource.Position = 0
             MyDesignSlabsBindingSource.DataSource = myDS.myDesignSlabs
         Catch ex As Exception
 
