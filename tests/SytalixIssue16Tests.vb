@@ -73,6 +73,8 @@ Public Class SytalixIssue16Tests
                            ' Edit: Area 2 and its Span 2 picked, then Area 1 and its span; the span list follows the area
                            Dim listed As String() = Nothing
                            Dim failure As Exception = Nothing
+                           ' closing Edit after a design shows the program's "Number of rebars can not be less than required"
+                           SytalixIssue7Tests.AnswerMessages()
                            InDesignSlabs(model, Sub(slabs)
                                                     WhenShown(Of SYTALIX.Edit_Design_Slab)(Sub(edit)
                                                                                                Try

@@ -7,7 +7,7 @@ Public Class SytalixIssue7Tests
     ' Messages shown by MsgBox since the last call, answered (closed) as they show.
     Private Shared ReadOnly Shown As New List(Of String)
 
-    Private Shared Sub AnswerMessages()
+    Friend Shared Sub AnswerMessages()
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    For Each box In Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Visible And f.GetType().Name = "MessageBoxForm").ToList()
