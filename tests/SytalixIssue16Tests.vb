@@ -60,16 +60,7 @@ Public Class SytalixIssue16Tests
                                s.Thickness = 0.2 : s.Cover = 0.025 : s.CoverD = 0.03 : s.SinglyRFdBool = True
                            Next
                            ' Start slab design with calculation notes
-                           Dim notes = Path.Combine(Path.GetTempPath(), "notes-" & Guid.NewGuid().ToString("N"))
-                           Directory.CreateDirectory(notes)
-                           InDesignSlabs(model, Sub(slabs)
-                                                    WhenShown(Of SYTALIX.ExportCalcNotes)(Sub(dialog)
-                                                                                              dialog.CheckBox1.Checked = True
-                                                                                              dialog.TextBox1.Text = notes
-                                                                                              dialog.Button1.PerformClick()
-                                                                                          End Sub)
-                                                    slabs.Button4.PerformClick()
-                                                End Sub)
+                           Dim notes = SytalixIssue8Tests.Design(model, True)
                            ' Edit: Area 2 and its Span 2 picked, then Area 1 and its span; the span list follows the area
                            Dim listed As String() = Nothing
                            Dim failure As Exception = Nothing

@@ -23,24 +23,7 @@ Public Class SytalixIssue18Tests
                  Dim region As DesignSlabRegion = Nothing
                  Try
                      ' Create new region: strip based, y 1.5 to 2.5, one strip each way, solved on OK.
-                     WhenShown(Of SYTALIX.Design_Slabs)(Sub(slabs)
-                                                            WhenShown(Of SYTALIX.Create_slab_design_region)(Sub(create)
-                                                                                                                Dim corners = {{0.5, 1.5}, {5.5, 1.5}, {5.5, 2.5}, {0.5, 2.5}}
-                                                                                                                For i = 0 To 3
-                                                                                                                    create.DataGridView1.Item(1, i).Value = corners(i, 0).ToString()
-                                                                                                                    create.DataGridView1.Item(2, i).Value = corners(i, 1).ToString()
-                                                                                                                Next
-                                                                                                                create.RadioButton1.Checked = True
-                                                                                                                create.TextBox1.Text = "1"
-                                                                                                                create.TextBox2.Text = "1"
-                                                                                                                create.TextBox3.Text = "0.5"
-                                                                                                                create.Button2.PerformClick()
-                                                                                                            End Sub)
-                                                            slabs.Button6.PerformClick()
-                                                            slabs.Button5.PerformClick()
-                                                        End Sub)
-                     model.DesignSlabsToolStripMenuItem.PerformClick()
-                     region = model.SmartSlabRegions.Last()
+                     region = SytalixIssue7Tests.StripRegion(model, {{0.5F, 1.5F}, {5.5F, 1.5F}, {5.5F, 2.5F}, {0.5F, 2.5F}})
                      Dim strip = region.myDesignAreas(1).Strip
                      Dim solved = strip.Status
                      ' Add strip to main model > From strips > the region's strip along x (y = 2) > OK,
@@ -88,15 +71,7 @@ Public Class SytalixIssue18Tests
                          span.CoverD = 0.03
                          span.SinglyRFdBool = True
                      Next
-                     WhenShown(Of SYTALIX.Design_Slabs)(Sub(slabs)
-                                                            WhenShown(Of SYTALIX.ExportCalcNotes)(Sub(dialog)
-                                                                                                      dialog.CheckBox1.Checked = False
-                                                                                                      dialog.Button1.PerformClick()
-                                                                                                  End Sub)
-                                                            slabs.Button4.PerformClick()
-                                                            slabs.Button5.PerformClick()
-                                                        End Sub)
-                     model.DesignSlabsToolStripMenuItem.PerformClick()
+                     SytalixIssue8Tests.Design(model, False)
                      Dim regionSpans = region.myDesignAreas(1).myDesignSlabs.Select(Function(s) s.Name).ToList()
                      Assert.Equal(SolStatus.Solved, solved)
                      ' Split as the region's own area on that strip is, 1.2 wide across the strip.

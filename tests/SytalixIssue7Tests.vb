@@ -20,7 +20,7 @@ Public Class SytalixIssue7Tests
 
     ' Design_Slabs > Create new region from the model's panel menu: a strip region over the
     ' corners given, solved through the solver SYTALIX is set to (started from out/).
-    Private Shared Function StripRegion(ByVal model As SYTALIX.Geometry, ByVal corners As Single(,)) As SYTALIX.Results.DesignSlabRegion
+    Friend Shared Function StripRegion(ByVal model As SYTALIX.Geometry, ByVal corners As Single(,)) As SYTALIX.Results.DesignSlabRegion
         AsStartedFromOut()
         WhenShown(Of SYTALIX.Design_Slabs)(Sub(slabs)
                                                WhenShown(Of SYTALIX.Create_slab_design_region)(Sub(region)

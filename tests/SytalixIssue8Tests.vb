@@ -53,7 +53,7 @@ Public Class SytalixIssue8Tests
 
     ' Design slabs > Start slab design, the calculation notes dialog answered; returns the notes
     ' folder (Nothing: notes off).
-    Private Shared Function Design(ByVal model As SYTALIX.Geometry, ByVal notes As Boolean) As String
+    Friend Shared Function Design(ByVal model As SYTALIX.Geometry, ByVal notes As Boolean) As String
         Dim folder As String = Nothing
         If notes Then
             folder = Path.Combine(Path.GetTempPath(), "notes-" & Guid.NewGuid().ToString("N"))
