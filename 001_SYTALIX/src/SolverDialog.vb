@@ -43,14 +43,15 @@ Public Class SolverDialog
             Threading.Thread.Sleep(100)
         Loop
 
-        ' The last basic case ends the run.
+        ' The last basic case ends the run. The window is disposed, not closed: Mono ignores Close
+        ' while a modal dialog (Create slab design region) is the active form.
         Dim lastcase As Results.LoadCase = Nothing
         For Each acase As Results.LoadCase In myModel.Cases
             If Not acase.IsaCombo Then lastcase = acase
         Next
         If lastcase Is Nothing OrElse lastcase.InputPath = inputPath Then
             finished = True
-            Me.Close()
+            Me.Dispose()
         End If
     End Sub
 
