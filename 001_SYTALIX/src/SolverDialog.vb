@@ -11,7 +11,6 @@ Public Class SolverDialog
     ''' made before the first solver start.
     ''' </summary>
     Private myStart As Date = Now
-    Private finished As Boolean = False
 
     Public Sub New(ByVal model As Geometry, ByVal npoints As Integer)
 
@@ -50,7 +49,6 @@ Public Class SolverDialog
             If Not acase.IsaCombo Then lastcase = acase
         Next
         If lastcase Is Nothing OrElse lastcase.InputPath = inputPath Then
-            finished = True
             Me.Dispose()
         End If
     End Sub
@@ -73,9 +71,7 @@ Public Class SolverDialog
     ''' waits for the solver itself, and later cases are followed unseen.
     ''' </summary>
     Private Sub SolverDialog_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If Not finished Then
-            e.Cancel = True
-            Me.Hide()
-        End If
+        e.Cancel = True
+        Me.Hide()
     End Sub
 End Class
