@@ -21,19 +21,7 @@ Public Class SytalixIssue16Tests
         SytalixIssue8Tests.InExampleUnits(Sub(model)
                            Dim corners = {{0.5F, 1.5F}, {5.5F, 1.5F}, {5.5F, 3.5F}, {0.5F, 3.5F}}, added = {{2.0F, 2.2F}, {4.0F, 2.2F}, {4.0F, 3.0F}, {2.0F, 3.0F}}
                            ' Create new region: corners typed, basic + additional areas, OK (pl.exe)
-                           InDesignSlabs(model, Sub(slabs)
-                                                    WhenShown(Of SYTALIX.Create_slab_design_region)(Sub(create)
-                                                                                                        For i = 0 To 3
-                                                                                                            create.DataGridView1.Item(1, i).Value = corners(i, 0).ToString()
-                                                                                                            create.DataGridView1.Item(2, i).Value = corners(i, 1).ToString()
-                                                                                                        Next
-                                                                                                        create.RadioButton2.Checked = True
-                                                                                                        create.TextBox3.Text = "0.5"
-                                                                                                        create.Button2.PerformClick()
-                                                                                                    End Sub)
-                                                    slabs.Button6.PerformClick()
-                                                End Sub)
-                           Dim region = model.SmartSlabRegions.Last(), basic = region.myDesignAreas(0)
+                           Dim region = SytalixIssue7Tests.StripRegion(model, corners, True), basic = region.myDesignAreas(0)
                            ' The basic mesh: 2 bars of 8 mm at the bottom, 3 of 8 mm at the top, both directions.
                            basic.PhiBotSteelMajor = 0.008 : basic.NoREQBotMajor = 2 : basic.PhiBotSteelMinor = 0.008 : basic.NoUserBotMinor = 2
                            basic.PhiSteelTopMajor = 0.008 : basic.NoREQTopMajor = 3 : basic.PhiTopSteelMinor = 0.008 : basic.NoREQTopMinor = 3

@@ -18,9 +18,10 @@ Public Class SytalixIssue7Tests
         timer.Start()
     End Sub
 
-    ' Design_Slabs > Create new region from the model's panel menu: a strip region over the
-    ' corners given, solved through the solver SYTALIX is set to (started from out/).
-    Friend Shared Function StripRegion(ByVal model As SYTALIX.Geometry, ByVal corners As Single(,)) As SYTALIX.Results.DesignSlabRegion
+    ' Design_Slabs > Create new region from the model's panel menu: a strip region (one strip each
+    ' way) or, with contour, a basic + additional areas region over the corners given, solved
+    ' through the solver SYTALIX is set to (started from out/).
+    Friend Shared Function StripRegion(ByVal model As SYTALIX.Geometry, ByVal corners As Single(,), Optional ByVal contour As Boolean = False) As SYTALIX.Results.DesignSlabRegion
         AsStartedFromOut()
         WhenShown(Of SYTALIX.Design_Slabs)(Sub(slabs)
                                                WhenShown(Of SYTALIX.Create_slab_design_region)(Sub(region)
@@ -28,9 +29,13 @@ Public Class SytalixIssue7Tests
                                                                                                        region.DataGridView1.Item(1, i).Value = corners(i, 0).ToString()
                                                                                                        region.DataGridView1.Item(2, i).Value = corners(i, 1).ToString()
                                                                                                    Next
-                                                                                                   region.RadioButton1.Checked = True
-                                                                                                   region.TextBox1.Text = "1"
-                                                                                                   region.TextBox2.Text = "1"
+                                                                                                   If contour Then
+                                                                                                       region.RadioButton2.Checked = True
+                                                                                                   Else
+                                                                                                       region.RadioButton1.Checked = True
+                                                                                                       region.TextBox1.Text = "1"
+                                                                                                       region.TextBox2.Text = "1"
+                                                                                                   End If
                                                                                                    region.TextBox3.Text = "0.5"
                                                                                                    region.Button2.PerformClick()
                                                                                                End Sub)
