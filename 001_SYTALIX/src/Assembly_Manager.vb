@@ -128,6 +128,7 @@ Public Class Assembly_Manager
         Dim filepath As String = OpenFileDialog1.FileName
 
         FileOpen(1, filepath, OpenMode.Input)
+        Try
         Dim nrows As Integer
         ' The file holds a row count, then for each row: ID, CG x, CG y, cell count, and then the
         ' cells.
@@ -165,11 +166,13 @@ Public Class Assembly_Manager
             theassemblies.Add(newassembly)
 
         Next
-        FileClose(1)
+        Finally
+            FileClose(1)
+        End Try
 
         Try
             ' Results for non-combination cases are read only once, and IsRead then skips later
-            ' reads. Any exception is ignored, and groups added above stay in the list.
+            ' reads. Any exception is reported, and groups added above stay in the list.
             If childform.myColumnPlot.IsRead = False Then
                 For Each item As Results.LoadCase In childform.Cases
                     If item.IsaCombo = False Then
@@ -179,7 +182,7 @@ Public Class Assembly_Manager
                 childform.myColumnPlot.IsRead = True
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
