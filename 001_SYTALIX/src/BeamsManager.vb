@@ -50,8 +50,9 @@ Public Class BeamsManager
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As EventArgs) Handles Button1.Click
-        Dim myform As New ExportResultsDialog(mybeamsplot)
-        myform.ShowDialog()
+        Using myform As New ExportResultsDialog(mybeamsplot)
+            myform.ShowDialog()
+        End Using
     End Sub
 
 End Class
