@@ -10,6 +10,10 @@ Public Class Create_a_design_slab_from_a_contour
             MsgBox("Please define design materials first.")
             Exit Sub
         End If
+        If childform.SmartSlabRegions.Count = 0 Then
+            MsgBox("Please define a slab region first.")
+            Exit Sub
+        End If
         ' Each strip is added before the next is numbered, so picking two outlines when three
         ' strips exist gives strips 4 and 5.
         For Each c As SYTALIX.Results.Contour In ListBox1.SelectedItems
@@ -23,6 +27,10 @@ Public Class Create_a_design_slab_from_a_contour
             Dim spanId = "Design span 1"
             ' The span's four corners are the start points of the outline's first four lines, in
             ' order.
+            If da.Contour.MainPolygon.Lines.Count < 4 Then
+                MsgBox("The selected contour needs at least four edges to create a design slab.")
+                Continue For
+            End If
             Dim p0 = CType(da.Contour.MainPolygon.Lines(0), SYTALIX.GraphicsObjects.Line)
             Dim p1 = CType(da.Contour.MainPolygon.Lines(1), SYTALIX.GraphicsObjects.Line)
             Dim p2 = CType(da.Contour.MainPolygon.Lines(2), SYTALIX.GraphicsObjects.Line)
