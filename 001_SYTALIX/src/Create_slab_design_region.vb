@@ -44,10 +44,13 @@ Public Class Create_slab_design_region
         spacing = Val(TextBox3.Text)
         Dim newslabregion As New Results.DesignSlabRegion("Region " & (childform.SmartSlabRegions.Count + 1))
         ' An empty cell's formatted value is an empty string, and converting it to Single throws.
-        ' An unfilled first point therefore shows the message and leaves before anything is added
+        ' An unfilled point therefore shows the message and leaves before anything is added
         ' to childform.
         Try
             newslabregion.Point1 = New PointF(DataGridView1.Item(1, 0).FormattedValue, DataGridView1.Item(2, 0).FormattedValue)
+            newslabregion.Point2 = New PointF(DataGridView1.Item(1, 1).FormattedValue, DataGridView1.Item(2, 1).FormattedValue)
+            newslabregion.Point3 = New PointF(DataGridView1.Item(1, 2).FormattedValue, DataGridView1.Item(2, 2).FormattedValue)
+            newslabregion.Point4 = New PointF(DataGridView1.Item(1, 3).FormattedValue, DataGridView1.Item(2, 3).FormattedValue)
         Catch ex As Exception
             MsgBox("Please draw a region or define its co-ordinates first.", MsgBoxStyle.OkOnly, "PLDesign")
             Exit Sub
@@ -63,6 +66,10 @@ Public Class Create_slab_design_region
             ' Assigning Val's Double to Integer rounds half to even, so "2.5" gives 2.
             Dim n1 As Integer = Val(TextBox1.Text)
             Dim n2 As Integer = Val(TextBox2.Text)
+            If n1 < 1 And n2 < 1 Then
+                MsgBox("Please enter the number of strips.", MsgBoxStyle.OkOnly, "PLDesign")
+                Exit Sub
+            End If
             newslabregion.n1 = n1
             newslabregion.n2 = n2
             Dim dist1 As Double = Math.Sqrt((newslabregion.Point2.Y - newslabregion.Point1.Y) ^ 2 + (newslabregion.Point2.X - newslabregion.Point1.X) ^ 2)
