@@ -214,7 +214,7 @@ Public Class Define_reinforcement_details
                     Dim dx As Double
                     ' This spreads the bars evenly from rebarminX to rebarmaxX. With 3 bars, dx is
                     ' half that span.
-                    dx = (rebarmaxX - rebarminX) / (i.NoOfBars - 1)
+                    If i.NoOfBars > 1 Then dx = (rebarmaxX - rebarminX) / (i.NoOfBars - 1)
                     For IQX As Integer = 0 To i.NoOfBars - 1
                         Dim barPointx As Single = rebarminX + IQX * dx
                         Dim barPointy As Single = rebarmminY
@@ -231,7 +231,7 @@ Public Class Define_reinforcement_details
                         ' here is the offset from the bottom cover.
                         Dim rebarmaxY As Single = 210 - (mySection.Cover + maxstirrupdiameter + i.depth) * myscale
                         Dim dx As Double
-                        dx = (rebarmaxX - rebarminX) / (i.NoOfBars - 1)
+                        If i.NoOfBars > 1 Then dx = (rebarmaxX - rebarminX) / (i.NoOfBars - 1)
                         For IQX As Integer = 0 To i.NoOfBars - 1
                             Dim barPointx As Single = rebarminX + IQX * dx
                             ' DrawEllipse takes the top-left corner, so one diameter is subtracted
@@ -261,7 +261,8 @@ Public Class Define_reinforcement_details
                 ' This step is negative, so the legs are drawn from the right edge toward the
                 ' left. For example, a width of 200 at scale 1/3 with 3 legs spans 66.7 pixels
                 ' with a step of -33.3.
-                Dim drst As Double = (stirmminX - stirmaxX) / (i.NoOfLegs - 1)
+                Dim drst As Double = 0
+                If i.NoOfLegs > 1 Then drst = (stirmminX - stirmaxX) / (i.NoOfLegs - 1)
 
                 For IQX As Integer = 0 To i.NoOfLegs - 1
                     Dim stirPoints(1) As PointF
@@ -306,6 +307,10 @@ Public Class Define_reinforcement_details
         Catch ex As Exception
         End Try
 
+        myGraph.Dispose()
+        myblackPen.Dispose()
+        myredPen.Dispose()
+        stirrupblackPen.Dispose()
     End Sub
 
     ''' <summary>
