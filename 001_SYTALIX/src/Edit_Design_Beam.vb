@@ -41,9 +41,11 @@ Public Class Edit_Design_Beam
         Dim bindex As Integer = ListBox1.SelectedIndex
         Try
             ' ListBox1 is bound to SmartBeams, so its selected index picks the same beam.
-            Dim x As New Define_beam_design_regions(childform.SmartBeams(bindex))
-            x.ShowDialog()
+            Using x As New Define_beam_design_regions(childform.SmartBeams(bindex))
+                x.ShowDialog()
+            End Using
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 End Class
