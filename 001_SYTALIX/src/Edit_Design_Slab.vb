@@ -178,17 +178,17 @@ Public Class Edit_Design_Slab
             slope = DirectCast(DesignSlabAreasListBindingSource.Current, Object).Strip.Slope
             ' For a strip with slope 0, -1 / 0 evaluates to -Infinity in Double, so Atan returns
             ' -pi/2 and no exception is raised. A horizontal strip of width 2 then puts sp0 at
-            ' sp1y + 1 and ep0 at sp1y - 1.
+            ' ep1y - 1 and ep0 at sp1y - 1.
             perpslope = (-1) / slope
             perpang = Math.Atan(perpslope)
             perpanga = Math.Atan(perpslope) + Math.PI / 4
             perpangs = Math.Atan(perpslope) - Math.PI / 4
-            sp0x = sp1x - SW / 2 * Math.Cos(perpang)
-            sp0y = sp1y - SW / 2 * Math.Sin(perpang)
+            sp0x = ep1x + SW / 2 * Math.Cos(perpang)
+            sp0y = ep1y + SW / 2 * Math.Sin(perpang)
             ep0x = sp1x + SW / 2 * Math.Cos(perpang)
             ep0y = sp1y + SW / 2 * Math.Sin(perpang)
-            ep1x = ep1x + SW / 2 * Math.Cos(perpang)
-            ep1y = ep1y + SW / 2 * Math.Sin(perpang)
+            ep1x = ep1x - SW / 2 * Math.Cos(perpang)
+            ep1y = ep1y - SW / 2 * Math.Sin(perpang)
             sp1x = sp1x - SW / 2 * Math.Cos(perpang)
             sp1y = sp1y - SW / 2 * Math.Sin(perpang)
         Else
