@@ -285,9 +285,9 @@ Public Class ExportResultsDialog
                         textline += beam.ToResult(0, index).ToString.PadRight(50) + vbTab
                         textline += beam.ToResult(1, index).ToString.PadRight(50) + vbTab
                         textline += beam.ToResult(2, index).ToString.PadRight(50) + vbTab
-                        textline += (-beam.ToResult(3, index).ToString.PadRight(50)) & vbTab
-                        textline += (-beam.ToResult(4, index).ToString.PadRight(50)) & vbTab
-                        textline += (-beam.ToResult(5, index).ToString.PadRight(50)) & vbNewLine
+                        textline += (-beam.ToResult(3, index)).ToString.PadRight(50) & vbTab
+                        textline += (-beam.ToResult(4, index)).ToString.PadRight(50) & vbTab
+                        textline += (-beam.ToResult(5, index)).ToString.PadRight(50) & vbNewLine
                     Next
 
                 Next
