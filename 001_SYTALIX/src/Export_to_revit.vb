@@ -122,7 +122,7 @@ Public Class Export_to_revit
             writerSlab.Close()
             'beams
             Dim strSaveLocation2 As String = saverFile.FileName + ".BRFMT"
-            Dim writer As New System.IO.StreamWriter(strSaveLocation2)
+            Using writer As New System.IO.StreamWriter(strSaveLocation2)
             writer.WriteLine(TextBox1.Text)
             writer.WriteLine(childform.SmartMaterials.Count) 'no of concrete materials
             For Each matSmart In childform.SmartMaterials
@@ -216,6 +216,7 @@ Public Class Export_to_revit
                 Next
             Next
             writer.Close()
+            End Using
         End If
         ' This runs whether or not a file was chosen, so cancelling the dialog also closes the
         ' window.
@@ -275,13 +276,14 @@ Public Class Export_to_revit
                             Dim myDim As String = mybeam.Widgth.ToString + " X " + mybeam.Depth.ToString
                             .value = myDim
                         End With
-                        ' Name and size are merged down over one row per design region. This
-                        ' matches the rows the region loop below advances.
-                        myCellRange = ws.Range(ws.Cells(rowCounter, 1), ws.Cells(rowCounter + mybeam.DesignRegions.Count - 1, 1))
+                        ' Name and size are merged down over one row per design region, and over
+                        ' a single row when the beam has none.
+                        Dim regionRows As Integer = Math.Max(1, mybeam.DesignRegions.Count)
+                        myCellRange = ws.Range(ws.Cells(rowCounter, 1), ws.Cells(rowCounter + regionRows - 1, 1))
                         myCellRange.Merge()
                         myCellRange.HorizontalAlignment = 3 'center
                         myCellRange.VerticalAlignment = 2 'center
-                        myCellRange = ws.Range(ws.Cells(rowCounter, 2), ws.Cells(rowCounter + mybeam.DesignRegions.Count - 1, 2))
+                        myCellRange = ws.Range(ws.Cells(rowCounter, 2), ws.Cells(rowCounter + regionRows - 1, 2))
                         myCellRange.Merge()
                         myCellRange.HorizontalAlignment = 3 'center
                         myCellRange.VerticalAlignment = 2 'center
@@ -342,6 +344,7 @@ Public Class Export_to_revit
                             'increase rowcounter
                             rowCounter += 1
                         Next
+                        If mybeam.DesignRegions.Count = 0 Then rowCounter += 1
 
                     Next
 
