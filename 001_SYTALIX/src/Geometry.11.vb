@@ -58,9 +58,10 @@ Partial Public Class Geometry
 
         Dim DirectoryReader As New FileIO.TextFieldParser(FilePath)
         Dim tempstring = DirectoryReader.ReadToEnd
+        DirectoryReader.Close()
         ' Splitting on vbCr leaves each following line starting with vbLf, which TrimStart removes
         ' below.
-        If tempstring.EndsWith(vbCrLf) Then tempstring.Remove(tempstring.Length - 2, 1)
+        If tempstring.EndsWith(vbCrLf) Then tempstring = tempstring.Remove(tempstring.Length - 2, 1)
         Dim splitstring = tempstring.Split(vbCr)
 
         Dim truesplit(), finalstring As String
@@ -87,6 +88,7 @@ Partial Public Class Geometry
 
         Dim DirectoryReader As New FileIO.TextFieldParser(FilePath)
         Dim tempstring = DirectoryReader.ReadToEnd
+        DirectoryReader.Close()
         If tempstring.EndsWith(vbCrLf) Then tempstring.Remove(tempstring.Length - 2, 1)
         Dim splitstring = tempstring.Split(vbCr)
 
@@ -213,7 +215,6 @@ Partial Public Class Geometry
             Dim periodarray As Char() = periodchar.ToCharArray
             Dim S1 As String = Nothing
             Dim S2 As String
-            Dim chars As Integer
 
 
             If IFRevit = 1 Then    ''''Check if PLDesign is run from Revit
@@ -226,10 +227,8 @@ Partial Public Class Geometry
                 S1 = S2
             End If
 
-            chars = S2.Length
-            ' Assumes a three-character extension: "X.lci" becomes "X.drp".
-            S2 = S2.Remove(chars - 3, 3)
-            S2 = S2 & ".drp"
+            ' "X.LC" or "X.lci" becomes "X.drp".
+            S2 = IO.Path.ChangeExtension(S2, "drp")
 
             If File.Exists(S2).Equals(True) Then File.Copy(S2, DirName)
 
@@ -241,6 +240,7 @@ Partial Public Class Geometry
             FileCopy(S1, P11)
             Dim LCINM0 As String = P11
 
+            Try
             FileOpen(1, LCINM0, OpenMode.Input, OpenAccess.Read)
             Dim FN1 As String = FilePart(S1, 1) 'from "XXX.lci" end up with "XXX"
             Dim FN3 As String = FilePart(S1, 3) 'from "C:\TEMP\PLPAK\BEAMS\Dtest.lci" end up with "C:\TEMP\PLPAK\BEAMS\"
@@ -348,6 +348,9 @@ Partial Public Class Geometry
 
                 C2 = C2 + 1
             End While
+            Finally
+                FileClose(1, 2, 3)
+            End Try
 
             If Me IsNot Nothing Then
 
@@ -367,6 +370,7 @@ Partial Public Class Geometry
 
                 Dim DirectoryReader As New FileIO.TextFieldParser(S1)
                 Dim tempstring = DirectoryReader.ReadToEnd
+                DirectoryReader.Close()
                 If tempstring.EndsWith(vbCrLf) Then tempstring.Remove(tempstring.Length - 2, 1)
                 Dim splitstring = tempstring.Split(vbCr)
 
@@ -377,11 +381,12 @@ Partial Public Class Geometry
                 ' Blank lines are skipped, so Cases can end up shorter than the count on the first
                 ' line.
                 For counter As Integer = 1 To nocases
-                    If splitstring(counter) <> "" Then
+                    If splitstring(counter).Trim() <> "" Then
                         Dim newcase As New Results.LoadCase
                         finalstring = System.Text.RegularExpressions.Regex.Replace(splitstring(counter), " {2,}", " ")
                         finalstring = finalstring.TrimStart
                         finalstring = finalstring.TrimEnd
+                        finalstring = Replace(finalstring, counter & " ", "")
                         newcase.Name = finalstring
 
                         Dim newpath As String = System.IO.Path.GetDirectoryName(S1)
@@ -412,13 +417,13 @@ Partial Public Class Geometry
                 childform.RereadBeamsGeo()
                 childform.RereadBeamsLocalResults()
             Catch myerror As Exception
-
+                MsgBox(myerror.Message)
             End Try
 
+            ' These run only after an import.
+            InitializeContours()
+            InitializeColumns()
         End If
-        ' These run even when the dialog was cancelled.
-        InitializeContours()
-        InitializeColumns()
         Me.casedialog = New CasesDialog(Cases)
         ' Removing the marker makes the next import use the dialog.
         If File.Exists("C:\Program Files\PLPAK\PLDesign\$revitdesign$") Then File.Delete("C:\Program Files\PLPAK\PLDesign\$revitdesign$")
