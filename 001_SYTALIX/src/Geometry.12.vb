@@ -24,10 +24,10 @@ Partial Public Class Geometry
 
         'store filename
         Dim str As String = Filename
-        ' Removes three characters starting at the last dot, then the directory part. For example,
+        ' Removes everything from the last dot on, then the directory part. For example,
         ' "C:\runs\a.xy" gives "a". With no dot in the name, LastIndexOf returns -1 and Remove
         ' throws.
-        str = str.Remove(str.LastIndexOf("."), 3)
+        str = str.Remove(str.LastIndexOf("."))
         str = str.Remove(0, str.LastIndexOfAny("\/".ToCharArray) + 1)
         'Write title File
         Me.Text = str
@@ -213,6 +213,7 @@ Partial Public Class Geometry
                     MultipleFormsAccess.theparentform.StatusProgressBar.Value = 100
                     FileClose(1) ' Close file.
                 Catch
+                    FileClose(1)
                     MessageBox.Show("An Error Occured.")
                 End Try
             End If
@@ -250,6 +251,7 @@ Partial Public Class Geometry
                     MultipleFormsAccess.theparentform.StatusProgressBar.Value = 100
                     FileClose(1) ' Close file.
                 Catch
+                    FileClose(1)
                     MessageBox.Show("An Error Occured.")
                 End Try
             End If
@@ -265,18 +267,20 @@ Partial Public Class Geometry
         Dim i, j, grHE, grVE As Integer
         Dim Spacing, gL, gH, gHes, gVes As Single
 
-        ' The reply is converted to Single. An empty or non-numeric reply fails here, outside the
-        ' Try.
-        Spacing = InputBox("Input Internal Points Grid size", "Spacing", "1")
+        ' The reply is converted to Single. An empty reply ends the command; a non-numeric reply
+        ' fails here, outside the Try.
+        Dim reply As String = InputBox("Input Internal Points Grid size", "Spacing", "1")
+        If reply = "" Then Exit Sub
+        Spacing = reply
 
         Try
-            ' If Compute fails, the extents keep their previous values.
+            ' If Compute fails, no grid is inserted.
             EXmax = MyDataset.Extreme_Points.Compute("MAX(ExPtsX)", "")
             EXmin = MyDataset.Extreme_Points.Compute("MIN(ExPtsX)", "")
             EYmax = MyDataset.Extreme_Points.Compute("MAX(ExPtsY)", "")
             EYmin = MyDataset.Extreme_Points.Compute("Min(ExPtsY)", "")
         Catch ex As Exception
-
+            Exit Sub
         End Try
 
         gL = EXmax - EXmin
@@ -375,6 +379,8 @@ Partial Public Class Geometry
                 End If
             End If
         Next
+        tmppath.Dispose()
+        apen.Dispose()
     End Sub
 
     Public Sub Repel(ByRef apoint As PointF, ByVal aline As Line, ByVal spacing As Single)
