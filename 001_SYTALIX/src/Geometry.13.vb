@@ -146,7 +146,7 @@ Partial Public Class Geometry
 
                 a1x = Xof(initialpoint.X) + newy
                 a1y = Yof(initialpoint.Y) + newx
-                mygraph.DrawString(apoint.Result(plotresult, j), myFont, Brushes.Blue, a2x, a2y)
+                mygraph.DrawString(apoint.Result(plotresult, j), myFont, Brushes.Blue, a1x, a1y)
             End If
         Next
     End Sub
@@ -225,7 +225,10 @@ Partial Public Class Geometry
                 Dim nextpoint As Results.SmartPoint = astrip.Points(pointindex + 1)
 
                 If previouspoint.IsInside = True And apoint.IsInside = True Then
-                    Dim length As Integer = CInt(barlength * previouspoint.Result(plotresult, index1) * factor1)
+                    Dim pindex1, pindex2 As Integer
+                    Dim pfactor1, pfactor2 As Double
+                    EnvelopeGoverning(previouspoint, plotresult, pindex1, pfactor1, pindex2, pfactor2)
+                    Dim length As Integer = CInt(barlength * previouspoint.Result(plotresult, pindex1) * pfactor1)
                     Dim newy As Integer = CInt(-length * sinalpha)
                     Dim newx As Integer = CInt(length * cosalpha)
 
@@ -242,7 +245,7 @@ Partial Public Class Geometry
                         mygraph.DrawString(apoint.Result(plotresult, index1) * factor1, myFont, Brushes.Blue, a2x, a2y)
                     End If
 
-                    length = CInt(barlength * previouspoint.Result(plotresult, index2) * factor2)
+                    length = CInt(barlength * previouspoint.Result(plotresult, pindex2) * pfactor2)
                     newy = CInt(-length * sinalpha)
                     newx = CInt(length * cosalpha)
 
@@ -263,12 +266,12 @@ Partial Public Class Geometry
                         Dim Pointsf(3) As PointF
                         a1x = Xof(previouspoint.X)
                         a1y = Yof(previouspoint.Y)
-                        length = CInt(barlength * previouspoint.Result(plotresult, index1) * factor1)
+                        length = CInt(barlength * previouspoint.Result(plotresult, pindex1) * pfactor1)
                         newy = CInt(-length * sinalpha)
                         newx = CInt(length * cosalpha)
                         Pointsf(0).X = a1x + newy
                         Pointsf(0).Y = a1y + newx
-                        length = CInt(barlength * previouspoint.Result(plotresult, index2) * factor2)
+                        length = CInt(barlength * previouspoint.Result(plotresult, pindex2) * pfactor2)
                         newy = CInt(-length * sinalpha)
                         newx = CInt(length * cosalpha)
                         Pointsf(3).X = a1x + newy
@@ -338,6 +341,26 @@ Partial Public Class Geometry
 
     End Sub
 
+    Private Sub EnvelopeGoverning(ByVal apoint As Results.SmartPoint, ByVal plotresult As Integer, ByRef index1 As Integer, ByRef factor1 As Double, ByRef index2 As Integer, ByRef factor2 As Double)
+        Dim Minval As Double = 10 ^ 9
+        Dim Maxval As Double = 10 ^ 9 * (-1)
+        factor1 = 0
+        factor2 = 0
+        For Each myloadcase As Results.factoredcase In childform.currentEnvelope.Loadcases
+            Dim aval As Double = apoint.Result(plotresult, Cases.IndexOf(myloadcase.Lcase)) * (myloadcase.factor)
+            If aval < Minval Then
+                Minval = aval
+                index1 = Cases.IndexOf(myloadcase.Lcase)
+                factor1 = myloadcase.factor
+            End If
+            If aval > Maxval Then
+                Maxval = aval
+                index2 = Cases.IndexOf(myloadcase.Lcase)
+                factor2 = myloadcase.factor
+            End If
+        Next
+    End Sub
+
     Friend Sub EnableContour(ByVal thiscontour As Results.Contour)
         For Each acontour As Results.Contour In SmartContours
 
@@ -376,8 +399,11 @@ Partial Public Class Geometry
         col.Add(Cases)
         col.Add(PunchAsms)
 
-        bformatter.Serialize(MyWriter.BaseStream, col)
-        MyWriter.Close()
+        Try
+            bformatter.Serialize(MyWriter.BaseStream, col)
+        Finally
+            MyWriter.Close()
+        End Try
     End Sub
 
     Friend Sub OpenDESResults(ByVal filename As String)
@@ -387,7 +413,11 @@ Partial Public Class Geometry
         MyReader = New System.IO.StreamReader(filename)
 
         Dim col As New Collection
-        col = CType(bformatter.Deserialize(MyReader.BaseStream), Collection)
+        Try
+            col = CType(bformatter.Deserialize(MyReader.BaseStream), Collection)
+        Finally
+            MyReader.Close()
+        End Try
 
         childform.SmartCodes.Clear()
         childform.SmartUnits.Clear()
