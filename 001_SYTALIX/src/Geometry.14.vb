@@ -3,6 +3,8 @@ Imports System.Math
 Partial Public Class Geometry
     Inherits System.Windows.Forms.Form
 
+    Private codeFileFailed As Boolean
+
     Friend Sub readBeamAssemblies()
         If ImportFileDialog.ShowDialog() = DialogResult.OK Then
             Dim fileName As String = ImportFileDialog.FileName
@@ -10,15 +12,15 @@ Partial Public Class Geometry
             Dim insertionpath As String = System.IO.Path.GetDirectoryName(fileName)
             Dim somedirs() As String = IO.Directory.GetDirectories(insertionpath)
             ' Only the first subdirectory of the chosen file's folder is searched for the cell
-            ' table, so that folder must contain at least one subdirectory.
-            insertionpath = somedirs(0)
+            ' table; without a subdirectory no table is read.
+            If somedirs.Length > 0 Then insertionpath = somedirs(0)
             insertionpath = insertionpath & "\$blog$"
             Dim noofelements As Integer = 0
             ' When the table file is absent, this one-row array of zeros is what gets stored in
             ' cellnoARRAY.
             Dim cellnoADR(noofelements, 1) As Integer
-            If IO.File.Exists(insertionpath) Then
-                Dim sr As New IO.StreamReader(insertionpath)
+            If somedirs.Length > 0 AndAlso IO.File.Exists(insertionpath) Then
+                Using sr As New IO.StreamReader(insertionpath)
                 noofelements = Val(sr.ReadLine)
                 ReDim cellnoADR(noofelements, 1)
                 i = 0
@@ -33,6 +35,7 @@ Partial Public Class Geometry
                     i = i + 1
                 Loop
                 sr.Close()
+                End Using
             End If
             MultipleFormsAccess.childform.cellnoARRAY = cellnoADR
             Dim sr2 As New IO.StreamReader(fileName)
@@ -84,8 +87,9 @@ Partial Public Class Geometry
 
                 Dim elements As New List(Of Integer)
                 Try
-                    ' Every "basm" in the full path is replaced, not just the extension.
-                    fileName = fileName.Replace("basm", "drp")
+                    ' Every "basm" in the file name is replaced, not just the extension; the folder
+                    ' part is kept.
+                    fileName = IO.Path.Combine(IO.Path.GetDirectoryName(fileName), IO.Path.GetFileName(fileName).Replace("basm", "drp"))
                     Dim srr3 As New IO.StreamReader(fileName)
                     Dim nodecount As Integer = 0
                     Dim totalelmentcount As Integer = CInt(Val(srr3.ReadLine))
@@ -115,6 +119,7 @@ Partial Public Class Geometry
                     Next
 
                 Catch ex As Exception
+                    MsgBox("Beam elements could not be read for " & beamName & ": " & ex.Message)
                 End Try
 
                 Dim NewBeam As New Results.DesignBeam(beamName, elements)
@@ -160,6 +165,7 @@ Partial Public Class Geometry
         ' The code file is written before the units check, so it exists even if the export stops
         ' below.
         CDFExporter()
+        If codeFileFailed Then Exit Sub
         Dim beamdesignpath As String = My.Application.Info.DirectoryPath & "\$BDD$"
         Dim LC As Double
         ' A missing force unit is caught here, before the design file is opened.
@@ -169,7 +175,7 @@ Partial Public Class Geometry
             MsgBox("Please define model units.")
             Exit Sub
         End Try
-        Dim BDW As New IO.StreamWriter(beamdesignpath)
+        Using BDW As New IO.StreamWriter(beamdesignpath)
 
         Dim noofcasesforenvestatic As Integer = 0
         For Each selectedBeam As Results.DesignBeam In MultipleFormsAccess.childform.SmartBeams
@@ -195,6 +201,8 @@ Partial Public Class Geometry
                 BDW.WriteLine(selectedBeam.Name)
                 BDW.WriteLine(selectedBeam.Widgth * childLength.ConvFactor)
                 BDW.WriteLine(selectedBeam.Depth * childLength.ConvFactor)
+                BDW.Flush()
+                Dim regionStart As Long = BDW.BaseStream.Position
                 Try
                     BDW.WriteLine(selectedBeam.DesignRegions.Count)
                     For Each csection As Results.BeamDesignRegion In selectedBeam.DesignRegions
@@ -313,13 +321,18 @@ Partial Public Class Geometry
                         End If
                     Next
                 Catch ex As Exception
-                    ' The 0 is appended after whatever lines this beam had already written.
+                    ' The region lines this beam had already written are dropped before the 0 is
+                    ' written.
+                    BDW.Flush()
+                    BDW.BaseStream.SetLength(regionStart)
+                    BDW.BaseStream.Position = regionStart
                     BDW.WriteLine(0)
                 End Try
             End If
         Next
 
         BDW.Close()
+        End Using
         ' The solver runs hidden. Results are read only after it exits. The path is joined with the
         ' system's separator: Mono looks for plbd's dlls beside the path it is started with.
         Dim bdp As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "plbd.exe")
@@ -331,7 +344,7 @@ Partial Public Class Geometry
         pbd.WaitForExit()
 
         Dim BDResults As String = My.Application.Info.DirectoryPath & "\$BDDR$"
-        Dim BDR As New IO.StreamReader(BDResults)
+        Using BDR As New IO.StreamReader(BDResults)
         ' The result file holds a count, then per beam a name and region count. Per region it
         ' holds a name and three status codes, each followed by values only when the code is 0.
         Dim cs As Integer = Val(BDR.ReadLine)
@@ -493,12 +506,14 @@ Partial Public Class Geometry
         Next
 
         BDR.Close()
+        End Using
 
     End Sub
 
     Friend Sub CDFExporter()
         Dim cdfpath As String = My.Application.Info.DirectoryPath & "\$CDF$"
         Dim CDF As New IO.StreamWriter(cdfpath)
+        codeFileFailed = False
         Try
             ' The code id is 1, 2 or 3, followed by its parameters. "ACI" writes four parameters
             ' and the others three. Any other name leaves the file empty.
@@ -525,6 +540,7 @@ Partial Public Class Geometry
             ' The file is still closed after this message, holding whatever was written before the
             ' failure.
             MsgBox("Please define the design code.")
+            codeFileFailed = True
         End Try
         CDF.Close()
     End Sub
