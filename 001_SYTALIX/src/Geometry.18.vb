@@ -54,7 +54,7 @@ Partial Public Class Geometry
                         Next
 
                         For Each l As Line In apasm.Asm.Columns(0).Lines
-                            If l.StartPointF.Y >= pointleft.Y And l.StartPointF.Y >= pointbot.Y And l.StartPointF.Y >= pointright.Y And l.StartPointF <> pointtop And l.StartPointF <> pointbot Then
+                            If l.StartPointF.Y >= pointleft.Y And l.StartPointF.Y >= pointbot.Y And l.StartPointF <> pointtop And l.StartPointF <> pointbot Then
                                 pointleft = l.StartPointF
                             End If
                         Next
@@ -198,12 +198,12 @@ Partial Public Class Geometry
                             v1 = CInt(childform.MyDataset.Cells(rowNumber)(2))
                             v2 = CInt(childform.MyDataset.Cells(rowNumber)(3))
                             Dim x0, y0 As Double
-                            x0 = (childform.MyDataset.Extreme_Points(v1 - 1)(0) + childform.MyDataset.Extreme_Points(v2 - 1)(0)) / 2
-                            y0 = (childform.MyDataset.Extreme_Points(v1 - 1)(1) + childform.MyDataset.Extreme_Points(v2 - 1)(1)) / 2
+                            x0 = childform.MyDataset.Extreme_Points(v1 - 1)(0)
+                            y0 = childform.MyDataset.Extreme_Points(v1 - 1)(1)
                             Dim r0 As Double = Math.Sqrt((childform.MyDataset.Extreme_Points(v1 - 1)(0) - childform.MyDataset.Extreme_Points(v2 - 1)(0)) ^ 2 + (childform.MyDataset.Extreme_Points(v1 - 1)(1) - childform.MyDataset.Extreme_Points(v2 - 1)(1)) ^ 2)
 
-                            Dim ppnt1 As New PointF(CSng(x0 + r0), CSng(y0))
-                            Dim ppnt2 As New PointF(CSng(x0 - r0), CSng(y0))
+                            Dim ppnt1 As New PointF(CSng(x0 + r0 + apasm.D * columnfactor), CSng(y0))
+                            Dim ppnt2 As New PointF(CSng(x0 - r0 - apasm.D * columnfactor), CSng(y0))
                             Dim p1 As New Line(ppnt1, ppnt2, 1)
                             Dim p2 As New Line(ppnt2, ppnt1, 1)
                             If i = 1 Then
@@ -457,8 +457,6 @@ Partial Public Class Geometry
                 e.Cancel = True
                 MsgBox("At Least one Window must be opened")
                 Exit Sub
-            Else
-                childForms.Remove(Me)
             End If
         End If
 
@@ -480,6 +478,10 @@ Partial Public Class Geometry
                 e.Cancel = True
 
         End Select
+
+        If Not e.Cancel AndAlso Not e.CloseReason = CloseReason.MdiFormClosing Then
+            childForms.Remove(Me)
+        End If
 
     End Sub
 
