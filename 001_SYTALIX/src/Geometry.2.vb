@@ -64,8 +64,10 @@ Partial Public Class Geometry
 
         ' All Draw calls below write into the off-screen buffer; it reaches Panel1 in one Render
         ' at the end. A new buffer is allocated on every paint.
-        mygraphics = Panel1.CreateGraphics()
-        myBuffer = myBufferContext.Allocate(mygraphics, New Rectangle(Panel1.Location.X, Panel1.Location.Y, Panel1.Width, Panel1.Height))
+        If myBuffer IsNot Nothing Then myBuffer.Dispose()
+        If mygraphics IsNot Nothing Then mygraphics.Dispose()
+        Dim panelGraphics As Graphics = Panel1.CreateGraphics()
+        myBuffer = myBufferContext.Allocate(panelGraphics, New Rectangle(Panel1.Location.X, Panel1.Location.Y, Panel1.Width, Panel1.Height))
         mygraphics = myBuffer.Graphics
         mygraphics.SmoothingMode = SmoothingMode.HighSpeed
 
@@ -232,7 +234,7 @@ Partial Public Class Geometry
 
         ' After this, mygraphics points at the panel itself, so anything mouse handlers draw
         ' between paints goes straight to the screen and is wiped by the next Paint.
-        mygraphics = Panel1.CreateGraphics()
+        mygraphics = panelGraphics
         myBuffer.Render(mygraphics)
     End Sub
 
@@ -541,11 +543,15 @@ Partial Public Class Geometry
                 p.AddLine(ScPoint(temppoint), ScPoint(MultipleFormsAccess.childform.TempDesRegionPoints.Item(mycount - 1)))
                 Dim pen As New Pen(Color.Black, 1)
                 mygraphics.DrawPath(pen, p)
+                pen.Dispose()
+                p.Dispose()
                 If mycount = 3 Then
                     Dim p2 As New GraphicsPath
                     p2.AddLine(ScPoint(temppoint), ScPoint(MultipleFormsAccess.childform.TempDesRegionPoints.Item(0)))
                     Dim pen2 As New Pen(Color.Black, 1)
                     mygraphics.DrawPath(pen2, p2)
+                    pen2.Dispose()
+                    p2.Dispose()
                     MultipleFormsAccess.childform.DrawingDesRegion2 = False
                     currAddW.ShowDialog()
                     Exit Sub
