@@ -34,6 +34,7 @@ Partial Public Class Geometry
             If rubberband Then
                 Dim graypen As New Pen(Color.Black, 3)
                 graypen.DashStyle = Drawing2D.DashStyle.Dot
+                graypen.Dispose()
                 mylastPoint = Panel1.PointToClient(Control.MousePosition)
                 lastPoint = ClipLastPoint(Control.MousePosition)
                 mywidth = Math.Abs(lastPoint.X - originalPoint.X)
@@ -82,8 +83,8 @@ Partial Public Class Geometry
     ''' on its own, so a point outside the corner box lands on its nearest edge.
     ''' </summary>
     Private Function ClipLastPoint(ByVal ScreenPoint) As Point
-        Dim TopleftCorner As Point = New Point(Panel1.PointToScreen(New Point(Panel1.Left, Panel1.Top)))
-        Dim BottomRightCorner As Point = New Point(Panel1.PointToScreen(New Point(Panel1.Right - 2, Panel1.Bottom - 2)))
+        Dim TopleftCorner As Point = New Point(Panel1.PointToScreen(New Point(0, 0)))
+        Dim BottomRightCorner As Point = New Point(Panel1.PointToScreen(New Point(Panel1.Width - 2, Panel1.Height - 2)))
         ' if inside the panel, returns Point as is
         If ScreenPoint.X > TopleftCorner.X And
            ScreenPoint.X < BottomRightCorner.X And
@@ -239,6 +240,8 @@ Partial Public Class Geometry
                     mygraphics.DrawLine(Pens.Black, X1, Y1, X2, Y2)
                 End If
             Next
+            f.Dispose()
+            mygraphics.Dispose()
         Else : MsgBox("Solve main contours first")
         End If
     End Sub
@@ -355,6 +358,9 @@ Partial Public Class Geometry
                             X2.Y = Yof(Start.Y) + 0.8 * deltay
 
                             mygraph.DrawLine(arrowpen, X1, X2)
+                            arrowpen.Dispose()
+                            arrowbrush.Dispose()
+                            myfont.Dispose()
                         End If
 
                         If myBeamsPlot.Show_Result Then
