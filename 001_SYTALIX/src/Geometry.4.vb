@@ -122,6 +122,9 @@ Partial Public Class Geometry
                             p4.X = Xof(p1.X) + 0.8 * dx
                             p4.Y = Yof(p1.Y) + 0.8 * dy
                             mygraph.DrawLine(directionPen, p3, p4)
+                            directionPen.Dispose()
+                            DirectionBrush.Dispose()
+                            directionFont.Dispose()
                         End If
                         'End show direction
                         'Now show results
@@ -155,13 +158,13 @@ Partial Public Class Geometry
                                 End If
 
                                 If val * lcase.factor < MinVal Then
-                                    MinVal = val
+                                    MinVal = val * lcase.factor
                                     buffer = Cases.IndexOf(lcase.Lcase)
                                     buffer1 = lcase.factor
                                 End If
 
-                                If val > MaxVal Then
-                                    MaxVal = val
+                                If val * lcase.factor > MaxVal Then
+                                    MaxVal = val * lcase.factor
                                     buffer2 = Cases.IndexOf(lcase.Lcase)
                                     buffer12 = lcase.factor
                                 End If
@@ -368,7 +371,7 @@ Partial Public Class Geometry
                     Y_f3 = Y_f2
 
                 Next
-                mygraph.DrawString(String.Format("{0:g3}", AllDataArray(3, GuideArray(4, i)).ToString), myFont, ElementsPen.Brush, X_ref, Yfref)
+                mygraph.DrawString(String.Format("{0:g3}", AllDataArray(3, GuideArray(4, i))), myFont, ElementsPen.Brush, X_ref, Yfref)
 
             End If
         Next
@@ -408,6 +411,7 @@ Partial Public Class Geometry
                     Dim rgn As Integer = oldGDI.CreatePolygonRgn(OpeningPoints, OpeningPoints.Length, 1)
                     ' Each opening is cut out of the contour region.
                     oldGDI.CombineRgn(rgn1, rgn1, rgn, oldGDI.CombineRgnStyles.RGN_DIFF)
+                    oldGDI.DeleteObject(rgn)
                 Next
 
                 Dim slabpoints(SlabPolygon.Lines.Count - 1) As Point
@@ -416,7 +420,9 @@ Partial Public Class Geometry
                 Next
                 ' Intersecting with the slab outline keeps the bands inside the slab even where
                 ' the contour polygon reaches beyond it.
-                oldGDI.CombineRgn(rgn1, rgn1, oldGDI.CreatePolygonRgn(slabpoints, slabpoints.Length, 1), oldGDI.CombineRgnStyles.RGN_AND)
+                Dim rgnSlab As Integer = oldGDI.CreatePolygonRgn(slabpoints, slabpoints.Length, 1)
+                oldGDI.CombineRgn(rgn1, rgn1, rgnSlab, oldGDI.CombineRgnStyles.RGN_AND)
+                oldGDI.DeleteObject(rgnSlab)
                 oldGDI.SelectObject(dc, oldGDI.GetStockObject(8))
                 oldGDI.SelectObject(dc, oldGDI.GetStockObject(18))
                 oldGDI.SelectClipRgn(dc, rgn1)
@@ -439,6 +445,7 @@ Partial Public Class Geometry
                 ' The clip region was set on the device context only, and this releases it back to
                 ' GDI+.
                 mygraph.ReleaseHdc()
+                oldGDI.DeleteObject(rgn1)
 
             End If
         Next
@@ -456,7 +463,7 @@ Partial Public Class Geometry
                 ' pixels in from the right edge, while the column legend sits at the left, so both
                 ' can show at once.
                 Dim rect As Rectangle = New Rectangle(Panel1.Width - 130, 10, 120, plotContour.Bands.Count * 20 + 40)
-                mygraph.DrawString(plotContour.CurrentVariable.ToString, myFont, New SolidBrush(Color.Black), Panel1.Width - 110, plotContour.Bands.Count * 20 + 25)
+                mygraph.DrawString(plotContour.CurrentVariable.ToString, myFont, Brushes.Black, Panel1.Width - 110, plotContour.Bands.Count * 20 + 25)
                 mygraph.DrawRectangle(gridpen, rect)
                 ' The half-transparent white lets the plot show through the legend box.
                 gridbrush.Color = Color.FromArgb(128, 255, 255, 255)
@@ -477,7 +484,7 @@ Partial Public Class Geometry
                     x2 = Panel1.Width - 80
                     y1 = (i + 2) * 20
                     mygraph.DrawLine(gridpen, x1, y1, x2, y1)
-                    mygraph.DrawString(String.Format("{0:g3}", legendLine.value), myFont, New SolidBrush(Color.Black), x2 + 10, y1 - myFont.Height / 2)
+                    mygraph.DrawString(String.Format("{0:g3}", legendLine.value), myFont, Brushes.Black, x2 + 10, y1 - myFont.Height / 2)
 
                 Next
 
@@ -486,7 +493,7 @@ Partial Public Class Geometry
         If myColumnPlot.Enabled And myColumnPlot.IsCalculated Then
             Dim x1, y1, x2 As Integer
             Dim rect As Rectangle = New Rectangle(10, 10, 110, myColumnPlot.Bands.Count * 20 + 40)
-            mygraph.DrawString(myColumnPlot.CurrentVariable.ToString, myFont, New SolidBrush(Color.Black), 30, myColumnPlot.Bands.Count * 20 + 25)
+            mygraph.DrawString(myColumnPlot.CurrentVariable.ToString, myFont, Brushes.Black, 30, myColumnPlot.Bands.Count * 20 + 25)
             mygraph.DrawRectangle(gridpen, rect)
             gridbrush.Color = Color.FromArgb(128, 255, 255, 255)
             mygraph.FillRectangle(gridbrush, rect)
@@ -506,12 +513,14 @@ Partial Public Class Geometry
                 mygraph.DrawLine(gridpen, x1, y1, x2, y1)
                 ' This legend rounds to 3 decimals, while the contour legend shows 3 significant
                 ' digits. So 0.00012 shows here as 0 and there as 0.00012.
-                mygraph.DrawString(Math.Round(legendLine.value, 3).ToString, myFont, New SolidBrush(Color.Black), x2 + 10, y1 - myFont.Height / 2)
+                mygraph.DrawString(Math.Round(legendLine.value, 3).ToString, myFont, Brushes.Black, x2 + 10, y1 - myFont.Height / 2)
 
 
             Next
 
         End If
+        gridpen.Dispose()
+        gridbrush.Dispose()
     End Sub
 
     Friend Sub DrawNodes(ByVal mygraph As System.Drawing.Graphics)

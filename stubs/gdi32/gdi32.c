@@ -1,6 +1,6 @@
 /* libgdi32.so: a stand-in for the GDI32.DLL functions SYTALIX calls (GraphicsObjects/GDI.vb:
-   BitBlt to print, regions and PolyPolygon for the contour and strip bands), mapped to this
-   library by the dllmap lines in SYTALIX.exe.config. Under Mono the HDC that Graphics.GetHdc
+   BitBlt to print, regions, DeleteObject and PolyPolygon for the contour and strip bands),
+   mapped to this library by the dllmap lines in SYTALIX.exe.config. Under Mono the HDC that Graphics.GetHdc
    gives is libgdiplus's own graphics, so each function does its drawing on it through
    libgdiplus's flat API; BitBlt copies pixels through the graphics' cairo context.
    Region handles are indexes into a table here; a DC's pen, brush, brush colour and clip
@@ -143,9 +143,11 @@ int CreatePolygonRgn(const POINT *points, int count, int fillMode)
 	int status = GdipCreateRegionPath(path, &rgn);
 	GdipDeletePath(path);
 	if (status != 0) return 0;
-	regions = realloc(regions, ++nregions * sizeof(GpRegion *));
-	regions[nregions - 1] = rgn;
-	return nregions;
+	int h = 0;
+	while (h < nregions && regions[h]) h++;
+	if (h == nregions) regions = realloc(regions, ++nregions * sizeof(GpRegion *));
+	regions[h] = rgn;
+	return h + 1;
 }
 
 /* Modes RGN_AND 1, RGN_OR 2, RGN_XOR 3, RGN_DIFF 4 are GDI+'s Intersect, Union, Xor and
@@ -169,6 +171,17 @@ int SelectClipRgn(int hdc, int rgn)
 	if (!rgn) return 2;
 	if (!region(rgn) || GdipCloneRegion(region(rgn), &dc->clip) != 0) return 0;
 	return 3;
+}
+
+/* Frees a region, whose handle is then reused; stock objects are not freed. A DC keeps its own
+   copy of its clip region. */
+int DeleteObject(int object)
+{
+	GpRegion *r = region(object);
+	if (!r) return object > STOCK;
+	GdipDeleteRegion(r);
+	regions[object - 1] = NULL;
+	return 1;
 }
 
 static const unsigned int stock_brushes[] = { 0xFFFFFF, 0xC0C0C0, 0x808080, 0x404040, 0x000000 };
