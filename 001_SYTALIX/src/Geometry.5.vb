@@ -281,7 +281,9 @@ Partial Public Class Geometry
             Next
             ' Combine mode 3 is RGN_XOR, which cuts each opening out of the contour area when it
             ' lies inside the main polygon.
-            GraphicsObjects.oldGDI.CombineRgn(OuterRgn, OuterRgn, GraphicsObjects.oldGDI.CreatePolygonRgn(pointsOp, pointsOp.Length, 1), 3)
+            Dim OpRgn As Integer = GraphicsObjects.oldGDI.CreatePolygonRgn(pointsOp, pointsOp.Length, 1)
+            GraphicsObjects.oldGDI.CombineRgn(OuterRgn, OuterRgn, OpRgn, 3)
+            GraphicsObjects.oldGDI.DeleteObject(OpRgn)
         Next
 
         Dim BoundPoints(SlabPolygon.Lines.Count - 1) As Point
@@ -290,7 +292,9 @@ Partial Public Class Geometry
         Next
         ' Combine mode 1 is RGN_AND, which trims the contour area to the slab outline so bands
         ' never spill past the slab edge.
-        GraphicsObjects.oldGDI.CombineRgn(OuterRgn, OuterRgn, GraphicsObjects.oldGDI.CreatePolygonRgn(BoundPoints, BoundPoints.Length, 1), 1)
+        Dim BoundRgn As Integer = GraphicsObjects.oldGDI.CreatePolygonRgn(BoundPoints, BoundPoints.Length, 1)
+        GraphicsObjects.oldGDI.CombineRgn(OuterRgn, OuterRgn, BoundRgn, 1)
+        GraphicsObjects.oldGDI.DeleteObject(BoundRgn)
         ' Stock object 8 is NULL_PEN, so the band triangles are filled with no outline and
         ' adjacent ones show no seams.
         GraphicsObjects.oldGDI.SelectObject(myWindowHandle, GraphicsObjects.oldGDI.GetStockObject(8))
@@ -315,6 +319,7 @@ Partial Public Class Geometry
         Next
         ' The HDC taken from GetHdc must be released before this Graphics is used again, so only
         ' raw GDI calls sit between the two.
+        GraphicsObjects.oldGDI.DeleteObject(OuterRgn)
         mygraph.ReleaseHdc()
     End Sub
     Friend Sub Drawelements(ByVal mygraph)
