@@ -46,6 +46,8 @@ Partial Public Class Geometry
         mygraphics.DrawLine(mypen, Xof(0), 0, Xof(0), Panel1.Height)
         'center lines y
         mygraphics.DrawLine(mypen, 0, Yof(0), Panel1.Width, Yof(0))
+        mypen.Dispose()
+        myb.Dispose()
     End Sub
 
     Friend Sub DrawSlabs(ByVal mygraph As Graphics)
@@ -215,6 +217,8 @@ Partial Public Class Geometry
                         mypt2.x = (pp2(0).X + pp2(1).X + pp2(2).X + pp2(3).X) / 4
                         mypt2.y = (pp2(0).Y + pp2(1).Y + pp2(2).Y + pp2(3).Y) / 4
                         mygraph.DrawString(ds.Name, myFont, mypen.Brush, mypt2.x, mypt2.y)
+                        path2.Dispose()
+                        mypen2.Dispose()
                     Next
 
 
@@ -293,6 +297,8 @@ Partial Public Class Geometry
                             mypt2.y = (pp2(0).Y + pp2(1).Y + pp2(2).Y + pp2(3).Y) / 4
                             ' The strip name is raised by 1.3 font heights, so myFont must be set.
                             mygraph.DrawString(s.Name, myFont, mypen.Brush, mypt2.x, mypt2.y - myFont.Height * 1.3)
+                            path2.Dispose()
+                            mypen2.Dispose()
 
                         Next s
                     Next da
@@ -300,6 +306,8 @@ Partial Public Class Geometry
                 End If
             End If
         Next SR
+        mypen.Dispose()
+        myb.Dispose()
 
     End Sub
 
