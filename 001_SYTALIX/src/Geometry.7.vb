@@ -155,10 +155,11 @@ Partial Public Class Geometry
                 ' same side, so they are placed next to each other in the polygon. Otherwise the
                 ' far end's pair is swapped. Example: a beam along X from (0,0),(0,1) to
                 ' (10,1),(10,0) has slope 0. The line from (0,0) to (10,1) has slope 0.1, so the
-                ' pair is swapped, giving (0,0),(0,1),(10,1),(10,0). When the beam slope is
-                ' infinite or NaN, the difference is NaN, the test is false, and the Else pairing
-                ' is used.
-                If Math.Abs(cBeamAngleTemp - cBeamAngle) < 0.001 Then
+                ' pair is swapped, giving (0,0),(0,1),(10,1),(10,0). For a beam steeper than 45°
+                ' the inverse slopes (dX/dY) are compared instead, so a vertical beam compares
+                ' zeros rather than infinite values.
+                If (Math.Abs(cBeamAngle) <= 1 AndAlso Math.Abs(cBeamAngleTemp - cBeamAngle) < 0.001) OrElse _
+                   (Math.Abs(cBeamAngle) > 1 AndAlso Math.Abs(1 / cBeamAngleTemp - 1 / cBeamAngle) < 0.001) Then
                     BeamEndOneOne = BeamExtPoints(0)
                     ' Needs at least two free corners at each end, or the list indexer throws.
                     ' Only the first two are used if more than two are found.
@@ -187,10 +188,13 @@ Partial Public Class Geometry
                 ' centred on it.
                 mypointtemp.x = (myRectF(0).X + myRectF(1).X + myRectF(2).X + myRectF(3).X) / 4
                 mypointtemp.y = (myRectF(0).Y + myRectF(1).Y + myRectF(2).Y + myRectF(3).Y) / 4
-                mygraph.DrawString(mybeam.Name, myFont, myPen.Brush, mypointtemp.x, mypointtemp.y)
+                mygraph.DrawString(mybeam.Name, myFont, Brushes.Black, mypointtemp.x, mypointtemp.y)
+                mypath.Dispose()
             End If
 
         Next
+        myBrush.Dispose()
+        myPen.Dispose()
     End Sub
 
 
@@ -252,7 +256,7 @@ Partial Public Class Geometry
                         mygraph.DrawPolygon(myPen, myRegionPoints)
                         ' The label sits 12 units above the stroke's second end in the coordinates
                         ' of mygraph.
-                        mygraph.DrawString(mysection.Name, myFont, myPen.Brush, myRegionPoints(1).X, myRegionPoints(1).Y - 12)
+                        mygraph.DrawString(mysection.Name, myFont, Brushes.Black, myRegionPoints(1).X, myRegionPoints(1).Y - 12)
                     Next
                 Catch ex As Exception
 
@@ -268,7 +272,7 @@ Partial Public Class Geometry
                         myBreakPoints1(1) = New Point(Xof(BeamBreak.BreakPtX + myNotationSize / 2 * Math.Cos(myBreakAngleOne)), _
                                                      Yof(BeamBreak.BreakPtY + myNotationSize / 2 * Math.Sin(myBreakAngleOne)))
                         mygraph.DrawPolygon(myPen, myBreakPoints1)
-                        mygraph.DrawString(BeamBreak.Name, myFont, myPen.Brush, myBreakPoints1(1).X, myBreakPoints1(1).Y - 12)
+                        mygraph.DrawString(BeamBreak.Name, myFont, Brushes.Black, myBreakPoints1(1).X, myBreakPoints1(1).Y - 12)
 
                         myBreakPoints2(0) = New Point(Xof(BeamBreak.BreakPtX - myNotationSize / 2 * Math.Cos(myBreakAngleTwo)), _
                                                      Yof(BeamBreak.BreakPtY - myNotationSize / 2 * Math.Sin(myBreakAngleTwo)))
@@ -282,10 +286,13 @@ Partial Public Class Geometry
 
 
                 Dim mypath As New Drawing2D.GraphicsPath
+                mypath.Dispose()
 
             End If
 
         Next
+        myBrush.Dispose()
+        myPen.Dispose()
     End Sub
 
 End Class
