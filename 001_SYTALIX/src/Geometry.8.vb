@@ -79,7 +79,7 @@ Partial Public Class Geometry
                 If Reactionsbool Then
                     Dim custm As Pointd = col.CG
                     ' The column number is its 1-based position in SmartColumns.
-                    mygraph.DrawString("Col. " & (SmartColumns.IndexOf(col) + 1), myFont, PlotPen.Brush, CType(Xof(custm.x), Single), CType(Yof(custm.y), Single))
+                    mygraph.DrawString("Col. " & (SmartColumns.IndexOf(col) + 1), myFont, Brushes.Black, CType(Xof(custm.x), Single), CType(Yof(custm.y), Single))
                     Dim mx As Single = col(ValueName.MX, Cases.IndexOf(CurrentCase))
                     Dim my As Single = col(ValueName.MY, Cases.IndexOf(CurrentCase))
                     Dim fz As Single = col(ValueName.FZ, Cases.IndexOf(CurrentCase))
@@ -95,12 +95,15 @@ Partial Public Class Geometry
 
                     ' The label lines sit 1.2 font sizes apart under the name; size 10 gives
                     ' offsets 12, 24 and 36.
-                    mygraph.DrawString("Mx= " & mx, myFont, PlotPen.Brush, CType(Xof(custm.x), Single), CType(Yof(custm.y) + myFont.Size * 1.2, Single))
-                    mygraph.DrawString("My= " & my, myFont, PlotPen.Brush, CType(Xof(custm.x), Single), CType(Yof(custm.y) + 2 * (myFont.Size * 1.2), Single))
-                    mygraph.DrawString("Fz= " & fz, myFont, PlotPen.Brush, CType(Xof(custm.x), Single), CType(Yof(custm.y) + 3 * (myFont.Size * 1.2), Single))
+                    mygraph.DrawString("Mx= " & mx, myFont, Brushes.Black, CType(Xof(custm.x), Single), CType(Yof(custm.y) + myFont.Size * 1.2, Single))
+                    mygraph.DrawString("My= " & my, myFont, Brushes.Black, CType(Xof(custm.x), Single), CType(Yof(custm.y) + 2 * (myFont.Size * 1.2), Single))
+                    mygraph.DrawString("Fz= " & fz, myFont, Brushes.Black, CType(Xof(custm.x), Single), CType(Yof(custm.y) + 3 * (myFont.Size * 1.2), Single))
 
                 End If
             Next
+            PlotBrush.Dispose()
+            PlotPen.Dispose()
+            p.Dispose()
             ' The result plot replaces the type and assembly drawing entirely.
             Exit Sub
         End If
@@ -122,19 +125,19 @@ Partial Public Class Geometry
                     Case 1
                         MyPen.DashStyle = DashStyle.Solid
                         MyPen.Width = 1.0F
-                        MyBrush = New SolidBrush(Color.FromArgb(FillAlpha, ColumnsFill))
+                        MyBrush.Color = Color.FromArgb(FillAlpha, ColumnsFill)
                     Case 0
                         MyPen.DashStyle = DashStyle.Dot
                         MyPen.Width = 3.0F
-                        MyBrush = New SolidBrush(Color.FromArgb(FillAlpha, ColumnsFill))
+                        MyBrush.Color = Color.FromArgb(FillAlpha, ColumnsFill)
                     Case -1
                         MyPen.DashStyle = DashStyle.Solid
                         MyPen.Width = 1.0F
-                        MyBrush = New SolidBrush(Color.FromArgb(FillAlpha, BeamsFill))
+                        MyBrush.Color = Color.FromArgb(FillAlpha, BeamsFill)
                     Case -2
                         MyPen.DashStyle = DashStyle.Dot
                         MyPen.Width = 3.0F
-                        MyBrush = New SolidBrush(Color.FromArgb(FillAlpha, BeamsFill))
+                        MyBrush.Color = Color.FromArgb(FillAlpha, BeamsFill)
                 End Select
                 ' Both corner fields at -1 mark a circle. Field 3 is the centre point and field 4
                 ' a point on the rim, both as 1-based indexes into Extreme_Points.
@@ -208,19 +211,19 @@ Partial Public Class Geometry
                         Case 1
                             MyPen.DashStyle = DashStyle.Solid
                             MyPen.Width = 1.0F
-                            MyBrush = New SolidBrush(Color.FromArgb(ICA, ICA, ICA, 60))
+                            MyBrush.Color = Color.FromArgb(ICA, ICA, ICA, 60)
                         Case 0
                             MyPen.DashStyle = DashStyle.Dot
                             MyPen.Width = 3.0F
-                            MyBrush = New SolidBrush(Color.FromArgb(ICA, ICA, ICA, 60))
+                            MyBrush.Color = Color.FromArgb(ICA, ICA, ICA, 60)
                         Case -1
                             MyPen.DashStyle = DashStyle.Solid
                             MyPen.Width = 1.0F
-                            MyBrush = New SolidBrush(Color.FromArgb(ICA, 50, 33, ICA))
+                            MyBrush.Color = Color.FromArgb(ICA, 50, 33, ICA)
                         Case -2
                             MyPen.DashStyle = DashStyle.Dot
                             MyPen.Width = 3.0F
-                            MyBrush = New SolidBrush(Color.FromArgb(ICA, 50, 33, ICA))
+                            MyBrush.Color = Color.FromArgb(ICA, 50, 33, ICA)
 
                     End Select
 
@@ -265,6 +268,8 @@ Partial Public Class Geometry
 
                 Next
             Next
+            MyBrush.Dispose()
+            MyPen.Dispose()
         Else
 
             ' The plain mode draws each element once with its type style and no assembly shading.
@@ -278,19 +283,19 @@ Partial Public Class Geometry
                     Case 1
                         MyPen.DashStyle = DashStyle.Solid
                         MyPen.Width = 1.0F
-                        MyBrush = New SolidBrush(Color.FromArgb(FillAlpha, ColumnsFill))
+                        MyBrush.Color = Color.FromArgb(FillAlpha, ColumnsFill)
                     Case 0
                         MyPen.DashStyle = DashStyle.Dot
                         MyPen.Width = 3.0F
-                        MyBrush = New SolidBrush(Color.FromArgb(FillAlpha, ColumnsFill))
+                        MyBrush.Color = Color.FromArgb(FillAlpha, ColumnsFill)
                     Case -1
                         MyPen.DashStyle = DashStyle.Solid
                         MyPen.Width = 1.0F
-                        MyBrush = New SolidBrush(Color.FromArgb(FillAlpha, BeamsFill))
+                        MyBrush.Color = Color.FromArgb(FillAlpha, BeamsFill)
                     Case -2
                         MyPen.DashStyle = DashStyle.Dot
                         MyPen.Width = 3.0F
-                        MyBrush = New SolidBrush(Color.FromArgb(FillAlpha, BeamsFill))
+                        MyBrush.Color = Color.FromArgb(FillAlpha, BeamsFill)
                 End Select
                 If MyDataset.Columns(i)(1) = -1 And MyDataset.Columns(i)(2) = -1 Then
                     N11 = MyDataset.Columns(i)(3)
@@ -330,6 +335,8 @@ Partial Public Class Geometry
                 End If
 
             Next
+            MyBrush.Dispose()
+            MyPen.Dispose()
         End If
     End Sub
 
