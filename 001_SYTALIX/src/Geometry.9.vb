@@ -36,7 +36,9 @@ Partial Public Class Geometry
                 C = 2 * System.Math.Sqrt(D ^ 2 + A ^ 2) 'xc+,yc-
                 B = Xof(MyDataset.Extreme_Points(J - 1)(0)) - C / 2
                 E = Yof(MyDataset.Extreme_Points(J - 1)(1)) - C / 2
-                mygraph.FillEllipse(ColorFill, B, E, C, C)
+                If FillCells Then
+                    mygraph.FillEllipse(ColorFill, B, E, C, C)
+                End If
                 mygraph.DrawEllipse(PenCells, B, E, C, C)
 
             Else
@@ -139,10 +141,10 @@ Partial Public Class Geometry
             If NumberofColumns = 1 Then
                 IndexMiddleColumn = Val(Acellsstring(NumberofColumns - 1)) - 1
             Else
-                ' Picks an entry from the comma-separated list of 1-based column numbers. CInt
-                ' rounds halves to even, so 2 columns give index 1, 3 give 2 and 5 give 2. For
-                ' "4,7,9" the column used is 9, which is row 8.
-                IndexMiddleColumn = Val(Acellsstring(CInt(NumberofColumns / 2))) - 1
+                ' Picks an entry from the comma-separated list of 1-based column numbers. Integer
+                ' division truncates, so 2 columns give index 1, 3 give 1 and 5 give 2. For
+                ' "4,7,9" the column used is 7, which is row 6.
+                IndexMiddleColumn = Val(Acellsstring(NumberofColumns \ 2)) - 1
             End If
 
 
@@ -183,6 +185,8 @@ Partial Public Class Geometry
                 mygraph.DrawString("My= " & mymy, myFont, PenCells.Brush, usepoint.X, usepoint.Y + 26)
                 mygraph.DrawString("F= " & myfz, myFont, PenCells.Brush, usepoint.X, usepoint.Y + 39)
             End If
+            ColorFill.Dispose()
+            PenCells.Dispose()
         Next
     End Sub
     Friend Sub zoomextents() 'zoom geometry into screen
@@ -232,8 +236,8 @@ Partial Public Class Geometry
         Dim mousecoordinates As System.Drawing.Point = System.Windows.Forms.Control.MousePosition
         ' Keeps the world point under the cursor fixed when scalefactor is multiplied by
         ' scaledelta. With screen = offset + x*scale, the new offset is offset*d + mouse*(1-d).
-        offsetX = offsetX * scaledelta + Me.PointToClient(mousecoordinates).X * (1 - scaledelta)
-        offsetY = offsetY * scaledelta + Me.PointToClient(mousecoordinates).Y * (1 - scaledelta)
+        offsetX = offsetX * scaledelta + Panel1.PointToClient(mousecoordinates).X * (1 - scaledelta)
+        offsetY = offsetY * scaledelta + Panel1.PointToClient(mousecoordinates).Y * (1 - scaledelta)
     End Sub
     Private Sub Panel1_MouseUp(sender As Object, e As MouseEventArgs) Handles Panel1.MouseUp
         If panning Then
@@ -250,8 +254,10 @@ Partial Public Class Geometry
             myheight = System.Math.Abs(mylastPoint.Y - myoriginalPoint.Y)
             ' Must run before getoffsetswindow, which expects scalefactor already enlarged and
             ' mywidth and myheight already set.
-            scalefactor = scalefactor * System.Math.Min(((Panel1.Width - 20) / mywidth), ((Panel1.Height - 20) / myheight))
-            getoffsetswindow()
+            If mywidth > 0 Or myheight > 0 Then
+                scalefactor = scalefactor * System.Math.Min(((Panel1.Width - 20) / mywidth), ((Panel1.Height - 20) / myheight))
+                getoffsetswindow()
+            End If
             zoomingwindow = False
             rubberband = False
             rubberbandrect.Width = 0
@@ -322,7 +328,9 @@ Partial Public Class Geometry
         rubberbandrect.Width = 0
         rubberbandrect.Height = 0
         ' Re-renders the buffer so any rubber band already drawn on the panel is wiped.
-        myBuffer.Render(Panel1.CreateGraphics)
+        Using panelGraphics As System.Drawing.Graphics = Panel1.CreateGraphics
+            myBuffer.Render(panelGraphics)
+        End Using
         Return
     End Sub
     Private Function mypoint(ByVal pscreen As Point)
