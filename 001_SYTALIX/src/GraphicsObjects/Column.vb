@@ -162,8 +162,8 @@ Namespace GraphicsObjects
         Get
             Summary = ""
             Summary += "Area: " & Math.Round(CalculatedArea, 3) & " m2" & vbNewLine
-            Summary += "Inertia @ X: " & Math.Round(InertiaX * 10000, 2) & " cm4" & vbNewLine
-            Summary += "Inertia @ Y: " & Math.Round(InertiaY * 10000, 2) & " cm4" & vbNewLine
+            Summary += "Inertia @ X: " & Math.Round(InertiaX * 100000000.0, 2) & " cm4" & vbNewLine
+            Summary += "Inertia @ Y: " & Math.Round(InertiaY * 100000000.0, 2) & " cm4" & vbNewLine
             Summary += "Height: " & Height & " m2" & vbNewLine
             Summary += "Material: " & Material.Name & vbNewLine
             Summary += "Condition: " & Condition.ToString
