@@ -239,6 +239,7 @@ Namespace GraphicsObjects
             Slope1 = (LineA.EndPoint.Y - LineA.StartPoint.Y) / (LineA.EndPoint.X - LineA.StartPoint.X)
             Slope2 = (LineB.EndPoint.Y - LineB.StartPoint.Y) / (LineB.EndPoint.X - LineB.StartPoint.X)
             X = (X1 * Slope1 - X3 * Slope2 - Y1 + Y3) / (Slope1 - Slope2)
+            If Single.IsInfinity(Slope2) Then X = X3
             If (X1 - X) * (X - LineA.EndPoint.X) > 0 Then
                 Return True
             Else
@@ -258,6 +259,7 @@ Namespace GraphicsObjects
             Slope1 = (Pt2.Y - Pt1.Y) / (Pt2.X - Pt1.X)
             Slope2 = (Pt4.Y - Pt3.Y) / (Pt4.X - Pt3.X)
             X = (X1 * Slope1 - X3 * Slope2 - Y1 + Y3) / (Slope1 - Slope2)
+            If Single.IsInfinity(Slope2) Then X = X3
             If (X1 - X) * (X - Pt2.X) > 0 Then
                 Return True
             Else
