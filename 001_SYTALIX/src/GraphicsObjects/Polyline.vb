@@ -183,10 +183,10 @@ Namespace GraphicsObjects
                         For i As Integer = 1 To 18
                             Dim theta1 As Double = Lin.Thetanode + dTheta * (i - 1)
                             Dim theta2 As Double = Lin.Thetanode + dTheta * (i)
-                            x1 = Lin.ArcCenter.X + Lin.Radius * Math.Cos(theta1)
-                            y1 = Lin.ArcCenter.Y + Lin.Radius * Math.Sin(theta1)
-                            x2 = Lin.ArcCenter.X + Lin.Radius * Math.Cos(theta2)
-                            y2 = Lin.ArcCenter.Y + Lin.Radius * Math.Sin(theta2)
+                            x1 = Lin.ArcCenter.X + Lin.Radius * Math.Cos(theta1) - xg
+                            y1 = Lin.ArcCenter.Y + Lin.Radius * Math.Sin(theta1) - yg
+                            x2 = Lin.ArcCenter.X + Lin.Radius * Math.Cos(theta2) - xg
+                            y2 = Lin.ArcCenter.Y + Lin.Radius * Math.Sin(theta2) - yg
                             inertia += (x1 - x2) * ((y1 ^ 3) + (y1 ^ 2 * y2) + (y1 * y2 ^ 2) + (y2 ^ 3))
                         Next
                     End If
@@ -222,10 +222,10 @@ Namespace GraphicsObjects
                         For i As Integer = 1 To 18
                             Dim theta1 As Double = Lin.Thetanode + dTheta * (i - 1)
                             Dim theta2 As Double = Lin.Thetanode + dTheta * (i)
-                            x1 = Lin.ArcCenter.X + Lin.Radius * Math.Cos(theta1)
-                            y1 = Lin.ArcCenter.Y + Lin.Radius * Math.Sin(theta1)
-                            x2 = Lin.ArcCenter.X + Lin.Radius * Math.Cos(theta2)
-                            y2 = Lin.ArcCenter.Y + Lin.Radius * Math.Sin(theta2)
+                            x1 = Lin.ArcCenter.X + Lin.Radius * Math.Cos(theta1) - xg
+                            y1 = Lin.ArcCenter.Y + Lin.Radius * Math.Sin(theta1) - yg
+                            x2 = Lin.ArcCenter.X + Lin.Radius * Math.Cos(theta2) - xg
+                            y2 = Lin.ArcCenter.Y + Lin.Radius * Math.Sin(theta2) - yg
                             inertia += (y2 - y1) * ((x1 ^ 3) + (x1 ^ 2 * x2) + (x2 ^ 2 * x1) + (x2 ^ 3))
                         Next
                     End If
@@ -260,10 +260,10 @@ Namespace GraphicsObjects
                         For i As Integer = 1 To 18
                             Dim theta1 As Double = Lin.Thetanode + dTheta * (i - 1)
                             Dim theta2 As Double = Lin.Thetanode + dTheta * (i)
-                            x1 = Lin.ArcCenter.X + Lin.Radius * Math.Cos(theta1)
-                            y1 = Lin.ArcCenter.Y + Lin.Radius * Math.Sin(theta1)
-                            x2 = Lin.ArcCenter.X + Lin.Radius * Math.Cos(theta2)
-                            y2 = Lin.ArcCenter.Y + Lin.Radius * Math.Sin(theta2)
+                            x1 = Lin.ArcCenter.X + Lin.Radius * Math.Cos(theta1) - xg
+                            y1 = Lin.ArcCenter.Y + Lin.Radius * Math.Sin(theta1) - yg
+                            x2 = Lin.ArcCenter.X + Lin.Radius * Math.Cos(theta2) - xg
+                            y2 = Lin.ArcCenter.Y + Lin.Radius * Math.Sin(theta2) - yg
                             inertia += (x1 - x2) * (x2 * (9 * y2 ^ 2 + 6 * y1 * y2 + 3 * y1 ^ 2) + x1 * (9 * y1 ^ 2 + 6 * y1 * y2 + 3 * y2 ^ 2))
                         Next
                     End If
