@@ -94,12 +94,12 @@ Public Class WallSupport
                 If acolumn.Condition = Column.ColumnCondition.Above_and_Below Then
                     acolumn.Kx = 8 * myMaterial.E * (acolumn.InertiaX + acolumn.Area * (acolumn.CG.y - CG.y) ^ 2) / acolumn.Height
                     acolumn.Ky = 8 * myMaterial.E * (acolumn.InertiaY + acolumn.Area * (acolumn.CG.x - CG.x) ^ 2) / acolumn.Height
-                    acolumn.K3 = 2 * myMaterial.E * Area / myHeight
+                    acolumn.K3 = 2 * myMaterial.E * acolumn.Area / myHeight
                 Else
                     ' Below only halves each term: 4EI/h and EA/h.
                     acolumn.Kx = 4 * myMaterial.E * (acolumn.InertiaX + acolumn.Area * (acolumn.CG.y - CG.y) ^ 2) / acolumn.Height
                     acolumn.Ky = 4 * myMaterial.E * (acolumn.InertiaY + acolumn.Area * (acolumn.CG.x - CG.x) ^ 2) / acolumn.Height
-                    acolumn.K3 = myMaterial.E * Area / myHeight
+                    acolumn.K3 = myMaterial.E * acolumn.Area / myHeight
                 End If
                 acoll.Add(acolumn)
             Next
