@@ -118,17 +118,17 @@ Public Class WallSupportAssembly
                     acolumn.calculatearea()
                     If acolumn.Condition = Column.ColumnCondition.Above_and_Below Then
                         ' Offsets are measured from the assembly CG, not the wall's. Both ends
-                        ' fixed gives 8EI/h, and K3 = 2EA/h uses the total area of all walls.
+                        ' fixed gives 8EI/h, and K3 = 2EA/h uses the column's own area.
                         acolumn.Kx = 8 * myMaterial.E * (acolumn.InertiaX + acolumn.Area * (acolumn.CG.y - CG.y) ^ 2) / acolumn.Height
                         acolumn.Ky = 8 * myMaterial.E * (acolumn.InertiaY + acolumn.Area * (acolumn.CG.x - CG.x) ^ 2) / acolumn.Height
-                        acolumn.K3 = 2 * myMaterial.E * Area / myHeight
+                        acolumn.K3 = 2 * myMaterial.E * acolumn.Area / myHeight
 
                     Else
-                        ' Below only gives 4EI/h and EA/h, with the same offsets and the same
-                        ' total area.
+                        ' Below only gives 4EI/h and EA/h, with the same offsets and the
+                        ' column's own area.
                         acolumn.Kx = 4 * myMaterial.E * (acolumn.InertiaX + acolumn.Area * (acolumn.CG.y - CG.y) ^ 2) / acolumn.Height
                         acolumn.Ky = 4 * myMaterial.E * (acolumn.InertiaY + acolumn.Area * (acolumn.CG.x - CG.x) ^ 2) / acolumn.Height
-                        acolumn.K3 = myMaterial.E * Area / myHeight
+                        acolumn.K3 = myMaterial.E * acolumn.Area / myHeight
 
                     End If
                     acoll.Add(acolumn)
