@@ -50,6 +50,7 @@ Partial Public Class Match_properties
         ' The slab chosen in ListBox1 is the source, and every slab selected in ListBox2 is a
         ' target. A slab selected in both lists just receives its own values.
         Dim sourceslab As Results.DesignSlab = ListBox1.SelectedItem
+        If sourceslab Is Nothing Then Exit Sub
         For Each lb1item As Results.DesignSlab In ListBox2.SelectedItems
 
             Dim varnum As Double = sourceslab.Thickness
@@ -144,7 +145,7 @@ Partial Public Class Match_properties
             ' Replace mode empties the target's breaks and regions first, so the copy rebuilds
             ' them instead of merging. A Nothing list just skips the Clear, and the Add fallbacks
             ' below create a fresh list.
-            If Me.RadioButton5.Checked Then
+            If Me.RadioButton5.Checked AndAlso lb1item IsNot sourcebeam Then
                 Try
                     lb1item.Breaks.Clear()
                 Catch ex As Exception
@@ -162,11 +163,13 @@ Partial Public Class Match_properties
             If Me.CheckBox28.Checked Then
                 For Each othersourcebreak As Results.BeamBreak In sourcebeam.Breaks
                     Dim isin As Integer = 0
-                    For Each othertargetbreak As Results.BeamBreak In lb1item.Breaks
-                        If othersourcebreak.Name = othertargetbreak.Name Then
-                            isin = 1
-                        End If
-                    Next
+                    If lb1item.Breaks IsNot Nothing Then
+                        For Each othertargetbreak As Results.BeamBreak In lb1item.Breaks
+                            If othersourcebreak.Name = othertargetbreak.Name Then
+                                isin = 1
+                            End If
+                        Next
+                    End If
                     'add break
                     If isin = 0 Then
                         ' The break keeps its relative position along the target beam. For
@@ -208,14 +211,15 @@ Partial Public Class Match_properties
                     Dim isin As Integer = 0
                     'break的问题--同名？---如果regions用的是同一条break，就会同名；如果不同名，就不存在是否不在了。
                     'break in target???
-                    For Each othertargetbreak As Results.BeamBreak In lb1item.Breaks
-                        ' A region is skipped when the target already has a break whose Name
-                        ' equals the region's Name. The target's existing regions are not
-                        ' consulted.
-                        If othersourceregion.Name = othertargetbreak.Name Then
-                            isin = 1
-                        End If
-                    Next
+                    If lb1item.DesignRegions IsNot Nothing Then
+                        For Each othertargetregion As Results.BeamDesignRegion In lb1item.DesignRegions
+                            ' A region is skipped when the target already has a region whose
+                            ' Name equals the source region's Name.
+                            If othersourceregion.Name = othertargetregion.Name Then
+                                isin = 1
+                            End If
+                        Next
+                    End If
                     'add region
                     If isin = 0 Then
                         Dim md As Results.BeamBreak
@@ -352,11 +356,11 @@ Partial Public Class Match_properties
         ' target already holds. Repeated copies therefore accumulate entries.
         For Each lb1item As Results.BeamDesignRegion In ListBox5.SelectedItems
             If Me.RadioButton7.Checked Then
-                ' These three Clears share one Try. If ReinforcementLayers is Nothing, Stirrups
-                ' and LongBars are not cleared either.
+                ' These three Clears share one Try. A list that is Nothing is skipped, so the
+                ' others are still cleared.
                 Try
-                    lb1item.ReinforcementLayers.Clear()
-                    lb1item.Stirrups.Clear()
+                    If lb1item.ReinforcementLayers IsNot Nothing Then lb1item.ReinforcementLayers.Clear()
+                    If lb1item.Stirrups IsNot Nothing Then lb1item.Stirrups.Clear()
                     lb1item.LongBars.Clear()
                 Catch ex As Exception
                 End Try
@@ -447,14 +451,15 @@ Partial Public Class Match_properties
 
     ''' <summary>
     ''' This sets up the cascade breaks → regions → region properties. Regions need breaks, and
-    ''' region properties are only applied while regions are being copied. Only Enabled is changed
-    ''' here; Checked states are left as they are.
+    ''' region properties are only applied while regions are being copied. Regions are unchecked
+    ''' when breaks are off; otherwise only Enabled is changed here.
     ''' </summary>
     Private Sub refreshchecks()
         If Me.CheckBox28.Checked = True Then
             Me.CheckBox12.Enabled = True
         Else
             Me.CheckBox12.Enabled = False
+            Me.CheckBox12.Checked = False
             Me.CheckBox29.Enabled = False
         End If
         If Me.CheckBox12.Checked = True Then
