@@ -163,8 +163,10 @@ Partial Public Class Parent
     ''' </summary>
     Private Sub Parent_MdiChildActivate(ByVal sender As Object, ByVal e As EventArgs) Handles Me.MdiChildActivate
         childform = ActiveMdiChild
-        UpdateToolBars()
-        UpdateStatus()
+        If childform IsNot Nothing Then
+            UpdateToolBars()
+            UpdateStatus()
+        End If
     End Sub
 
     ''' <summary>
