@@ -44,6 +44,8 @@ Partial Public Class Parent
 		' Drawn at 0,0 in page coordinates. After Page Setup sets OriginAtMargins, this point is
 		' the top-left margin rather than the paper corner.
 		e.Graphics.DrawImage(mymap, 0, 0)
+		graf.Dispose()
+		mymap.Dispose()
 	End Sub
 	Private Sub DrawIntPtsButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DrawIntPtsButton.Click
 		' This flips the child's flag on its own instead of copying Checked, so the button and the
@@ -483,11 +485,11 @@ Partial Public Class Parent
 		' The case name is shown even if the envelope lookup below fails.
 		Me.CaseStatusLabel.Text = acase
 		' Any exception while reading the envelope name, for example when no envelope is set, is
-		' swallowed. The envelope label then keeps its previous text.
+		' swallowed. The envelope label then shows None.
 		Try
 			EnvStatusLabel.Text = childform.currentEnvelope.name
 		Catch ex As Exception
-
+			EnvStatusLabel.Text = "None"
 		End Try
 	End Sub
 
