@@ -19,9 +19,15 @@ Public Class PathForm
         nrPTstrt = totalPTno
         FileOpen(1, pathname, OpenMode.Input)
         totalPathsNo = totalPathsNo + 1
-        Input(1, descriptor)
-        Input(1, sampletitle)
-        Input(1, samplelength)
+        Try
+            Input(1, descriptor)
+            Input(1, sampletitle)
+            Input(1, samplelength)
+        Catch
+            FileClose(1)
+            totalPathsNo = totalPathsNo - 1
+            Throw
+        End Try
         ' Points of all paths share AllDataArray. Each path owns the block nrPTstrt to nrPTend,
         ' recorded in GuideArray fields 1 and 2.
         totalPTno = totalPTno + samplelength
@@ -39,7 +45,9 @@ Public Class PathForm
         InfoArray(2, totalPathsNo - 1) = descriptor
         GuideArray(1, totalPathsNo - 1) = nrPTstrt
         GuideArray(2, totalPathsNo - 1) = nrPTend
+        Dim previousEnabled = GuideArray(3, CurrentPathNo)
         EnabledCheckBox.Checked = True
+        GuideArray(3, CurrentPathNo) = previousEnabled
         GuideArray(3, totalPathsNo - 1) = 1
         pathslist.Items.Add(InfoArray(2, totalPathsNo - 1))
 
@@ -47,11 +55,19 @@ Public Class PathForm
         PathPTnoTextBox.Text = nrPTend - nrPTstrt + 1
 
 
-        For counter = nrPTstrt To nrPTend
-            Input(1, AllDataArray(1, counter))
-            Input(1, AllDataArray(2, counter))
-            Input(1, AllDataArray(3, counter))
-        Next
+        Try
+            For counter = nrPTstrt To nrPTend
+                Input(1, AllDataArray(1, counter))
+                Input(1, AllDataArray(2, counter))
+                Input(1, AllDataArray(3, counter))
+            Next
+        Catch
+            FileClose(1)
+            totalPathsNo = totalPathsNo - 1
+            totalPTno = nrPTstrt
+            pathslist.Items.RemoveAt(pathslist.Items.Count - 1)
+            Throw
+        End Try
         FileClose(1)
 
         temp = 0
