@@ -320,7 +320,9 @@ Public Class BeamDesignRegion
         Get
             ' The getter resolves the load case through the stored index, so it follows whatever
             ' case sits at that list position now.
-            myMLoadcase = MultipleFormsAccess.childform.Cases(Me.LCindexMoment)
+            Dim Idx As Integer = Me.LCindexMoment
+            If Idx < 0 OrElse Idx >= MultipleFormsAccess.childform.Cases.Count Then Idx = 0
+            myMLoadcase = MultipleFormsAccess.childform.Cases(Idx)
             Return myMLoadcase
         End Get
         Set(value As LoadCase)
@@ -445,9 +447,9 @@ Public Class BeamDesignRegion
             Return RegStartBreak
         End Get
         Set(value As BeamBreak)
+            RegStartBreak = value
             SecPoint.X = StartBreak.BreakPtX
             SecPoint.Y = StartBreak.BreakPtY
-            RegStartBreak = value
         End Set
     End Property
     Property SectionPoint As PointF
