@@ -414,11 +414,11 @@ Public Class Contour
         myBands = New List(Of ContourBand)
         Dim bande1, bandefin As New ContourBand
 
-        ' With max equal to min the half-step is zero, so the end bands are placed at 0.99 and
-        ' 1.01 times the bounds instead.
+        ' With max equal to min the half-step is zero, so the end bands are placed one percent of
+        ' the bound's size below and above the bounds instead.
         If transition = 0 Then
-            bande1.Value = MinVal * 0.99
-            bandefin.Value = MaxVal * 1.01
+            bande1.Value = MinVal - Abs(MinVal) * 0.01F
+            bandefin.Value = MaxVal + Abs(MaxVal) * 0.01F
         Else
             bande1.Value = MinVal - transition / 2
             bandefin.Value = MaxVal + transition / 2
@@ -612,7 +612,7 @@ Public Class Contour
             facecenter = (atri.Points(0) + atri.Points(1) + atri.Points(2)) / 3
             Dim value As Single = facecenter.Result(CurrentVariable, CaseIndex)
             If (MaxVal - value) * (value - MinVal) <= 0 Then
-                If value > MaxVal And value > MinVal Then
+                If value >= MaxVal And value > MinVal Then
                     myBands(myBands.Count - 1).Tris.Add(atri)
                 Else
                     myBands.Item(0).Tris.Add(atri)
