@@ -29,7 +29,7 @@ Public Class ResultsLoadAssembly
         myasms = script
         ' Same comma and range script as ResultsAssembly, but numbers are kept as given and not
         ' checked against any column list.
-        Dim myIDs() As String = script.Split(",")
+        Dim myIDs() As String = script.Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
 
         For Each column In myIDs
             If column.Contains("-") Then
