@@ -65,7 +65,7 @@ Namespace Results
 
                 ' First check if the index represents a combination
                 Dim thecase As LoadCase = cases.Item(CaseIndex)
-                If thecase.IsaCombo Then
+                If thecase.IsaCombo AndAlso forceIndex <= 7 Then
 
                     ' Sum Up the results from combination entries
                     Dim sum As Single
@@ -843,9 +843,9 @@ Namespace Results
 
         Public Function ValueWithIn(ByVal Val1 As Single, ByVal Val2 As Single) As Boolean
 
-            ' The test is strict: an edge whose end equals the level, or whose ends are equal,
-            ' reports no crossing.
-            If (Val1 - myValue) * (myValue - Val2) > 0 Then
+            ' An end equal to the level counts as above it; an edge whose ends are equal reports
+            ' no crossing.
+            If (Val1 >= myValue) <> (Val2 >= myValue) Then
 
                 Return True
 
@@ -860,7 +860,7 @@ Namespace Results
             Dim myLines As New List(Of SYTALIX.GraphicsObjects.Line)
             ' Points are joined two by two, 0 to 1, 2 to 3, relying on the pairs added per
             ' triangle.
-            For i As Integer = 0 To myPoints.Count / 2 - 1
+            For i As Integer = 0 To myPoints.Count \ 2 - 1
                 Dim aLine As New SYTALIX.GraphicsObjects.Line
                 aLine.StartPoint.X = myPoints(2 * i).X
                 aLine.StartPoint.Y = myPoints(2 * i).Y
