@@ -13,7 +13,7 @@ Partial Public Class Geometry
     Friend Sub OpenResults(ByVal filename As String)
         '########### IMPORTING SMARTOBJECTS #################
         Dim formatter As New BinaryFormatter
-        Dim reader As New StreamReader(filename)
+        Using reader As New StreamReader(filename)
         Dim collection As New Collection
         collection = formatter.Deserialize(reader.BaseStream())
         Dim SmartPoints1 As List(Of SmartPoint) = collection(1)
@@ -89,7 +89,7 @@ Partial Public Class Geometry
             col.mycases = Cases
         Next
         isResultsLoaded = True
-        reader.Close()
+        End Using
     End Sub
     Private Sub ResultsContextMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResultsContextMenuItem.Click
         Dim MyResultsManager As New Results_Manager()
@@ -126,6 +126,7 @@ Partial Public Class Geometry
         Dim inputstring As String
         Dim QueryCollection1 As String()
         inputstring = myreader.ReadToEnd
+        myreader.Close()
         If inputstring.EndsWith(vbCrLf) Then
             inputstring.Remove(inputstring.Length - 2, 1)
         End If
@@ -160,6 +161,7 @@ Partial Public Class Geometry
                 Dim infostring As String
                 Dim i As Integer
                 infostring = reader1.ReadToEnd
+                reader1.Close()
                 If infostring.EndsWith(vbCrLf) Then
                     infostring.Remove(infostring.Length - 2, 1)
                 End If
@@ -177,6 +179,7 @@ Partial Public Class Geometry
                 local = filename + ".bfl"
                 reader1 = New Microsoft.VisualBasic.FileIO.TextFieldParser(local)
                 infostring = reader1.ReadToEnd
+                reader1.Close()
                 If infostring.EndsWith(vbCrLf) Then
                     infostring.Remove(infostring.Length - 2, 1)
                 End If
@@ -211,6 +214,7 @@ Partial Public Class Geometry
         Dim primaparte As String = ""
         Dim BasePath As String = A
         Dim px As Integer
+        Try
         FileSystem.FileOpen(1, BasePath, OpenMode.Input, OpenAccess.Read, OpenShare.[Default])
         Dim nome1 As String = FilePart(BasePath, 1)
         Dim nome2 As String = FilePart(BasePath, 3)
@@ -304,6 +308,7 @@ Partial Public Class Geometry
         Dim mycasefile As String = A
         myreader = New Microsoft.VisualBasic.FileIO.TextFieldParser(mycasefile)
         Dim infostring As String = myreader.ReadToEnd
+        myreader.Close()
         If infostring.EndsWith(vbCrLf) Then
             infostring.Remove(infostring.Length - 2, 1)
         End If
@@ -316,6 +321,7 @@ Partial Public Class Geometry
                 Dim name As String = System.Text.RegularExpressions.Regex.Replace(QueryCollection1(i), " {2,}", " ")
                 name = name.TrimStart()
                 name = name.TrimEnd()
+                name = Replace(name, i & " ", "")
                 newcase.Name = name
                 Dim currentpath As String = System.IO.Path.GetDirectoryName(mycasefile)
                 currentpath += newcase.InputPath
@@ -336,6 +342,9 @@ Partial Public Class Geometry
         InitializeContours()
         InitializeColumns()
         casedialog = New CasesDialog(Cases)
+        Finally
+            FileSystem.FileClose(1, 2, 3)
+        End Try
 
     End Sub
 
