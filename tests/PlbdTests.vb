@@ -51,7 +51,7 @@ Public Class PlbdTests
     <Fact>
     Public Sub AciDesignsInInchPoundAndRejectsSmallTorsion()
         Dim r = Design({2, 0.9, 0.75, 0.003, 0.005}, Beam)
-        Dim bw = 250 / 25.4, d = 500 / 25.4, fc = 25 / 0.0069, fy = 400 / 0.0069
+        Dim bw = 250 / 25.4, d = 500 / 25.4, fc = 25 / 0.00689476, fy = 400 / 0.00689476
         Dim steel = Function(m As Double)
                         Dim mud = m * 0.00885074579349056 * 0.9
                         Dim da = d - Math.Sqrt(d ^ 2 - 2 * mud / (0.85 * fc * 0.9 * bw))

@@ -28,14 +28,14 @@ Partial Public Class Form1
                 as_dback = asection.CoverTop / 25.4
                 as_dfront = asection.CoverBot / 25.4
                 Mu = -(asection.Moment1) * 0.00885074579349056
-                ' Istopp is flipped on the section itself and never restored. After an envelope
-                ' pass a later call on the same section starts from the opposite face.
+                ' Istopp is flipped on the section itself and restored after the last pass.
                 asection.Istopp = Not asection.Istopp
             End If
 
 
             If asection.SinglyRFdBool Then
-                Dim app As New Excel.ApplicationClass
+                Dim app As Excel.ApplicationClass
+                Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
                 Dim excel_file As String
                 Dim wb As Excel.Workbook
                 Dim ws As Excel.Worksheet
@@ -74,8 +74,8 @@ Partial Public Class Form1
                 'get all unit in correct sysem
                 Bw = Val(abeam.Breadth) / 25.4
                 D = Val(abeam.Depth) / 25.4
-                fcu = Val(asection.fcu) / 0.0069
-                fy = Val(asection.Fyield) / 0.0069
+                fcu = Val(asection.fcu) / 0.00689476
+                fy = Val(asection.Fyield) / 0.00689476
                 EC = Val(ACIEcmax)
                 ES = Val(ACIEsmin)
                 Phi = Val(ACIPhi)
@@ -95,7 +95,7 @@ Partial Public Class Form1
                     ws.Cells(23, 9).Value = Phi
                 End If
                 ' Stress-block depth from solving Mud = 0.85*fcu*Bw*Da*(D - Da/2)*Phi for Da. A
-                ' negative root term gives NaN; NaN > Ac is False, so the NaN reaches TotalAs.
+                ' negative root term gives NaN, which is treated as over reinforced below.
                 Da = D - ((D ^ 2) - 2 * Mud / (0.85 * fcu * Phi * Bw)) ^ 0.5
                 If toexport Then
                     ws.Cells(28, 5).Value = Da
@@ -138,7 +138,7 @@ Partial Public Class Form1
                 End If
 
                 ' With -2 set, no steel area is stored for this pass.
-                If Da > Ac Then
+                If Double.IsNaN(Da) OrElse Da > Ac Then
                     asection.ErrorFlexure = -2 'over reinforced
                 Else
                     TotalAs = Mud / (Phi * fy * (D - (Da / 2)))
@@ -218,11 +218,12 @@ Partial Public Class Form1
                     app = Nothing
                     For Each proc As Process In
                                     Process.GetProcessesByName("EXCEL")
-                        proc.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = proc.Id) Then proc.Kill()
                     Next
                 End If
             Else
-                Dim app As New Excel.ApplicationClass
+                Dim app As Excel.ApplicationClass
+                Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
                 Dim excel_file As String
                 Dim wb As Excel.Workbook
                 Dim ws As Excel.Worksheet
@@ -255,6 +256,7 @@ Partial Public Class Form1
                 Dim ESteel As Double
                 Dim Mud As Double
                 Dim Da, a, ybar, Ac, AsBot, At, As1max, Atot, AsTop, Asst As Double
+                Asst = 0
                 'get all unit in correct sysem
                 Bw = Val(abeam.Breadth) / 25.4
                 D = Val(abeam.Depth) / 25.4
@@ -342,7 +344,7 @@ Partial Public Class Form1
                     Asst = TCOMP / ((fses - 0.85 * fcu) * (D - as_dfront) * Phi)
                     AsTop = CCOMP / (fy * (D - (Ac / 2)) * Phi)
                     ASTENSION = TCOMP / (fy * (D - as_dfront) * Phi)
-                    AsBot = (AsTop + ASTENSION) * (25.4 ^ 2)
+                    AsBot = AsTop + ASTENSION
                     ' A forced-double section that reaches this branch is flagged -4. Its areas
                     ' still run through the minimum and maximum limits below.
                     If asection.IsForcedDouble Then
@@ -375,7 +377,7 @@ Partial Public Class Form1
                     ' reinforcement is forced. Otherwise Asst stays 0 and the top area is left
                     ' unchanged.
                     If asection.IsForcedDouble Then
-                        Asst = AsBot * Val(asection.Alpha)
+                        Asst = AsBot * Val(asection.Alpha) * (25.4 ^ 2)
                         AsBot = AsBot
                         asection.ErrorFlexure = 0
                     Else
@@ -421,6 +423,7 @@ Partial Public Class Form1
                 Else
                     AsBot = AsBot
                 End If
+                AsBot = AsBot * (25.4 ^ 2)
 
                 ' Istopp decides which face gets the tension steel (AsBot) and which gets the
                 ' compression steel (Asst).
@@ -443,14 +446,17 @@ Partial Public Class Form1
                     ws = Nothing
                     wb = Nothing
                     app = Nothing
-                    ' This ends every running EXCEL process on the machine, including workbooks
-                    ' the user opened outside this tool, not only the instance created here.
+                    ' This ends only EXCEL processes started after this section began, not the
+                    ' workbooks the user already had open.
                     For Each proc As Process In Process.GetProcessesByName("EXCEL")
-                        proc.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = proc.Id) Then proc.Kill()
                     Next
                 End If
             End If
         Next
+        If loads = 2 Then
+            asection.Istopp = Not asection.Istopp
+        End If
     End Sub
 
 End Class
