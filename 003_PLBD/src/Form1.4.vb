@@ -27,8 +27,8 @@ Partial Public Class Form1
         For sectypei = 1 To dSecType
 
             ' The second pass swaps the covers, designs for the negated Moment1 and flips Istopp,
-            ' so its steel goes to the opposite face. The flipped Istopp stays on asection after
-            ' the method returns.
+            ' so its steel goes to the opposite face. Istopp is flipped back after the loop
+            ' ends.
             If sectypei = 2 Then
                 cgs1 = asection.CoverTop
                 cgs2 = asection.CoverBot
@@ -326,8 +326,8 @@ Partial Public Class Form1
                     Dim A2bal = (kapp_using * (alphacc * (fc / gamc)) * b * d) / (fssc_easy - ((alphacc * fc) / gamc))
                     Dim A1bal = zbal_using * (alphacc * (fc / gamc)) * b * d / (fy / gams)
 
-                    ' In this branch only the sheet receives A1bal and A2bal; the steel areas on
-                    ' asection are not changed.
+                    ' In this branch an accepted section stores A1bal and A2bal on the faces
+                    ' chosen by Istopp.
                     If asection.IsForcedDouble Then
                         asection.ErrorFlexure = -4 'Not acceptable
 
@@ -336,6 +336,13 @@ Partial Public Class Form1
                         If toexport Then
                             EC2DesignWS.Cells(75, 10).Value = A2bal
                             EC2DesignWS.Cells(68, 10).Value = A1bal
+                        End If
+                        If asection.Istopp Then
+                            asection.BotSteelAreaMajor = Max(A1bal, asection.BotSteelAreaMajor)
+                            asection.TopSteelAreaMajor = Max(A2bal, asection.TopSteelAreaMajor)
+                        Else
+                            asection.BotSteelAreaMajor = Max(A2bal, asection.BotSteelAreaMajor)
+                            asection.TopSteelAreaMajor = Max(A1bal, asection.TopSteelAreaMajor)
                         End If
                     End If
 
@@ -413,6 +420,9 @@ Partial Public Class Form1
             End If
 
         Next
+
+        ' Put back the face flag that the second pass flipped.
+        If dSecType = 2 Then asection.Istopp = Not asection.Istopp
 
     End Sub
 
