@@ -65,7 +65,7 @@ Public Class PlbdTests
         ' S1 torsion 0 is below the cracking torsion: -12
         Expect(r, "1", "B1", "2",
                "S1", "0", 0, steel(100000000.0), "0", shear(100000.0), "-12",
-               "S2", "0", steel(150000000.0), 0, "0", shear(150000.0), "0", stir, stir / 1000 * 1100 * 240 / 400)
+               "S2", "0", steel(150000000.0), 0, "0", shear(150000.0), "0", stir, stir / 1000 * 2 * (150 + 450) * 240 / 400)
     End Sub
 
     <Fact>

@@ -13,7 +13,8 @@ Partial Public Class Form1
 
     Sub SolveACITorsion(ByVal abeam As DesignBeam, ByVal asection As designsection)
 
-        Dim ExcelApp As New Excel.Application
+        Dim ExcelApp As Excel.Application
+        Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
         Dim ExcelWb As Excel.Workbook
         Dim ExcelWs As Excel.Worksheet
 
@@ -42,6 +43,7 @@ Partial Public Class Form1
                 FileCopy(pathstr, pathtoexp)
             End If
 
+            ExcelApp = New Excel.Application
             ExcelWb = ExcelApp.Workbooks.Open(pathtoexp)
             ' The template must have a sheet named "sheet1", and pass must match its protection
             ' password.
@@ -106,8 +108,8 @@ Partial Public Class Form1
         Ag = (b - 2 * cover) * (h + cover - 2 * cover)
         Ph = 0.85 * Ag
         pcp = 2 * b + 2 * (h + cover)
-        ' This is a sum of sides, in mm. With the same numbers it is 2*220+2*420 = 1280.
-        Aoh = 2 * (b - 2 * cover) + 2 * (h - 2 * cover)
+        ' This is a sum of sides, in mm. With the same numbers it is 2*220+2*460 = 1360.
+        Aoh = 2 * (b - 2 * cover) + 2 * (h + cover - 2 * cover)
 
         If toexport Then
             ExcelWs.Cells(30, 4).Value = Acp
@@ -201,10 +203,10 @@ Partial Public Class Form1
             ExcelWb = Nothing
             ExcelApp = Nothing
 
-            ' This ends every process named EXCEL, including ones not started by this method.
+            ' This ends only EXCEL processes started after this method began.
             Dim p As Process
             For Each p In Process.GetProcessesByName("EXCEL")
-                p.Kill()
+                If Not excelsBefore.Any(Function(before) before.Id = p.Id) Then p.Kill()
             Next
         End If
 
@@ -212,7 +214,8 @@ Partial Public Class Form1
 
     Sub SolveECTorsion(ByVal abeam As DesignBeam, ByVal asection As designsection)
 
-        Dim ExcelApp As New Excel.Application
+        Dim ExcelApp As Excel.Application
+        Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
         Dim ExcelWb As Excel.Workbook
         Dim ExcelWs As Excel.Worksheet
 
@@ -236,6 +239,7 @@ Partial Public Class Form1
                 FileCopy(pathstr, pathtoexp)
             End If
 
+            ExcelApp = New Excel.Application
             ExcelWb = ExcelApp.Workbooks.Open(pathtoexp)
             ExcelWs = ExcelWb.Worksheets("sheet1")
 
@@ -387,7 +391,7 @@ Partial Public Class Form1
 
             Dim p As Process
             For Each p In Process.GetProcessesByName("EXCEL")
-                p.Kill()
+                If Not excelsBefore.Any(Function(before) before.Id = p.Id) Then p.Kill()
             Next
         End If
 
