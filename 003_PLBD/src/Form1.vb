@@ -214,6 +214,7 @@ jump:
             End Try
             PLDesign_run_log.ListBox1.Items.Add(l1 & "/" & NOB & "beams imported.")
         Next
+        BReader.Close()
 
     End Sub
 
