@@ -127,7 +127,7 @@ Public Class Form1
                     ' convert to inches
                     Dim B1in, B2in, bbin, fPsi, v1 As Double
 
-                    B1in = B1 / 25.4
+                    B1in = B1
                     B2in = B2 / 25.4
                     bbin = Bb / 25.4
                     ' Divides MPa by about 0.0069 MPa per psi, e.g. 30 MPa gives about 4348 psi;
