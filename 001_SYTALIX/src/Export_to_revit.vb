@@ -238,6 +238,7 @@ Public Class Export_to_revit
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
 
         Dim saverFile As New SaveFileDialog()
 
@@ -376,7 +377,7 @@ Public Class Export_to_revit
                     excel = Nothing
 
                     For Each myProcess As Process In Process.GetProcessesByName("EXCEL")
-                        myProcess.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = myProcess.Id) Then myProcess.Kill()
                     Next
 
                 Catch ex As Exception
@@ -519,7 +520,7 @@ Public Class Export_to_revit
                     excel = Nothing
 
                     For Each myProcess As Process In Process.GetProcessesByName("EXCEL")
-                        myProcess.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = myProcess.Id) Then myProcess.Kill()
                     Next
 
                 Catch ex As Exception
@@ -625,7 +626,7 @@ Public Class Export_to_revit
                     excel = Nothing
 
                     For Each myProcess As Process In Process.GetProcessesByName("EXCEL")
-                        myProcess.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = myProcess.Id) Then myProcess.Kill()
                     Next
 
                 Catch ex As Exception

@@ -254,6 +254,7 @@ Public Class Form1
     ''' face and direction. When export is on, one note is written per moment.
     ''' </summary>
     Public Sub SolveEC2(ByVal aslab2 As DesignSlab)
+        Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
         Dim MultipleMoment As Integer
         ' An mx2 of exactly 0 designs only mx and myy. Otherwise mx2 and myy2 are designed too,
         ' even when myy2 is 0. k = 1 and 3 are the major direction, 2 and 4 the minor.
@@ -525,7 +526,7 @@ Public Class Form1
                     Dim I As Integer = 0
                     While I < myprocesses.Length
                         Excel = myprocesses(I)
-                        Excel.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = Excel.Id) Then Excel.Kill()
                         I = I + 1
                     End While
 
@@ -800,7 +801,7 @@ Public Class Form1
                     Dim I As Integer = 0
                     While I < myprocesses.Length
                         Excel = myprocesses(I)
-                        Excel.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = Excel.Id) Then Excel.Kill()
                         I = I + 1
                     End While
                 End If
@@ -821,6 +822,7 @@ Public Class Form1
     ''' mm² where stored.
     ''' </summary>
     Public Sub SolveACI(ByVal aslab1 As DesignSlab)
+        Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
 
         Dim MultipleMoment As Integer
         ' Same moment selection as the EC2 routine: mx2 = 0 designs two moments, otherwise four.
@@ -1069,7 +1071,7 @@ Public Class Form1
                     Dim I As Integer = 0
                     While I < myprocesses.Length
                         Excel = myprocesses(I)
-                        Excel.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = Excel.Id) Then Excel.Kill()
                         I = I + 1
                     End While
                 End If
@@ -1326,7 +1328,7 @@ Public Class Form1
                     Dim I As Integer = 0
                     While I < myprocesses.Length
                         Excel = myprocesses(I)
-                        Excel.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = Excel.Id) Then Excel.Kill()
                         I = I + 1
                     End While
                 End If
@@ -1345,6 +1347,7 @@ Public Class Form1
     ''' bounded by the fy-dependent ratios.
     ''' </summary>
     Public Sub SolveECP(ByVal aslab As DesignSlab)
+        Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
 
         Dim MultipleMoment As Integer
         ' Same moment selection as the EC2 routine: mx2 = 0 designs two moments, otherwise four.
@@ -1633,7 +1636,7 @@ Public Class Form1
                     Dim I As Integer = 0
                     While I < myprocesses.Length
                         Excel = myprocesses(I)
-                        Excel.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = Excel.Id) Then Excel.Kill()
                         I = I + 1
                     End While
                 End If
@@ -1976,7 +1979,7 @@ Public Class Form1
                     Dim I As Integer = 0
                     While I < myprocesses.Length
                         Excel = myprocesses(I)
-                        Excel.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = Excel.Id) Then Excel.Kill()
                         I = I + 1
                     End While
                 End If

@@ -9,6 +9,7 @@ Partial Public Class Form1
     ''' ErrorFlexure, where 0 is a valid design and -1 to -5 mark the failed checks below.
     ''' </summary>
     Sub SolveECPFlexure(ByVal abeam As designobjects.DesignBeam, ByVal asection As designobjects.designsection)
+        Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
 
         ' Uses one pass for an ordinary section and two for an envelope section, so that both
         ' moment signs are designed.
@@ -206,7 +207,7 @@ Partial Public Class Form1
                     xlApp = Nothing
                     Dim p As System.Diagnostics.Process
                     For Each p In System.Diagnostics.Process.GetProcessesByName("EXCEL")
-                        p.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = p.Id) Then p.Kill()
                     Next
                 End If
 
@@ -401,7 +402,7 @@ Partial Public Class Form1
                     xlApp = Nothing
                     Dim p As System.Diagnostics.Process
                     For Each p In System.Diagnostics.Process.GetProcessesByName("EXCEL")
-                        p.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = p.Id) Then p.Kill()
                     Next
                 End If
 

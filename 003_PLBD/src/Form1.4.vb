@@ -8,6 +8,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Sub SolveECFlexure(ByVal abeam As designobjects.DesignBeam, ByVal asection As designobjects.designsection)
+        Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
 
         ' An envelope section runs the loop twice, once for each sign of moment; any other section
         ' runs it once.
@@ -195,9 +196,9 @@ Partial Public Class Form1
                     EC2Design = Nothing
 
                     Dim p As System.Diagnostics.Process
-                    ' This ends every process named EXCEL, not only the instance opened above.
+                    ' This ends only EXCEL processes started after this method began.
                     For Each p In System.Diagnostics.Process.GetProcessesByName("EXCEL")
-                        p.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = p.Id) Then p.Kill()
                     Next
                 End If
 
@@ -413,7 +414,7 @@ Partial Public Class Form1
 
                     Dim p As System.Diagnostics.Process
                     For Each p In System.Diagnostics.Process.GetProcessesByName("EXCEL")
-                        p.Kill()
+                        If Not excelsBefore.Any(Function(before) before.Id = p.Id) Then p.Kill()
                     Next
                 End If
 

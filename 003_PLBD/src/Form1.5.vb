@@ -4,6 +4,7 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 
 	Sub SolveECPShear(ByVal abeam As DesignBeam, ByVal asection As designsection)
+		Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
 		Dim ExcelApp As New Microsoft.Office.Interop.Excel.Application
 		Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
 		Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet
@@ -127,12 +128,13 @@ Partial Public Class Form1
 			Dim oProcess As System.Diagnostics.Process
 			Dim oProcessArray As System.Diagnostics.Process() = System.Diagnostics.Process.GetProcessesByName("EXCEL")
 			For Each oProcess In oProcessArray
-				oProcess.Kill()
+				If Not excelsBefore.Any(Function(before) before.Id = oProcess.Id) Then oProcess.Kill()
 			Next
 		End If
 	End Sub
 
 	Sub SolveACIShear(ByVal abeam As DesignBeam, ByVal asection As designsection)
+		Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
 		Dim ExcelApp As New Microsoft.Office.Interop.Excel.Application
 		Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
 		Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet
@@ -246,7 +248,7 @@ Partial Public Class Form1
 			Dim oProcess As System.Diagnostics.Process
 			Dim oProcessArray As System.Diagnostics.Process() = System.Diagnostics.Process.GetProcessesByName("EXCEL")
 			For Each oProcess In oProcessArray
-				oProcess.Kill()
+				If Not excelsBefore.Any(Function(before) before.Id = oProcess.Id) Then oProcess.Kill()
 			Next
 		End If
 	End Sub

@@ -10,6 +10,7 @@ Partial Public Class Form1
     ''' fills the shear sheet when toexport is set.
     ''' </summary>
     Public Sub SolveECShear(ByVal abeam As designobjects.DesignBeam, ByVal asection As designobjects.designsection)
+        Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
 
         '*******************************************************************************
         'housekeeping
@@ -142,7 +143,7 @@ Partial Public Class Form1
 
             Dim proc As Process
             For Each proc In Process.GetProcessesByName("EXCEL")
-                proc.Kill()
+                If Not excelsBefore.Any(Function(before) before.Id = proc.Id) Then proc.Kill()
             Next
         End If
 
@@ -155,6 +156,7 @@ Partial Public Class Form1
     ''' sets ErrorTorsion to -11 when the section stress is too high.
     ''' </summary>
     Public Sub SolveECPTorsion(ByVal abeam As designobjects.DesignBeam, ByVal asection As designobjects.designsection)
+        Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
 
 
         'prerequisite data
@@ -324,7 +326,7 @@ Partial Public Class Form1
 
             Dim proc As Process
             For Each proc In Process.GetProcessesByName("EXCEL")
-                proc.Kill()
+                If Not excelsBefore.Any(Function(before) before.Id = proc.Id) Then proc.Kill()
             Next
         End If
 
