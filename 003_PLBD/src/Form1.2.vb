@@ -40,7 +40,6 @@ Partial Public Class Form1
             If asection.SinglyRFdBool = True Then
 
                 Dim xlApp As Microsoft.Office.Interop.Excel.Application
-                xlApp = New Microsoft.Office.Interop.Excel.Application
                 Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
                 Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet
                 If toexport = True Then
@@ -214,7 +213,6 @@ Partial Public Class Form1
             Else
 
                 Dim xlApp As Microsoft.Office.Interop.Excel.Application
-                xlApp = New Microsoft.Office.Interop.Excel.Application
                 Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
                 Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet
                 If toexport = True Then

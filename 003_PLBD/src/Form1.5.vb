@@ -5,7 +5,7 @@ Partial Public Class Form1
 
 	Sub SolveECPShear(ByVal abeam As DesignBeam, ByVal asection As designsection)
 		Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
-		Dim ExcelApp As New Microsoft.Office.Interop.Excel.Application
+		Dim ExcelApp As Microsoft.Office.Interop.Excel.Application
 		Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
 		Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet
 
@@ -135,7 +135,7 @@ Partial Public Class Form1
 
 	Sub SolveACIShear(ByVal abeam As DesignBeam, ByVal asection As designsection)
 		Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
-		Dim ExcelApp As New Microsoft.Office.Interop.Excel.Application
+		Dim ExcelApp As Microsoft.Office.Interop.Excel.Application
 		Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
 		Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet
 
@@ -153,6 +153,7 @@ Partial Public Class Form1
 				FileCopy(mpath, templatepath)
 			End If
 
+			ExcelApp = New Microsoft.Office.Interop.Excel.Application
 			xlWorkBook = ExcelApp.Workbooks.Open(templatepath)
 			xlWorkSheet = CType(xlWorkBook.Worksheets("sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
 			xlWorkSheet.Unprotect(pass)

@@ -14,7 +14,7 @@ Partial Public Class Form1
 
         '*******************************************************************************
         'housekeeping
-        Dim xlapp As Excel.Application = New Excel.ApplicationClass
+        Dim xlapp As Excel.Application
         Dim thisworkbook As Excel.Workbook
         Dim thissheet As Excel.Worksheet
 
@@ -37,6 +37,7 @@ Partial Public Class Form1
             Else
                 FileCopy(tempfile, outputfile)
             End If
+            xlapp = New Excel.ApplicationClass
             thisworkbook = xlapp.Workbooks.Open(outputfile)
             ' The template must contain a sheet named "sheet1".
             thissheet = thisworkbook.Worksheets("sheet1")
@@ -165,7 +166,7 @@ Partial Public Class Form1
 
 
         'housekeeping
-        Dim xlapp As Excel.Application = New Excel.ApplicationClass
+        Dim xlapp As Excel.Application
         Dim thisworkbook As Excel.Workbook
         Dim thissheet As Excel.Worksheet
 
