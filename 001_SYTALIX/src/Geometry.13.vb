@@ -326,7 +326,7 @@ Partial Public Class Geometry
                 a1x = Xof(initialpoint.X) + newy
                 a1y = Yof(initialpoint.Y) + newx
 
-                mygraph.DrawString(apoint.Result(plotresult, index1) * factor1, myFont, Brushes.Blue, a2x, a2y)
+                mygraph.DrawString(apoint.Result(plotresult, index1) * factor1, myFont, Brushes.Blue, a1x, a1y)
 
                 length = CInt(barlength * initialpoint.Result(plotresult, index2) * factor2)
                 newy = CInt(-length * sinalpha)
@@ -335,7 +335,7 @@ Partial Public Class Geometry
                 a1x = Xof(initialpoint.X) + newy
                 a1y = Yof(initialpoint.Y) + newx
 
-                mygraph.DrawString(apoint.Result(plotresult, index2) * factor2, myFont, Brushes.Blue, a3x, a3y)
+                mygraph.DrawString(apoint.Result(plotresult, index2) * factor2, myFont, Brushes.Blue, a1x, a1y)
             End If
         Next
 

@@ -280,6 +280,7 @@ Partial Public Class Geometry
 
         '1.CDF TO *FCC
         CDFExporter()
+        If codeFileFailed Then Exit Sub
         '2.SDDs TO *SDD
         Dim sw As IO.StreamWriter
         Dim address As String = My.Application.Info.DirectoryPath

@@ -67,6 +67,7 @@ Partial Public Class Geometry
         run = System.IO.Path.GetDirectoryName(filename) & "\" & run & ".run"
         Dim rreader As New FileIO.TextFieldParser(run)
         Dim reader As String = rreader.ReadToEnd
+        rreader.Close()
 
         ' A leading "1" means the solver still has to run for design. A leading "2" means it has
         ' already run, and anything else is reported.
@@ -109,6 +110,7 @@ Partial Public Class Geometry
 
     Public Sub calculateBasicSteelMoment(ByVal mySlabArea As Results.DesignSlabArea)
         CDFExporter()
+        If codeFileFailed Then Exit Sub
         Dim PROPPath As String = My.Application.Info.DirectoryPath
         PROPPath += "\$PROP$"
         ' mcalc.exe reads this file from the application folder. The order is thickness, cover,
@@ -266,6 +268,7 @@ Partial Public Class Geometry
     Public Sub startPunchAnalysis()
 
         CDFExporter()
+        If codeFileFailed Then Exit Sub
         Dim numpunchs As Integer
         numpunchs = 0
 

@@ -316,7 +316,7 @@ Partial Public Class Geometry
         Dim CasesNo As Integer = QueryCollection1(0)
         Dim casefilename As String = System.IO.Path.GetFileNameWithoutExtension(mycasefile)
         For i = 1 To CasesNo
-            If QueryCollection1(i) <> "" Then
+            If QueryCollection1(i).Trim() <> "" Then
                 Dim newcase As New LoadCase
                 Dim name As String = System.Text.RegularExpressions.Regex.Replace(QueryCollection1(i), " {2,}", " ")
                 name = name.TrimStart()

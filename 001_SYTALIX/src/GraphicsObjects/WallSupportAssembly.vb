@@ -82,8 +82,8 @@ Public Class WallSupportAssembly
         Get
             Dim atext As String = ""
             atext &= "Area: " & Math.Round(Area, 3) & " m2" & vbCrLf
-            atext &= "Inertia @ X: " & Math.Round((InertiaX * 10 ^ 4), 2) & " cm4" & vbCrLf
-            atext &= "Inertia @ Y: " & Math.Round((InertiaY * 10 ^ 4), 2) & " cm4" & vbCrLf
+            atext &= "Inertia @ X: " & Math.Round((InertiaX * 10 ^ 8), 2) & " cm4" & vbCrLf
+            atext &= "Inertia @ Y: " & Math.Round((InertiaY * 10 ^ 8), 2) & " cm4" & vbCrLf
             atext &= "Height: " & Height & " m2" & vbCrLf
             atext &= "Material: " & Material.Name & vbCrLf
             atext &= "Condition: " & Condition.ToString

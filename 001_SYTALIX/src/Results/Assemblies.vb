@@ -27,7 +27,7 @@ Public Class ResultsAssembly
         ' Script is comma-separated 1-based column numbers, where "a-b" adds every column in the
         ' range in either order, so "5-3" adds 3, 4 and 5. Repeated numbers add the column again,
         ' and text that isn't a number or is out of range throws.
-        Dim myIDs() As String = script.Split(",")
+        Dim myIDs() As String = script.Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
 
         For Each column In myIDs
             If column.Contains("-") Then
@@ -104,7 +104,7 @@ Public Class ResultsAssembly
             ' The list is cleared before parsing, so a bad entry leaves only the columns added
             ' before it.
             Columns.Clear()
-            Dim myIDs() As String = tempID.Split(",")
+            Dim myIDs() As String = tempID.Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
 
             For Each column In myIDs
                 If column.Contains("-") Then

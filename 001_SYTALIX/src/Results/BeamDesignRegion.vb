@@ -334,7 +334,9 @@ Public Class BeamDesignRegion
     End Property
     Property LCShear As LoadCase
         Get
-            mySLoadcase = MultipleFormsAccess.childform.Cases(Me.LCindexShear)
+            Dim Idx As Integer = Me.LCindexShear
+            If Idx < 0 OrElse Idx >= MultipleFormsAccess.childform.Cases.Count Then Idx = 0
+            mySLoadcase = MultipleFormsAccess.childform.Cases(Idx)
             Return mySLoadcase
         End Get
         Set(value As LoadCase)
@@ -344,7 +346,9 @@ Public Class BeamDesignRegion
     End Property
     Property LCTorsion As LoadCase
         Get
-            myTLoadcase = MultipleFormsAccess.childform.Cases(Me.LCindexTorsion)
+            Dim Idx As Integer = Me.LCindexTorsion
+            If Idx < 0 OrElse Idx >= MultipleFormsAccess.childform.Cases.Count Then Idx = 0
+            myTLoadcase = MultipleFormsAccess.childform.Cases(Idx)
             Return myTLoadcase
         End Get
         Set(value As LoadCase)

@@ -304,8 +304,8 @@ Public Class ColumnPlot
         Dim bande1, bandefin As New ContourBand
 
         If transition = 0 Then
-            bande1.Value = MinVal * 0.99
-            bandefin.Value = MaxVal * 1.01
+            bande1.Value = MinVal - Abs(MinVal) * 0.01F
+            bandefin.Value = MaxVal + Abs(MaxVal) * 0.01F
         Else
             bande1.Value = MinVal - transition / 2
             bandefin.Value = MaxVal + transition / 2
