@@ -27,9 +27,8 @@ Partial Public Class Form1
         Dim i As Integer
         For i = 1 To limitstate
             ' The second pass mirrors the section: the covers swap, the moment is the negated
-            ' Moment1, and Istopp flips so the steel goes to the other face. The flip stays in
-            ' place after the method returns, so a later call on the same envelope section starts
-            ' from the inverted value.
+            ' Moment1, and Istopp flips so the steel goes to the other face. The flip is undone
+            ' after the last pass.
             If i = 2 Then
                 cb = asection.CoverTop
                 ct = asection.CoverBot
@@ -406,6 +405,8 @@ Partial Public Class Form1
 
             End If
         Next
+        ' Put back the face flag that the second pass flipped.
+        If limitstate = 2 Then asection.Istopp = Not asection.Istopp
 
     End Sub
 
