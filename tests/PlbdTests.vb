@@ -68,6 +68,32 @@ Public Class PlbdTests
                "S2", "0", steel(150000000.0), 0, "0", shear(150000.0), "0", stir, stir / 1000 * 2 * (150 + 450) * 240 / 400)
     End Sub
 
+    ' S1 forced doubly (alpha 0.5) below the block limit: the tension area and alpha times it, both
+    ' in mm2. S2 singly with a moment beyond the section (no real block depth): over reinforced, -2.
+    <Fact>
+    Public Sub AciDoublySectionAreasAreInMm2AndAMomentBeyondTheSectionIsFlagged()
+        Dim r = Design({2, 0.9, 0.75, 0.003, 0.005}, {1, "B1", 250, 500, 2,
+            "S1", 50, 40, 0, "F", 0.5, 25000, 200000, 400, 240, 25, 100000000.0, 100000.0, 0,
+            "S2", 50, 40, 1, "NF", 25000, 200000, 400, 240, 25, 1000000000.0, 100000.0, 0})
+        Dim bw = 250 / 25.4, d = 500 / 25.4, fc = 25 / 0.00689476, fy = 400 / 0.00689476
+        Dim mud = 100000000.0 * 0.00885074579349056 * 0.9
+        Dim need = mud / (0.9 * fy * (d - (d - Math.Sqrt(d ^ 2 - 2 * mud / (0.85 * fc * 0.9 * bw))) / 2))
+        Assert.Equal({"S1", "0"}, r.Skip(3).Take(2))
+        Assert.Equal(need * 0.5 * 25.4 ^ 2, Val(r(5)), 6)
+        Assert.Equal(Math.Max(need, Math.Max(200 / fy * bw * d, 3 * Math.Sqrt(fc) / fy * bw * d)) * 25.4 ^ 2, Val(r(6)), 6)
+        Assert.Equal({"S2", "-2"}, r.SkipWhile(Function(l) l <> "S2").Take(2))
+    End Sub
+
+    ' A doubly section not forced, with kbal (400 kN.m: 0.384) above kz (0.294): the tension and
+    ' compression areas are stored, tension on the top face as the EC2 routine does (Istopp False).
+    <Fact>
+    Public Sub Ec2DoublySectionBeyondTheSinglyLimitGetsBothFaces()
+        Dim r = Design({3, 1.5, 1.15, 0.0035}, {1, "B1", 250, 500, 1,
+            "S1", 50, 40, 0, "NF", 25000, 200000, 400, 240, 25, 400000000.0, 100000.0, 0})
+        Assert.Equal({"S1", "0"}, r.Skip(3).Take(2))
+        Assert.True(Val(r(5)) > Val(r(6)) AndAlso Val(r(6)) > 0, r(5) & " / " & r(6))
+    End Sub
+
     <Fact>
     Public Sub Ec2DesignsAndFlagsTorsionWithinCapacity()
         Dim r = Design({3, 1.5, 1.15, 0.0035}, Beam)

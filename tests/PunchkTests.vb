@@ -24,8 +24,18 @@ Public Class PunchkTests
     Public Sub AciWorksInPsiAndCapsNothingBelow10000Psi()
         Dim r = Check(2, 0.9, 0.75, 0.003, 0.005)
         Dim v1 = Math.Sqrt(30 / 0.0069)
-        ' B1 = 0.5 mm is 0.0197 in, so 2 + 4 / B1in is large; the rotation term 4 v1 governs
+        ' Beta1 0.5 gives 2 + 4 / 0.5 = 10; the rotation term 4 v1 governs
         Assert.Equal(0.75 * 4 * v1 * 0.0069, Val(r(2)), 9)
+    End Sub
+
+    ' Beta1 is the column's side ratio, not a length: 4 gives 2 + 4 / 4 = 3, below the rotation term's 4.
+    <Fact>
+    Public Sub AciSideRatioAboveTwoGoverns()
+        Dim folder = NewRunFolder()
+        WriteLines(folder, "$CDF$", 2, 0.9, 0.75, 0.003, 0.005)
+        WriteLines(folder, "$PUN$", 1, "C1", 4, 1.0, 2000, 4, 30, 0.01, 0.004, 0.5)
+        Run(folder, "punchk.exe")
+        Assert.Equal(0.75 * 3 * Math.Sqrt(30 / 0.0069) * 0.0069, Val(ReadLines(folder, "$PUNR$")(2)), 9)
     End Sub
 
     <Fact>

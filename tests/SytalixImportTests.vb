@@ -16,6 +16,26 @@ Public Class SytalixImportTests
              End Sub)
     End Sub
 
+    ' Import LC cancelled in a window that already holds a model adds no second main contour or
+    ' column set.
+    <Fact>
+    Public Sub ImportCancelledAfterAnImportAddsNothing()
+        OnUi(Sub()
+                 Dim model = ImportedExample()
+                 Dim before = {model.SmartContours.Count, model.SmartColumns.Count}
+                 Dim timer As New Timer With {.Interval = 50}
+                 AddHandler timer.Tick, Sub()
+                                            Dim shown = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Visible And f.Text = model.ImportFileDialog.Title)
+                                            If shown Is Nothing Then Return
+                                            timer.Stop()
+                                            shown.CancelButton.PerformClick()
+                                        End Sub
+                 timer.Start()
+                 SYTALIX.My.MyProject.Forms.Parent.ImportToolStripMenuItem.PerformClick()
+                 Assert.Equal(before, {model.SmartContours.Count, model.SmartColumns.Count})
+             End Sub)
+    End Sub
+
     <Fact>
     Public Sub CaseDialogPicksTheSecondCaseAndTheStatusBarShowsIt()
         OnUi(Sub()
