@@ -45,19 +45,19 @@ Partial Public Class Geometry
         p1.Y = aNode.y
         p2.X = aNode.x + 8
         p2.Y = aNode.y
-        mygraphics.DrawLine(New Pen(Color.Red, 1), p1, p2)
+        mygraphics.DrawLine(Pens.Red, p1, p2)
 
         p1.X = aNode.x - 8
         p1.Y = aNode.y - 8
         p2.X = aNode.x + 8
         p2.Y = aNode.y + 8
-        mygraphics.DrawLine(New Pen(Color.Red, 1), p1, p2)
+        mygraphics.DrawLine(Pens.Red, p1, p2)
 
         p1.X = aNode.x
         p1.Y = aNode.y - 8
         p2.X = aNode.x
         p2.Y = aNode.y + 8
-        mygraphics.DrawLine(New Pen(Color.Red, 1), p1, p2)
+        mygraphics.DrawLine(Pens.Red, p1, p2)
 
         p1.X = aNode.x - 8
         p1.Y = aNode.y + 8
@@ -76,19 +76,19 @@ Partial Public Class Geometry
         p1.Y = aNode.y
         p2.X = aNode.x + 8
         p2.Y = aNode.y
-        mygraphics.DrawLine(New Pen(Color.Red, 1), p1, p2)
+        mygraphics.DrawLine(Pens.Red, p1, p2)
 
         p1.X = aNode.x - 8
         p1.Y = aNode.y - 8
         p2.X = aNode.x + 8
         p2.Y = aNode.y + 8
-        mygraphics.DrawLine(New Pen(Color.Red, 1), p1, p2)
+        mygraphics.DrawLine(Pens.Red, p1, p2)
 
         p1.X = aNode.x
         p1.Y = aNode.y - 8
         p2.X = aNode.x
         p2.Y = aNode.y + 8
-        mygraphics.DrawLine(New Pen(Color.Red, 1), p1, p2)
+        mygraphics.DrawLine(Pens.Red, p1, p2)
 
         p1.X = aNode.x - 8
         p1.Y = aNode.y + 8

@@ -471,6 +471,7 @@ Partial Public Class Geometry
                         p.AddLine(ScPoint(i.StartPointF), ScPoint(i.EndPointF))
                     Next
                     mygraphics.DrawPath(System.Drawing.Pens.Black, p)
+                    p.Dispose()
             End Select
 
         End If
@@ -496,6 +497,8 @@ Partial Public Class Geometry
                 p.AddLine(ScPoint(temppoint), ScPoint(MultipleFormsAccess.childform.TempDesRegionPoints.Item(mycount - 1)))
                 Dim pen As New Pen(Color.Black, 1)
                 mygraphics.DrawPath(pen, p)
+                pen.Dispose()
+                p.Dispose()
                 ' mycount counts points before this click, so 3 means this is the fourth corner.
                 ' The region is always closed after four points and the dialog opens. Exit Sub
                 ' keeps any later mode in this handler from acting on the same click.
@@ -504,6 +507,8 @@ Partial Public Class Geometry
                     p2.AddLine(ScPoint(temppoint), ScPoint(MultipleFormsAccess.childform.TempDesRegionPoints.Item(0)))
                     Dim pen2 As New Pen(Color.Black, 1)
                     mygraphics.DrawPath(pen2, p2)
+                    pen2.Dispose()
+                    p2.Dispose()
                     DrawingDesRegion = False
                     showslabdesignregions()
                     Exit Sub
@@ -591,6 +596,7 @@ Partial Public Class Geometry
                     p.AddLine(ScPoint(k.StartPointF), ScPoint(k.EndPointF))
                 Next
                 mygraphics.DrawPath(System.Drawing.Pens.Black, p)
+                p.Dispose()
             End If
         End If
         If DrawingPunchSection2 = True Then
@@ -609,6 +615,7 @@ Partial Public Class Geometry
                     p.AddLine(ScPoint(k.StartPointF), ScPoint(k.EndPointF))
                 Next
                 mygraphics.DrawPath(System.Drawing.Pens.Black, p)
+                p.Dispose()
             End If
         End If
         If DrawingPunchB1 = True Then
@@ -626,6 +633,7 @@ Partial Public Class Geometry
                     Dim p As New GraphicsPath
                     p.AddLine(ScPoint(tempPunchB1(0)), ScPoint(tempPunchB1(1)))
                     mygraphics.DrawPath(System.Drawing.Pens.Black, p)
+                    p.Dispose()
                     Dim b As New GraphicsObjects.Line(tempPunchB1(0), tempPunchB1(1))
                     ActivePAsm.B1 = b.Length
                     DrawingPunchB1 = False
@@ -646,6 +654,7 @@ Partial Public Class Geometry
                     Dim p As New GraphicsPath
                     p.AddLine(ScPoint(tempPunchB2(0)), ScPoint(tempPunchB2(1)))
                     mygraphics.DrawPath(Pens.Black, p)
+                    p.Dispose()
                     Dim b As New GraphicsObjects.Line(tempPunchB2(0), tempPunchB2(1))
                     ActivePAsm.B2 = b.Length
                     DrawingPunchB2 = False

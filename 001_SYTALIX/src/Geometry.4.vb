@@ -390,7 +390,6 @@ Partial Public Class Geometry
                 ' draw whatever Bands they already hold.
                 If plotContour.Status = SolStatus.Solved Then If Not plotContour.ContoursCalcuated Then plotContour.Calculate(idx, Cases)
                 Dim p(2) As Point
-                Dim br As New SolidBrush(Color.Black)
                 ' GetHdc locks the Graphics, so no GDI+ call may be made on mygraph until
                 ' ReleaseHdc below. This is why the outline is drawn first and the bands go
                 ' through the raw device context. Every path through this block must reach

@@ -19,13 +19,15 @@ Partial Public Class Geometry
         mygraph.DrawLine(myArrowPen, Xaxis, Yaxis + 20, Xaxis, Yaxis - 80)
         mygraph.DrawString("X", myfont, Brushes.Black, Xaxis + 100, Yaxis - 10)
         mygraph.DrawString("Y", myfont, Brushes.Black, Xaxis - 10, Yaxis - 110)
+        myArrowPen.Dispose()
+        myBrush.Dispose()
+        myfont.Dispose()
 
     End Sub
     Friend Sub DrawElementsDir(ByVal mygraph)
         NE = MyDataset.Element_Connectivity.Count
         Dim StartPoint, EndPoint, NormStartPoint, NormEndPoint As PointF
         Dim dX, dY As Single
-        Dim myfont As New Font("Arial", 16)
         'Arrows and pens
         Dim myBrush As New SolidBrush(Color.FromArgb(128, 0, 0, 0))
         Dim myArrowPen As New Pen(myBrush, 7.0)
@@ -50,13 +52,14 @@ Partial Public Class Geometry
             NormEndPoint.Y = CSng(Yof(StartPoint.Y) + 0.8 * dY)
             mygraph.DrawLine(myArrowPen, NormStartPoint, NormEndPoint)
         Next
+        myArrowPen.Dispose()
+        myBrush.Dispose()
 
     End Sub
     Friend Sub DrawElementsNormals(ByVal mygraph)
         NE = MyDataset.Element_Connectivity.Count
         Dim StartPoint, EndPoint, NormStartPoint, NormEndPoint As PointF
         Dim dX, dY As Single
-        Dim myfont As New Font("Arial", 16)
         'Arrows and pens
         Dim myBrush As New SolidBrush(Color.FromArgb(128, 0, 0, 0))
         Dim myArrowPen As New Pen(myBrush, 5.0)
@@ -83,6 +86,8 @@ Partial Public Class Geometry
             NormEndPoint.Y = NormStartPoint.Y + PLeftY
             mygraph.DrawLine(myArrowPen, NormStartPoint, NormEndPoint)
         Next
+        myArrowPen.Dispose()
+        myBrush.Dispose()
 
     End Sub
 
@@ -135,7 +140,6 @@ Partial Public Class Geometry
     End Sub
 
     Friend Sub DrawPunchCRS(ByVal mygraph)
-        Dim Brush As New SolidBrush(Color.FromArgb(192, 192, 192))
         Dim myPen As New Pen(Color.Black, 1)
         Try
             For Each punch As Results.PunchingAssembly In PunchAsms
@@ -164,6 +168,7 @@ Partial Public Class Geometry
                 Next
                 myPen.DashStyle = Drawing2D.DashStyle.Dash
                 mygraph.DrawPath(myPen, Punchpath)
+                Punchpath.Dispose()
                 ' A failure on one outer section is swallowed, so the other assemblies still draw.
                 ' An error in an inner section stops the whole loop.
                 Try
@@ -190,6 +195,7 @@ Partial Public Class Geometry
 
                     myPen.DashStyle = Drawing2D.DashStyle.Solid
                     mygraph.DrawPath(myPen, Outerpath)
+                    Outerpath.Dispose()
                 Catch ee As Exception
 
                 End Try
@@ -197,6 +203,7 @@ Partial Public Class Geometry
         Catch ex As Exception
 
         End Try
+        myPen.Dispose()
         For Each punch In PunchAsms
             ' Check-point squares are drawn only for non-circular assemblies.
             If punch.iscircular = False Then
@@ -265,7 +272,6 @@ Partial Public Class Geometry
 
         Dim contourPoints(2) As Point
         Dim OuterRgn As Integer
-        Dim br As New SolidBrush(Color.Black)
         Dim myWindowHandle = mygraph.gethdc
         Dim Allpoints(ct.MainPolygon.Lines.Count - 1) As Point
         For i = 0 To ct.MainPolygon.Lines.Count - 1

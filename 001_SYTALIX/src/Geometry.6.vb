@@ -144,6 +144,7 @@ Partial Public Class Geometry
                     mygraph.DrawPolygon(mypen, pp)
                     mygraph.FillPath(myb, path)
                     mygraph.DrawPath(mypen, path)
+                    path.Dispose()
 
                     Dim mypt1 As New Pointd
                     ' The label starts at the average of the four corners. Corners (0,0), (100,0),
@@ -187,6 +188,7 @@ Partial Public Class Geometry
                     ' painted after this outline, so a fill can cover it.
                     mygraph.DrawPolygon(mypen, pp)
                     mygraph.DrawPath(mypen, path)
+                    path.Dispose()
 
                     Dim mypt1 As New Pointd
                     mypt1.x = (pp(0).X + pp(1).X + pp(2).X + pp(3).X) / 4
@@ -261,6 +263,7 @@ Partial Public Class Geometry
                 pp(3) = New Point(Xof(p4.X), Yof(p4.Y))
                 mygraph.DrawPolygon(mypen, pp)
                 mygraph.DrawPath(mypen, path)
+                path.Dispose()
 
                 Dim mypt1 As New Pointd
                 mypt1.x = (pp(0).X + pp(1).X + pp(2).X + pp(3).X) / 4
@@ -317,6 +320,8 @@ Partial Public Class Geometry
         mypen = New Pen(Color.Black, 1)
         mypen.DashStyle = Drawing2D.DashStyle.Solid
         mypen.Width = 1
+        mypen.Dispose()
+        myb.Dispose()
 
 
 

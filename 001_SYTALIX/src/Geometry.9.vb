@@ -60,6 +60,8 @@ Partial Public Class Geometry
 
 
         Next
+        ColorFill.Dispose()
+        PenCells.Dispose()
     End Sub
 
     Friend Sub DrawCellsInfo(ByVal mygraph As System.Drawing.Graphics) 'this function draws useful info
@@ -115,6 +117,8 @@ Partial Public Class Geometry
                 mygraph.DrawString("F= " & myfz, myFont, PenCells.Brush, usepoint.X, usepoint.Y + 39)
             End If
         Next
+        ColorFill.Dispose()
+        PenCells.Dispose()
     End Sub
     Friend Sub DrawAsmInfo(ByVal mygraph As System.Drawing.Graphics)   'this function draws useful info of Assemblies
         Dim I, J, K, L, M As Integer
