@@ -90,8 +90,9 @@ Public Class Assembly_Manager
 
         currentassembly = ResultsAssemblyBindingSource.Current
 
-        Dim export As New ExportResultsDialog(currentassembly)
-        export.ShowDialog()
+        Using export As New ExportResultsDialog(currentassembly)
+            export.ShowDialog()
+        End Using
         ' The export steps the group through the exported cases; the drawing shows this case.
         currentassembly.Currentcase = thecurrentcase
     End Sub
@@ -188,8 +189,9 @@ Public Class Assembly_Manager
     End Sub
 
     Private Sub ExportAllButton_Click(sender As Object, e As EventArgs) Handles ExportAllButton.Click
-        Dim export As New ExportResultsDialog(theassemblies)
-        export.ShowDialog()
+        Using export As New ExportResultsDialog(theassemblies)
+            export.ShowDialog()
+        End Using
         For Each localassembly As Results.ResultsAssembly In theassemblies
             localassembly.Currentcase = thecurrentcase
         Next

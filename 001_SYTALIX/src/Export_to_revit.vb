@@ -43,7 +43,7 @@ Public Class Export_to_revit
             ' The file is line based and read by position: level name, then slab count, then the
             ' per slab records, then the two covers. Any added or reordered line shifts everything
             ' after it.
-            Dim writerSlab As New System.IO.StreamWriter(strSaveLocation)
+            Using writerSlab As New System.IO.StreamWriter(strSaveLocation)
             writerSlab.WriteLine(TextBox1.Text)
 
             ' The slab count is written before the records, so it is summed in its own pass over
@@ -120,6 +120,7 @@ Public Class Export_to_revit
             writerSlab.WriteLine(MaxCover * childform.childLength.ConvFactor / 304.8)
             writerSlab.WriteLine(MaxCoverD * childform.childLength.ConvFactor / 304.8)
             writerSlab.Close()
+            End Using
             'beams
             Dim strSaveLocation2 As String = saverFile.FileName + ".BRFMT"
             Using writer As New System.IO.StreamWriter(strSaveLocation2)

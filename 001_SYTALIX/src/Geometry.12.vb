@@ -19,6 +19,7 @@ Partial Public Class Geometry
         Dim i As Integer
         ' This first pass copies every non-empty field to a temp file, so blank fields never shift
         ' the reads below.
+        Try
         FileOpen(1, Filename + ".temp", OpenMode.Output)
         FileOpen(2, Filename, OpenMode.Input)
 
@@ -180,6 +181,10 @@ Partial Public Class Geometry
 
         MultipleFormsAccess.theparentform.StatusProgressBar.Value = 100
         FileClose(1) ' Close file.
+        Catch
+            FileClose(1, 2)
+            Throw
+        End Try
         ' The temp file is deleted only after a complete read.
         My.Computer.FileSystem.DeleteFile(Filename + ".temp")
 

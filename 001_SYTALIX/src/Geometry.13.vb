@@ -276,14 +276,17 @@ Partial Public Class Geometry
                         newx = CInt(length * cosalpha)
                         Pointsf(3).X = a1x + newy
                         Pointsf(3).Y = a1y + newx
+                        Dim nindex1, nindex2 As Integer
+                        Dim nfactor1, nfactor2 As Double
+                        EnvelopeGoverning(nextpoint, plotresult, nindex1, nfactor1, nindex2, nfactor2)
                         a1x = Xof(nextpoint.X)
                         a1y = Yof(nextpoint.Y)
-                        length = CInt(barlength * nextpoint.Result(plotresult, index1) * factor1)
+                        length = CInt(barlength * nextpoint.Result(plotresult, nindex1) * nfactor1)
                         newy = CInt(-length * sinalpha)
                         newx = CInt(length * cosalpha)
                         Pointsf(1).X = a1x + newy
                         Pointsf(1).Y = a1y + newx
-                        length = CInt(barlength * nextpoint.Result(plotresult, index2) * factor2)
+                        length = CInt(barlength * nextpoint.Result(plotresult, nindex2) * nfactor2)
                         newy = CInt(-length * sinalpha)
                         newx = CInt(length * cosalpha)
                         Pointsf(2).X = a1x + newy
@@ -297,7 +300,10 @@ Partial Public Class Geometry
             ElseIf (pointindex = astrip.Points.Count - 1) Then
                 Dim previouspoint As Results.SmartPoint = astrip.Points(pointindex - 1)
                 If previouspoint.IsInside = True And apoint.IsInside = True Then
-                    Dim length As Integer = CInt(barlength * previouspoint.Result(plotresult, index1) * factor1)
+                    Dim pindex1, pindex2 As Integer
+                    Dim pfactor1, pfactor2 As Double
+                    EnvelopeGoverning(previouspoint, plotresult, pindex1, pfactor1, pindex2, pfactor2)
+                    Dim length As Integer = CInt(barlength * previouspoint.Result(plotresult, pindex1) * pfactor1)
                     Dim newy As Integer = CInt(-length * sinalpha)
                     Dim newx As Integer = CInt(length * cosalpha)
 
@@ -306,7 +312,7 @@ Partial Public Class Geometry
                     mygraph.DrawLine(Pens.Black, a1x, a1y, a2x, a2y)
                     mygraph.DrawString(apoint.Result(plotresult, index1) * factor1, myFont, Brushes.Blue, a2x, a2y)
 
-                    length = CInt(barlength * previouspoint.Result(plotresult, index2) * factor2)
+                    length = CInt(barlength * previouspoint.Result(plotresult, pindex2) * pfactor2)
                     newy = CInt(-length * sinalpha)
                     newx = CInt(length * cosalpha)
 

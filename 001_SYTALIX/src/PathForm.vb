@@ -127,6 +127,7 @@ Public Class PathForm
         End If
         Dim pathname = SaveFileDialog1.FileName
         FileOpen(1, pathname, OpenMode.Output)
+        Try
         For ind = 0 To totalPathsNo - 1
             ' Each path is written as title, descriptor, start, end and enabled flag, then one
             ' tab-separated line per point.
@@ -143,7 +144,9 @@ Public Class PathForm
                 PrintLine(1, AllDataArray(3, indnew).ToString)
             Next
         Next
-        FileClose(1)
+        Finally
+            FileClose(1)
+        End Try
 
     End Sub
 

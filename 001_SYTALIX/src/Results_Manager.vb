@@ -67,8 +67,9 @@ Public Class Results_Manager
         If currentstrip.Status = Results.SolStatus.ToBeSolved Then
             MsgBox("This Strip has not been solved Yet.")
         Else
-            Dim ExportDialog = New ExportResultsDialog(currentstrip)
-            ExportDialog.ShowDialog()
+            Using ExportDialog As New ExportResultsDialog(currentstrip)
+                ExportDialog.ShowDialog()
+            End Using
         End If
     End Sub
 
@@ -78,8 +79,9 @@ Public Class Results_Manager
         If currentContour.Status = Results.SolStatus.ToBeSolved Then
             MsgBox("This Contour has not been solved Yet.")
         Else
-            Dim ExportDialog = New ExportResultsDialog(currentContour)
-            ExportDialog.ShowDialog()
+            Using ExportDialog As New ExportResultsDialog(currentContour)
+                ExportDialog.ShowDialog()
+            End Using
         End If
     End Sub
 
@@ -115,8 +117,9 @@ Public Class Results_Manager
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Export needs the column reactions that are gathered when the column plot is enabled.
         If childform.myColumnPlot.IsRead = True Then
-            Dim ExportDialog As New ExportResultsDialog(childform.SmartColumns)
-            ExportDialog.ShowDialog()
+            Using ExportDialog As New ExportResultsDialog(childform.SmartColumns)
+                ExportDialog.ShowDialog()
+            End Using
         Else
             MsgBox("Columns results have not been gathered yet; Enable column plot before proceeding.")
         End If
