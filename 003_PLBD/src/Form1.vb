@@ -222,7 +222,7 @@ jump:
     ''' Writes $BDDR$: the beam count, then per beam its name and section count, then per section
     ''' its name, ErrorFlexure with the top and bottom areas only when it is 0, ErrorShear with
     ''' ShearReinf only when it is 0, and ErrorTorsion with the stirrup and longitudinal areas only
-    ''' when it is 0 (read back by SYTALIX, Geometry.14.vb:333-495).
+    ''' when it is 0 (read back by SYTALIX, Geometry.BeamDesign.vb).
     ''' </summary>
     Public Sub Export()
 

@@ -1,5 +1,5 @@
 ' Stand-in for mcalc.exe, the moment calculator that SYTALIX starts for "Calculate moment"
-' (Geometry.17.vb calculateBasicSteelMoment), which can't be had here. It reads $CDF$ and
+' (Geometry.InternalResultsAndPunching.vb calculateBasicSteelMoment), which can't be had here. It reads $CDF$ and
 ' $PROP$ from its own folder and writes $MCALCRES$: the moment capacities MMajorP, MMajorN,
 ' MMinorP, MMinorN of the singly reinforced slab section, in N.mm per 1000 mm strip, with a
 ' rectangular stress block and the factors of the code in $CDF$, as PLSD designs slabs.

@@ -1,5 +1,5 @@
 ' Stand-in for plctrlman.exe, the PL controls manager that SYTALIX starts from Help > PL
-' controls (Parent.6.vb ControlsButton_Click), which can't be had here. It is a plain window
+' controls (Parent.ViewAndPrint.vb ControlsButton_Click), which can't be had here. It is a plain window
 ' saying so, and closes when the user closes it.
 Public Class PlCtrlMan
     Inherits Form

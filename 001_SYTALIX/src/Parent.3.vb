@@ -1,5 +1,0 @@
-Partial Public Class Parent
-    Inherits System.Windows.Forms.Form
-
-
-End Class
