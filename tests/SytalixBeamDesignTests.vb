@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 ' SYTALIX beam design through PLBD (job D5): Design beams > Read beam data (the example's .basm,
 ' $blog$, .drp), Define design regions, Edit design beam, Start beam design -> $CDF$, path.txt,
 ' $BDD$ -> plbd.exe -> $BDDR$ read back onto the regions.
-Public Class SytalixIssue9Tests
+Public Class SytalixBeamDesignTests
 
     ' The example is set up as the README says (Model setup: kN, m, here EC2, and the default
     ' material of kN and m, which the regions take when the beam data is read); the model's

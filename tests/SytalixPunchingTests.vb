@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 
 ' SYTALIX punching check on the example model (job D6): Design > Punching check, Add
 ' assemblies, solve critical sections (pl.exe), check punching (punchk.exe).
-Public Class SytalixIssue10Tests
+Public Class SytalixPunchingTests
 
     ' The control of the dialog that shows the given property of the selected check.
     Private Shared Function BoundTo(ByVal parent As Control, ByVal member As String) As Control

@@ -4,7 +4,7 @@ Imports SYTALIX.Results
 
 ' SYTALIX design file, assemblies, beams results, paths, deflection strips and design data
 ' export on the example model (jobs M5, M10, M11, M12, D7, D8).
-Public Class SytalixIssue11Tests
+Public Class SytalixFilesAndExportsTests
 
     <Fact>
     Public Sub DesignFileRoundTripKeepsRegionsSpansBeamsAndCombinations()

@@ -5,7 +5,7 @@ Imports SYTALIX.Results
 
 ' SYTALIX design slab made from a result strip (job D2): Design slabs > Add strip to main model
 ' > From strips, on the strip of a solved strip based region of the example model (kN, m).
-Public Class SytalixIssue18Tests
+Public Class SytalixDesignSlabFromStripTests
 
     ' The model window painted the way its Paint event does: its pixels between corners a and b.
     Private Shared Function Painted(ByVal model As SYTALIX.Geometry, ByVal a As Point, ByVal b As Point) As Integer()
@@ -18,12 +18,12 @@ Public Class SytalixIssue18Tests
 
     <Fact>
     Public Sub DesignSlabFromAResultStripGetsItsSpansIsDrawnAndDesigned()
-        SytalixIssue8Tests.InExampleUnits(Sub(model)
+        SytalixSlabDesignTests.InExampleUnits(Sub(model)
                  Dim main = model.MainModelSlabRegion, areas = main.myDesignAreas
                  Dim region As DesignSlabRegion = Nothing
                  Try
                      ' Create new region: strip based, y 1.5 to 2.5, one strip each way, solved on OK.
-                     region = SytalixIssue7Tests.StripRegion(model, {{0.5F, 1.5F}, {5.5F, 1.5F}, {5.5F, 2.5F}, {0.5F, 2.5F}})
+                     region = SytalixSlabRegionTests.StripRegion(model, {{0.5F, 1.5F}, {5.5F, 1.5F}, {5.5F, 2.5F}, {0.5F, 2.5F}})
                      Dim strip = region.myDesignAreas(1).Strip
                      Dim solved = strip.Status
                      ' Add strip to main model > From strips > the region's strip along x (y = 2) > OK,
@@ -71,7 +71,7 @@ Public Class SytalixIssue18Tests
                          span.CoverD = 0.03
                          span.SinglyRFdBool = True
                      Next
-                     SytalixIssue8Tests.Design(model, False)
+                     SytalixSlabDesignTests.Design(model, False)
                      Dim regionSpans = region.myDesignAreas(1).myDesignSlabs.Select(Function(s) s.Name).ToList()
                      Assert.Equal(SolStatus.Solved, solved)
                      ' Split as the region's own area on that strip is, 1.2 wide across the strip.

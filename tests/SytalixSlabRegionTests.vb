@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 
 ' SYTALIX slab design regions solved through the pl.exe stand-in, design codes and units, and
 ' the results manager with its .tsv export (jobs D1, D2, M9).
-Public Class SytalixIssue7Tests
+Public Class SytalixSlabRegionTests
 
     ' Messages shown by MsgBox since the last call, answered (closed) as they show.
     Private Shared ReadOnly Shown As New List(Of String)

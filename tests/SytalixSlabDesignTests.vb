@@ -4,7 +4,7 @@ Imports SYTALIX.Results
 
 ' SYTALIX slab design through plsd.exe (job D4) and the basic steel moment through mcalc.exe
 ' (job D3), on a region of the example model, in the example's units (kN, m).
-Public Class SytalixIssue8Tests
+Public Class SytalixSlabDesignTests
 
     ' Runs test in kN and m with the programs SYTALIX starts beside it in its folder (out/)
     ' and the solver setting of SYTALIX.exe.config, as a user started from out/ has them.

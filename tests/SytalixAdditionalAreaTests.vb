@@ -5,7 +5,7 @@ Imports SYTALIX.Results
 ' A "Basic + Additional reinforcement areas" region of the example model with an additional area
 ' (Edit design slab > Add additional reinforcement batches), designed through plsd.exe (job D4):
 ' the additional area gets the steel it needs beyond the region's basic mesh.
-Public Class SytalixIssue16Tests
+Public Class SytalixAdditionalAreaTests
 
     ' Design slabs (panel menu) with answer run on the slab manager, which is closed afterwards.
     Private Shared Sub InDesignSlabs(ByVal model As SYTALIX.Geometry, ByVal answer As Action(Of SYTALIX.Design_Slabs))
@@ -18,10 +18,10 @@ Public Class SytalixIssue16Tests
 
     <Fact>
     Public Sub AdditionalAreaIsDesignedForTheSteelBeyondTheBasicMesh()
-        SytalixIssue8Tests.InExampleUnits(Sub(model)
+        SytalixSlabDesignTests.InExampleUnits(Sub(model)
                            Dim corners = {{0.5F, 1.5F}, {5.5F, 1.5F}, {5.5F, 3.5F}, {0.5F, 3.5F}}, added = {{2.0F, 2.2F}, {4.0F, 2.2F}, {4.0F, 3.0F}, {2.0F, 3.0F}}
                            ' Create new region: corners typed, basic + additional areas, OK (pl.exe)
-                           Dim region = SytalixIssue7Tests.StripRegion(model, corners, True), basic = region.myDesignAreas(0)
+                           Dim region = SytalixSlabRegionTests.StripRegion(model, corners, True), basic = region.myDesignAreas(0)
                            ' The basic mesh: 2 bars of 8 mm at the bottom, 3 of 8 mm at the top, both directions.
                            basic.PhiBotSteelMajor = 0.008 : basic.NoREQBotMajor = 2 : basic.PhiBotSteelMinor = 0.008 : basic.NoUserBotMinor = 2
                            basic.PhiSteelTopMajor = 0.008 : basic.NoREQTopMajor = 3 : basic.PhiTopSteelMinor = 0.008 : basic.NoREQTopMinor = 3
@@ -48,12 +48,12 @@ Public Class SytalixIssue16Tests
                                s.Thickness = 0.2 : s.Cover = 0.025 : s.CoverD = 0.03 : s.SinglyRFdBool = True
                            Next
                            ' Start slab design with calculation notes
-                           Dim notes = SytalixIssue8Tests.Design(model, True)
+                           Dim notes = SytalixSlabDesignTests.Design(model, True)
                            ' Edit: Area 2 and its Span 2 picked, then Area 1 and its span; the span list follows the area
                            Dim listed As String() = Nothing
                            Dim failure As Exception = Nothing
                            ' closing Edit after a design shows the program's "Number of rebars can not be less than required"
-                           SytalixIssue7Tests.AnswerMessages()
+                           SytalixSlabRegionTests.AnswerMessages()
                            InDesignSlabs(model, Sub(slabs)
                                                     WhenShown(Of SYTALIX.Edit_Design_Slab)(Sub(edit)
                                                                                                Try
