@@ -23,7 +23,7 @@ Public Class SytalixAdditionalAreaTests
                            ' Create new region: corners typed, basic + additional areas, OK (pl.exe)
                            Dim region = SytalixSlabRegionTests.StripRegion(model, corners, True), basic = region.myDesignAreas(0)
                            ' The basic mesh: 2 bars of 8 mm at the bottom, 3 of 8 mm at the top, both directions.
-                           basic.PhiBotSteelMajor = 0.008 : basic.NoREQBotMajor = 2 : basic.PhiBotSteelMinor = 0.008 : basic.NoUserBotMinor = 2
+                           basic.PhiBotSteelMajor = 0.008 : basic.NoREQBotMajor = 2 : basic.PhiBotSteelMinor = 0.008 : basic.NoREQBotMinor = 2
                            basic.PhiSteelTopMajor = 0.008 : basic.NoREQTopMajor = 3 : basic.PhiTopSteelMinor = 0.008 : basic.NoREQTopMinor = 3
                            Dim meshBot = 2 * Math.PI * 0.008 ^ 2 / 4, meshTop = 3 * Math.PI * 0.008 ^ 2 / 4
                            ' Edit > Add additional reinforcement batches: corners typed, spacing 0.25, OK (pl.exe)

@@ -182,7 +182,7 @@ Public Class SytalixSlabDesignTests
                            area.PhiBotSteelMajor = 0.012
                            area.NoREQBotMajor = 4
                            area.PhiBotSteelMinor = 0.01
-                           area.NoUserBotMinor = 4
+                           area.NoREQBotMinor = 4
                            ' Edit_Design_Slab's Calculate moment (Button3) makes this call on the region's first area
                            model.calculateBasicSteelMoment(area)
                            ' EC2 singly: As fyd = fcd b a, M = As fyd (d - a / 2), in kN.m per m

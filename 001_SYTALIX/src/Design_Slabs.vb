@@ -42,7 +42,7 @@ Public Class Design_Slabs
                     Dim AreaTopRein1 As Double = mysmartslabregion.myDesignAreas(0).NoREQTopMajor * Math.PI * mysmartslabregion.myDesignAreas(0).PhiSteelTopMajor ^ 2 / 4
                     Dim AreaBotRein1 As Double = mysmartslabregion.myDesignAreas(0).NoREQBotMajor * Math.PI * mysmartslabregion.myDesignAreas(0).PhiBotSteelMajor ^ 2 / 4
                     Dim AreaTopRein2 As Double = mysmartslabregion.myDesignAreas(0).NoREQTopMinor * Math.PI * mysmartslabregion.myDesignAreas(0).PhiTopSteelMinor ^ 2 / 4
-                    Dim AreaBotRein2 As Double = mysmartslabregion.myDesignAreas(0).NoUserBotMinor * Math.PI * mysmartslabregion.myDesignAreas(0).PhiBotSteelMinor ^ 2 / 4
+                    Dim AreaBotRein2 As Double = mysmartslabregion.myDesignAreas(0).NoREQBotMinor * Math.PI * mysmartslabregion.myDesignAreas(0).PhiBotSteelMinor ^ 2 / 4
 
                     childform.startslabdesign(mysmartslabregion.myDesignAreas, True, AreaTopRein1, AreaBotRein1, AreaTopRein2, AreaBotRein2)
                 Else

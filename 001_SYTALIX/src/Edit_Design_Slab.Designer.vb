@@ -1304,7 +1304,7 @@ Partial Class Edit_Design_Slab
         '
         'TextBox36
         '
-        Me.TextBox36.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DesignSlabAreasListBindingSource, "NoUserBotMinor", True))
+        Me.TextBox36.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DesignSlabAreasListBindingSource, "NoREQBotMinor", True))
         Me.TextBox36.Location = New System.Drawing.Point(259, 7)
         Me.TextBox36.Name = "TextBox36"
         Me.TextBox36.Size = New System.Drawing.Size(83, 20)

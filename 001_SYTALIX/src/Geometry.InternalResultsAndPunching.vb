@@ -128,7 +128,7 @@ Partial Public Class Geometry
         MWRITER.WriteLine(Math.PI * mySlabArea.PhiSteelTopMajor ^ 2 * mySlabArea.NoREQTopMajor * childLength.ConvFactor * childLength.ConvFactor / 4)
         MWRITER.WriteLine(Math.PI * mySlabArea.PhiTopSteelMinor ^ 2 * mySlabArea.NoREQTopMinor * childLength.ConvFactor * childLength.ConvFactor / 4)
         MWRITER.WriteLine(Math.PI * mySlabArea.PhiBotSteelMajor ^ 2 * mySlabArea.NoREQBotMajor * childLength.ConvFactor * childLength.ConvFactor / 4)
-        MWRITER.WriteLine(Math.PI * mySlabArea.PhiBotSteelMinor ^ 2 * mySlabArea.NoUserBotMinor * childLength.ConvFactor * childLength.ConvFactor / 4)
+        MWRITER.WriteLine(Math.PI * mySlabArea.PhiBotSteelMinor ^ 2 * mySlabArea.NoREQBotMinor * childLength.ConvFactor * childLength.ConvFactor / 4)
 
         Dim FySteel As Double = mySlabArea.Material.fySteel
         ' Stresses scale by force factor / length factor squared. With a force factor of 1000 and

@@ -147,7 +147,7 @@ Namespace Results
                 NReqBotMajor = value
             End Set
         End Property
-        Public Property NoUserBotMinor() As Double
+        Public Property NoREQBotMinor() As Double
             Get
                 Return NReqBotMinor
             End Get
