@@ -1,7 +1,7 @@
 ' PUNCHK (job K1): $CDF$ + $PUN$ -> $PUNR$, the least of three capacities.
 Public Class PunchkTests
 
-    ' name, Beta1, Beta2, Bo, alpha (u), fcu, Ro1 (Env), Ro2 (I), SAxial (phi)
+    ' name, Beta, Bo, D, Alpha, fcu, Ro1, Ro2, SAxial
     Private Shared ReadOnly Connection As Object() = {"C1", 0.5, 1.0, 2000, 4, 30, 0.01, 0.004, 0.5}
 
     Private Shared Function Check(ByVal ParamArray cdf() As Object) As String()

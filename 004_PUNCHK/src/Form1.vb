@@ -78,11 +78,11 @@ Public Class Form1
         ' The output repeats the count, then one name and one result per connection.
         outl.Add(count)
 
-        Dim u As Double
+        Dim Alpha As Double
         Dim Li As Integer
         Dim name As String
 
-        Dim Bb, fPc, B1, B2, Env, I, phi As Double
+        Dim D, fcu, Beta, Bo, Ro1, Ro2, SAxial As Double
         Dim Flexb, Punchb, fixb As Double
 
         Li = 0
@@ -94,15 +94,15 @@ Public Class Form1
 
 
             'Generic Variables
-            B1 = Val(istr.ReadLine())
-            B2 = Val(istr.ReadLine())
-            Bb = Val(istr.ReadLine())
-            u = Val(istr.ReadLine())
-            fPc = Val(istr.ReadLine())
+            Beta = Val(istr.ReadLine())
+            Bo = Val(istr.ReadLine())
+            D = Val(istr.ReadLine())
+            Alpha = Val(istr.ReadLine())
+            fcu = Val(istr.ReadLine())
 
-            Env = Val(istr.ReadLine())
-            I = Val(istr.ReadLine())
-            phi = Val(istr.ReadLine())
+            Ro1 = Val(istr.ReadLine())
+            Ro2 = Val(istr.ReadLine())
+            SAxial = Val(istr.ReadLine())
 
             'Flexural punching 
             Flexb = 0.0
@@ -117,27 +117,26 @@ Public Class Form1
 
                 Case Is = 1
 
-                    Flexb = 0.316 * (0.5 + B1) * Math.Sqrt(fPc / ECPGamC)
-                    Punchb = 0.8 * (0.2 + u * Bb / B2) * Math.Sqrt(fPc / ECPGamC)
-                    fixb = 0.316 * Math.Sqrt(fPc / ECPGamC)
+                    Flexb = 0.316 * (0.5 + Beta) * Math.Sqrt(fcu / ECPGamC)
+                    Punchb = 0.8 * (0.2 + Alpha * D / Bo) * Math.Sqrt(fcu / ECPGamC)
+                    fixb = 0.316 * Math.Sqrt(fcu / ECPGamC)
                     If fixb > 1.6 Then fixb = 1.6
 
                     ' ACI
                 Case Is = 2
                     ' convert to inches
-                    Dim B1in, B2in, bbin, fPsi, v1 As Double
+                    Dim BoIn, DIn, fPsi, v1 As Double
 
-                    B1in = B1
-                    B2in = B2 / 25.4
-                    bbin = Bb / 25.4
+                    BoIn = Bo / 25.4
+                    DIn = D / 25.4
                     ' Divides MPa by about 0.0069 MPa per psi, e.g. 30 MPa gives about 4348 psi;
                     ' each result is multiplied back by 0.0069 into MPa.
-                    fPsi = fPc / 0.0069
+                    fPsi = fcu / 0.0069
                     v1 = Math.Sqrt(fPsi)
                     ' Caps the root at 100, so strengths above 10000 psi add no capacity.
                     If v1 > 100 Then v1 = 100
-                    Flexb = ACIPhiST * (2 + 4 / B1in) * v1 * 0.0069
-                    Punchb = ACIPhiST * (2 + u * bbin / B2in) * v1 * 0.0069
+                    Flexb = ACIPhiST * (2 + 4 / Beta) * v1 * 0.0069
+                    Punchb = ACIPhiST * (2 + Alpha * DIn / BoIn) * v1 * 0.0069
                     fixb = ACIPhiST * 4 * v1 * 0.0069
 
 
@@ -146,18 +145,18 @@ Public Class Form1
 
                     Dim kkf, rol, v3f As Double
 
-                    ' Size factor, capped at 2; e.g. Bb = 800 gives 1 + 0.5 = 1.5, and any Bb up
+                    ' Size factor, capped at 2; e.g. D = 800 gives 1 + 0.5 = 1.5, and any D up
                     ' to 200 gives 2.
-                    kkf = 1 + Math.Sqrt(200 / Bb)
+                    kkf = 1 + Math.Sqrt(200 / D)
                     If kkf > 2.0 Then kkf = 2.0
-                    rol = Math.Sqrt(Env * I)
+                    rol = Math.Sqrt(Ro1 * Ro2)
                     If rol > 0.02 Then rol = 0.02
-                    Flexb = 0.18 / EC2GamC * (kkf * (100 * rol * fPc) ^ (1 / 3) + 0.15 * phi)
+                    Flexb = 0.18 / EC2GamC * (kkf * (100 * rol * fcu) ^ (1 / 3) + 0.15 * SAxial)
                     ' Setting these two very large means the flexural value is the only one that
                     ' can govern under EC2.
                     Punchb = 1.0E+18
                     fixb = 1.0E+18
-                    v3f = 0.035 * kkf ^ (3 / 2) * fPc ^ 0.5
+                    v3f = 0.035 * kkf ^ (3 / 2) * fcu ^ 0.5
                     ' The result is never taken below this minimum value.
                     If Flexb < v3f Then Flexb = v3f
 
