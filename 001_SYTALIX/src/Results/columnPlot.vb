@@ -92,8 +92,8 @@ Public Class SmartColumn
             ' cases, and no combo may refer back to itself.
             If thecase.IsaCombo = True Then
                 Dim newvalue As Single
-                For Each issue As ComboEntry In thecase.ComboEntries
-                    newvalue += Reaction(ReactionIndex, cases.IndexOf(issue.Loadcase)) * issue.Factor
+                For Each entry As ComboEntry In thecase.ComboEntries
+                    newvalue += Reaction(ReactionIndex, cases.IndexOf(entry.Loadcase)) * entry.Factor
                 Next
                 Return newvalue * percarea
             Else
