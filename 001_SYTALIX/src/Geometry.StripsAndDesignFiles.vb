@@ -21,7 +21,7 @@ Partial Public Class Geometry
 #End Region
 
     Public Sub DataFitExtPts(ByVal aContour As Results.Contour, ByVal clipregion As Region)
-        Dim SmartCase As New Results.SmartPoint(Cases, aContour)
+        Dim keyPoint As New Results.SmartPoint(Cases, aContour)
 
         For Each aSmartTriangle As Results.SmartTriangle In aContour.Triangles
             Dim myCount As Integer = 0
@@ -33,25 +33,25 @@ Partial Public Class Geometry
             If myCount = 1 Then
                 For Each atpoint As Results.SmartPoint In aSmartTriangle.Points
                     If clipregion.IsVisible(ScPoint(atpoint.Center)) = True Then
-                        SmartCase = atpoint
+                        keyPoint = atpoint
                         Exit For
                     End If
                 Next
                 For Each atpoint As Results.SmartPoint In aSmartTriangle.Points
-                    If atpoint.Equals(SmartCase) = False Then
-                        atpoint.Result = SmartCase.Result
+                    If atpoint.Equals(keyPoint) = False Then
+                        atpoint.Result = keyPoint.Result
                     End If
                 Next
             ElseIf myCount = 2 Then
                 For Each atpoint As Results.SmartPoint In aSmartTriangle.Points
                     If clipregion.IsVisible(ScPoint(atpoint.Center)) = False Then
-                        SmartCase = atpoint
+                        keyPoint = atpoint
                     End If
                 Next
                 Dim TempPoint As Results.SmartPoint = New Results.SmartPoint(Cases, aContour)
-                TempPoint = aSmartTriangle.Points(0) + aSmartTriangle.Points(1) + aSmartTriangle.Points(2) - SmartCase
+                TempPoint = aSmartTriangle.Points(0) + aSmartTriangle.Points(1) + aSmartTriangle.Points(2) - keyPoint
                 TempPoint /= 2
-                aSmartTriangle.Points(aSmartTriangle.Points.IndexOf(SmartCase)).Result = TempPoint.Result
+                aSmartTriangle.Points(aSmartTriangle.Points.IndexOf(keyPoint)).Result = TempPoint.Result
             End If
         Next
     End Sub
@@ -447,9 +447,9 @@ Partial Public Class Geometry
                 Try
                     childform.EditSlabWindows.Add(SmartSlabWindow)
                 Catch ex As Exception
-                    Dim asdfa As New List(Of Edit_Design_Slab)
-                    asdfa.Add(SmartSlabWindow)
-                    childform.EditSlabWindows = asdfa
+                    Dim editWindows As New List(Of Edit_Design_Slab)
+                    editWindows.Add(SmartSlabWindow)
+                    childform.EditSlabWindows = editWindows
                 End Try
             Next
             ' The main model region is saved first; the window's own reference follows the loaded one.
