@@ -437,33 +437,33 @@ Partial Public Class Geometry
     ''' dialog.
     ''' </summary>
     Public Sub drawzeromomentline(ByVal g As Graphics, ByVal resu As Results.SmartPoint.AResult, ByVal tolerance As Double, ByVal diam As Single)
-        Dim acoment As Results.Contour = MultipleFormsAccess.childform.SmartContours(0)
+        Dim acontour As Results.Contour = MultipleFormsAccess.childform.SmartContours(0)
 
         Dim atestcase As Results.LoadCase = DirectCast(casedialog.ListBox1.SelectedItem, Results.LoadCase)
-        Dim modularmesh As New Pen(Color.Black, 3)
-        Dim zerogoup As New List(Of Results.SmartPoint)
-        For Each pts As Results.SmartPoint In acoment.Points
+        Dim zeroPen As New Pen(Color.Black, 3)
+        Dim zeroPoints As New List(Of Results.SmartPoint)
+        For Each pts As Results.SmartPoint In acontour.Points
 
             Dim aval As Double = pts.Result(resu, MultipleFormsAccess.childform.Cases.IndexOf(atestcase))
             ' tolerance is an absolute value in result units, so a tolerance of 0 marks nothing.
             If Abs(aval - 0) < tolerance Then
                 Dim drawx As Single = Xof(pts.X - diam / 2)
                 Dim drawy As Single = Yof(pts.Y - diam / 2)
-                g.DrawEllipse(modularmesh, drawx, drawy, diam, diam)
+                g.DrawEllipse(zeroPen, drawx, drawy, diam, diam)
                 g.FillEllipse(Brushes.Gray, drawx, drawy, diam, diam)
 
-                zerogoup.Add(pts)
+                zeroPoints.Add(pts)
             End If
             Dim jnump As Integer = 0
-            For jnump = 1 To zerogoup.Count - 1
+            For jnump = 1 To zeroPoints.Count - 1
                 Dim linearpoly(1) As PointF
-                linearpoly(0).X = Xof(zerogoup(jnump - 1).X)
-                linearpoly(1).X = Xof(zerogoup(jnump).X)
-                linearpoly(0).Y = Yof(zerogoup(jnump - 1).Y)
-                linearpoly(1).Y = Yof(zerogoup(jnump).Y)
+                linearpoly(0).X = Xof(zeroPoints(jnump - 1).X)
+                linearpoly(1).X = Xof(zeroPoints(jnump).X)
+                linearpoly(0).Y = Yof(zeroPoints(jnump - 1).Y)
+                linearpoly(1).Y = Yof(zeroPoints(jnump).Y)
                 ' A segment is drawn only when the later point lies higher on screen than the
                 ' earlier one.
-                If linearpoly(1).Y < linearpoly(0).Y Then g.DrawPolygon(modularmesh, linearpoly)
+                If linearpoly(1).Y < linearpoly(0).Y Then g.DrawPolygon(zeroPen, linearpoly)
             Next
 
         Next
