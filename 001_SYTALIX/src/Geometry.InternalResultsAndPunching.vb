@@ -33,24 +33,24 @@ Partial Public Class Geometry
             ' The case's $run$ file overwrites any copy already in the solver folder, so the
             ' solver picks up this case's run data.
             IO.File.Copy(IO.Path.GetDirectoryName(item.InputPath) & "\" & "$run$", SolverDirectory & "\" & "$run$", True)
-            Dim SolverStartinfo As New Process
-            SolverStartinfo.StartInfo.FileName = My.Settings.SolverPath
+            Dim solverProcess As New Process
+            solverProcess.StartInfo.FileName = My.Settings.SolverPath
 
-            SolverStartinfo.StartInfo.WorkingDirectory = SolverDirectory
+            solverProcess.StartInfo.WorkingDirectory = SolverDirectory
 
-            SolverStartinfo.StartInfo.UseShellExecute = False
-            SolverStartinfo.StartInfo.CreateNoWindow = True
-            SolverStartinfo.Start()
+            solverProcess.StartInfo.UseShellExecute = False
+            solverProcess.StartInfo.CreateNoWindow = True
+            solverProcess.Start()
             ' The dialog is shown only for the entry at index 0 of Cases; Monitor runs for every
             ' solved case.
             If Cases.IndexOf(item) = 0 Then solverdialog.Show()
             solverdialog.Monitor(item.InputPath)
             ' The solver must have exited before ReadIPS and ReadIPU read its output.
-            If Not SolverStartinfo.HasExited Then
-                SolverStartinfo.WaitForExit()
+            If Not solverProcess.HasExited Then
+                solverProcess.WaitForExit()
             End If
-            SolverStartinfo.Close()
-            SolverStartinfo.Dispose()
+            solverProcess.Close()
+            solverProcess.Dispose()
 
             ReadIPS(points, item)
             ReadIPU(points, item)
@@ -72,15 +72,15 @@ Partial Public Class Geometry
         ' A leading "1" means the solver still has to run for design. A leading "2" means it has
         ' already run, and anything else is reported.
         If reader.StartsWith("1") Then
-            Dim SolverStartinfo As New Process
-            SolverStartinfo.StartInfo.FileName = My.Settings.SolverPath
+            Dim solverProcess As New Process
+            solverProcess.StartInfo.FileName = My.Settings.SolverPath
 
-            SolverStartinfo.StartInfo.WorkingDirectory = SolverDirectory
+            solverProcess.StartInfo.WorkingDirectory = SolverDirectory
 
-            SolverStartinfo.StartInfo.UseShellExecute = False
-            SolverStartinfo.StartInfo.CreateNoWindow = True
-            SolverStartinfo.Start()
-            SolverStartinfo.WaitForExit()
+            solverProcess.StartInfo.UseShellExecute = False
+            solverProcess.StartInfo.CreateNoWindow = True
+            solverProcess.Start()
+            solverProcess.WaitForExit()
             ' The leading "1" becomes "2" only after the solver has exited. Later calls then take
             ' the "2" branch and skip this extra solver run.
             reader = CStr(reader.Remove(0, 1))
@@ -137,10 +137,10 @@ Partial Public Class Geometry
         FySteel /= childLength.ConvFactor * childLength.ConvFactor
         MWRITER.WriteLine(FySteel)
 
-        Dim FyConcrete As Double = mySlabArea.Material.fcuConcrete
-        FyConcrete *= childForce.ConvFactor
-        FyConcrete /= childLength.ConvFactor * childLength.ConvFactor
-        MWRITER.WriteLine(FyConcrete)
+        Dim fcu As Double = mySlabArea.Material.fcuConcrete
+        fcu *= childForce.ConvFactor
+        fcu /= childLength.ConvFactor * childLength.ConvFactor
+        MWRITER.WriteLine(fcu)
 
         MWRITER.Close()
 
@@ -148,8 +148,8 @@ Partial Public Class Geometry
         CalcPath += "\mcalc.exe"
         Dim start As New ProcessStartInfo(CalcPath)
         start.WindowStyle = ProcessWindowStyle.Hidden
-        Dim punch As Process = Process.Start(start)
-        punch.WaitForExit()
+        Dim mcalcProcess As Process = Process.Start(start)
+        mcalcProcess.WaitForExit()
 
         Dim ReadPath As String = My.Application.Info.DirectoryPath
         ReadPath += "\$MCALCRES$"
@@ -296,7 +296,7 @@ Partial Public Class Geometry
         ' The first line must equal the number of records that follow, so the ToBeSolved
         ' assemblies are counted before any writing. Each record is nine lines, in this order.
         PWRITER.WriteLine(numpunchs)
-        Dim FyConcrete As Double
+        Dim fcu As Double
         For Each punchasm As Results.PunchingAssembly In PunchAsms
             If punchasm.Status = Results.SolStatus.ToBeSolved Then
                 PWRITER.WriteLine(punchasm.Name)
@@ -304,10 +304,10 @@ Partial Public Class Geometry
                 PWRITER.WriteLine(punchasm.Bo * childLength.ConvFactor)
                 PWRITER.WriteLine(punchasm.D * childLength.ConvFactor)
                 PWRITER.WriteLine(punchasm.Alpha)
-                FyConcrete = punchasm.Material.fcuConcrete
-                FyConcrete *= childForce.ConvFactor
-                FyConcrete /= childLength.ConvFactor * childLength.ConvFactor
-                PWRITER.WriteLine(FyConcrete)
+                fcu = punchasm.Material.fcuConcrete
+                fcu *= childForce.ConvFactor
+                fcu /= childLength.ConvFactor * childLength.ConvFactor
+                PWRITER.WriteLine(fcu)
                 PWRITER.WriteLine(punchasm.Ro1)
                 PWRITER.WriteLine(punchasm.Ro2)
                 Dim shearaxial As Double = punchasm.SAxial
@@ -425,10 +425,10 @@ Partial Public Class Geometry
     Public Sub updateAlpha(ByVal apasm As Results.PunchingAssembly)
         Dim AlphaReader As New IO.StreamReader(My.Application.Info.DirectoryPath & "\$ALPHA$")
 
-        Dim Alphabetter As New List(Of String)
+        Dim alphaLines As New List(Of String)
         ' $ALPHA$ holds three lines per code (ACI, EC2, ECP): interior, exterior, corner.
         For i = 1 To 9
-            Alphabetter.Add(AlphaReader.ReadLine)
+            alphaLines.Add(AlphaReader.ReadLine)
         Next
         AlphaReader.Close()
         ' Any exception here, such as an undefined design code, is swallowed and Alpha keeps its
@@ -440,35 +440,35 @@ Partial Public Class Geometry
                     ' leaves Alpha unchanged.
                     Select Case apasm.Type
                         Case "Interior"
-                            apasm.Alpha = Val(Alphabetter.Item(0))
+                            apasm.Alpha = Val(alphaLines.Item(0))
                         Case "Exterior - X"
-                            apasm.Alpha = Val(Alphabetter.Item(1))
+                            apasm.Alpha = Val(alphaLines.Item(1))
                         Case "Exterior - Y"
-                            apasm.Alpha = Val(Alphabetter.Item(1))
+                            apasm.Alpha = Val(alphaLines.Item(1))
                         Case "Corner"
-                            apasm.Alpha = Val(Alphabetter.Item(2))
+                            apasm.Alpha = Val(alphaLines.Item(2))
                     End Select
                 Case "EC2"
                     Select Case apasm.Type
                         Case "Interior"
-                            apasm.Alpha = Val(Alphabetter.Item(3))
+                            apasm.Alpha = Val(alphaLines.Item(3))
                         Case "Exterior - X"
-                            apasm.Alpha = Val(Alphabetter.Item(4))
+                            apasm.Alpha = Val(alphaLines.Item(4))
                         Case "Exterior - Y"
-                            apasm.Alpha = Val(Alphabetter.Item(4))
+                            apasm.Alpha = Val(alphaLines.Item(4))
                         Case "Corner"
-                            apasm.Alpha = Val(Alphabetter.Item(5))
+                            apasm.Alpha = Val(alphaLines.Item(5))
                     End Select
                 Case "ECP"
                     Select Case apasm.Type
                         Case "Interior"
-                            apasm.Alpha = Val(Alphabetter.Item(6))
+                            apasm.Alpha = Val(alphaLines.Item(6))
                         Case "Exterior - X"
-                            apasm.Alpha = Val(Alphabetter.Item(7))
+                            apasm.Alpha = Val(alphaLines.Item(7))
                         Case "Exterior - Y"
-                            apasm.Alpha = Val(Alphabetter.Item(7))
+                            apasm.Alpha = Val(alphaLines.Item(7))
                         Case "Corner"
-                            apasm.Alpha = Val(Alphabetter.Item(8))
+                            apasm.Alpha = Val(alphaLines.Item(8))
                     End Select
             End Select
         Catch ex As Exception
