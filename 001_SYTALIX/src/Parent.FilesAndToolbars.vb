@@ -63,7 +63,7 @@ Partial Public Class Parent
         Dim path2 As String = ""
         Dim content As String
         Dim filename As String
-        Dim thread As Process
+        Dim plProcess As Process
         Dim Ver As Integer
 
         Do While (ii <= len)
@@ -98,22 +98,22 @@ Partial Public Class Parent
         ' This file holds the full path of the request file written above.
         Print(1, path2 & "$PLcNO$.run")
         FileClose(1)
-        thread = New System.Diagnostics.Process
+        plProcess = New System.Diagnostics.Process
         ' a 'False' value means a window is shown for it
-        thread.StartInfo.CreateNoWindow = True
-        thread.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+        plProcess.StartInfo.CreateNoWindow = True
+        plProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         ' Window style settings (Hidden, maximized and minimized)
 
-        thread.StartInfo.FileName = path2 & "PL" & ".exe"
+        plProcess.StartInfo.FileName = path2 & "PL" & ".exe"
 
         ' StartInfo has no working directory, so the companion runs in path2. Only the result 10
         ' sets the current directory back to the application folder.
         Directory.SetCurrentDirectory(path2)
         Try
-            thread.Start()
+            plProcess.Start()
             ' This blocks the UI thread until the companion exits, and the PL$VER$ file must exist
             ' by then.
-            thread.WaitForExit()
+            plProcess.WaitForExit()
 
             filename = path2 & "PL$VER$" & "."
             ' A missing file or non-numeric content throws here. The catch then reports the error,
@@ -121,7 +121,7 @@ Partial Public Class Parent
             FileOpen(1, filename, OpenMode.Input, OpenAccess.Read)
             Input(1, Ver)
             FileClose(1)
-            thread.Close()
+            plProcess.Close()
             Kill(path2 & "PL$VER$")
             Kill(path2 & "$PLcNO$" & ".run")
             Kill(path2 & "$run$")
