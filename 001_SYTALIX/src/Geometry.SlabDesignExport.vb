@@ -384,9 +384,9 @@ Partial Public Class Geometry
         Dim DesignPath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "plsd.exe")
         Dim psi As New ProcessStartInfo(DesignPath)
         psi.WindowStyle = ProcessWindowStyle.Hidden
-        Dim result As Process = Process.Start(psi)
+        Dim plsdProcess As Process = Process.Start(psi)
         ' Blocks until the engine exits; the result file is read only after that.
-        result.WaitForExit()
+        plsdProcess.WaitForExit()
         '4.Result TO *SDDR
         Dim st As IO.StreamReader
         ' The result file starts with a record count; each record is a "strip:span" line, a major
