@@ -140,12 +140,12 @@ Public Class Export_to_revit
                 modE = modE * 9.81 * 0.3048
 
                 writer.WriteLine(modE) 'mod
-                Dim cubeE As Double = matSmart.fcuConcrete
-                cubeE *= childform.childForce.ConvFactor
-                cubeE /= (childform.childLength.ConvFactor * childform.childLength.ConvFactor)
-                cubeE = cubeE * 304.8 * 304.8
-                cubeE = cubeE * 9.81 * 0.3048
-                writer.WriteLine(cubeE) 'cube f
+                Dim fcu As Double = matSmart.fcuConcrete
+                fcu *= childform.childForce.ConvFactor
+                fcu /= (childform.childLength.ConvFactor * childform.childLength.ConvFactor)
+                fcu = fcu * 304.8 * 304.8
+                fcu = fcu * 9.81 * 0.3048
+                writer.WriteLine(fcu) 'cube f
             Next
             'write no of smartBeams
             Dim NoOfBeams As Integer = ListBox2.SelectedItems.Count
