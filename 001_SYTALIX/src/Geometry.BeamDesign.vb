@@ -167,10 +167,10 @@ Partial Public Class Geometry
         CDFExporter()
         If codeFileFailed Then Exit Sub
         Dim beamdesignpath As String = My.Application.Info.DirectoryPath & "\$BDD$"
-        Dim LC As Double
+        Dim forceFactor As Double
         ' A missing force unit is caught here, before the design file is opened.
         Try
-            LC = MultipleFormsAccess.childform.childForce.ConvFactor
+            forceFactor = MultipleFormsAccess.childform.childForce.ConvFactor
         Catch ex As Exception
             MsgBox("Please define model units.")
             Exit Sub
