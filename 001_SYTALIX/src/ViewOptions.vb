@@ -1,6 +1,6 @@
 Public Class ViewOptions
     Dim topicID As String
-    Dim Trackbar As Boolean = False
+    Dim opacityLive As Boolean = False
 
     Private Sub ViewOptions_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
@@ -20,7 +20,7 @@ Public Class ViewOptions
         Me.OpacityLabel.Text = Me.OpacityTrackBar.Value & " %"
         ' Set only after the slider has its loaded value, so the ValueChanged fired by that
         ' assignment does not write FillAlpha back or redraw.
-        Trackbar = True
+        opacityLive = True
         Me.GridSpacingComboBox.Text = MultipleFormsAccess.childform.gridspacing
         Me.ComboBox1.Text = MultipleFormsAccess.childform.BeamNotationSize
         Me.ElementthicknessComboBox.Text = MultipleFormsAccess.childform.ElementsPen.Width
@@ -81,7 +81,7 @@ Public Class ViewOptions
             End If
 
 
-            Trackbar = False
+            opacityLive = False
 
             Close()
 
@@ -118,7 +118,7 @@ Public Class ViewOptions
     Private Sub TrackBar1_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles OpacityTrackBar.ValueChanged
         ' While the dialog is open, each slider move writes FillAlpha and redraws the drawing at
         ' once, before OK, including the reset to 50 by Restore Defaults.
-        If Trackbar Then
+        If opacityLive Then
             OpacityLabel.Text = Me.OpacityTrackBar.Value & " %"
             MultipleFormsAccess.childform.FillAlpha = (Me.OpacityTrackBar.Value) / 100 * 256 - 1
             MultipleFormsAccess.childform.Invalidate()
