@@ -318,7 +318,7 @@ Partial Public Class Form1
         Dim eqn13 As Double
         Dim eqn14 As Double
         Dim eqn15 As Double
-        'Chuck Torsional Resistance
+        'Check Torsional Resistance
         Ed = Tu
 
 

@@ -49,31 +49,31 @@ Partial Public Class Form1
             Dim itemNO As Integer = MyBeams.IndexOf(designtk) + 1
             PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & "design started: " & designtk.Sections.Count & "sections")
             For Each item As designobjects.designsection In designtk.Sections
-                Dim sectioONO As Integer = designtk.Sections.IndexOf(item) + 1
+                Dim sectionNo As Integer = designtk.Sections.IndexOf(item) + 1
                 ' With a CodeID outside 1 to 3 no case matches. Every section is skipped, yet the
                 ' beam is still logged as completely designed.
                 Select Case Me.CodeID
                     Case 1 ' ECP
                         Me.SolveECPFlexure(designtk, item)
-                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectioONO & "/" & designtk.Sections.Count & " designed for flexure.")
+                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectionNo & "/" & designtk.Sections.Count & " designed for flexure.")
                         Me.SolveECPShear(designtk, item)
-                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectioONO & "/" & designtk.Sections.Count & " designed for shear.")
+                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectionNo & "/" & designtk.Sections.Count & " designed for shear.")
                         Me.SolveECPTorsion(designtk, item)
-                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectioONO & "/" & designtk.Sections.Count & " designed for torsion.")
+                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectionNo & "/" & designtk.Sections.Count & " designed for torsion.")
                     Case 2 ' ACI
                         Me.SolveACIFlexure(designtk, item)
-                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectioONO & "/" & designtk.Sections.Count & " designed for flexure.")
+                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectionNo & "/" & designtk.Sections.Count & " designed for flexure.")
                         Me.SolveACIShear(designtk, item)
-                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectioONO & "/" & designtk.Sections.Count & " designed for shear.")
+                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectionNo & "/" & designtk.Sections.Count & " designed for shear.")
                         Me.SolveACITorsion(designtk, item)
-                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectioONO & "/" & designtk.Sections.Count & " designed for torsion.")
+                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectionNo & "/" & designtk.Sections.Count & " designed for torsion.")
                     Case 3 ' EC2
                         Me.SolveECFlexure(designtk, item)
-                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectioONO & "/" & designtk.Sections.Count & " designed for flexure.")
+                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectionNo & "/" & designtk.Sections.Count & " designed for flexure.")
                         Me.SolveECShear(designtk, item)
-                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectioONO & "/" & designtk.Sections.Count & " designed for shear.")
+                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectionNo & "/" & designtk.Sections.Count & " designed for shear.")
                         Me.SolveECTorsion(designtk, item)
-                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectioONO & "/" & designtk.Sections.Count & " designed for torsion.")
+                        PLDesign_run_log.ListBox1.Items.Add("Beam " & itemNO & "/" & MyBeams.Count & " : section" & sectionNo & "/" & designtk.Sections.Count & " designed for torsion.")
                 End Select
 
             Next
@@ -143,8 +143,8 @@ jump:
                 tsec.SectionName = BReader.ReadLine
                 tsec.CoverBot = Val(BReader.ReadLine)
                 tsec.CoverTop = Val(BReader.ReadLine)
-                Dim singdouuble As Integer = CInt(Val(BReader.ReadLine))
-                If singdouuble = 1 Then
+                Dim singlyDouble As Integer = CInt(Val(BReader.ReadLine))
+                If singlyDouble = 1 Then
                     tsec.SinglyRFdBool = True
                 Else
                     tsec.SinglyRFdBool = False
@@ -183,7 +183,7 @@ jump:
                     tsec.Moment = Val(envluser)
                     If tsec.Moment > 0 Then
                         'Istopp = Reinforce with bottom steel at this section, 
-                        '   so if Mu is positive (xitive), bottom will be reinforced with steel
+                        '   so if Mu is positive, bottom will be reinforced with steel
                         tsec.Istopp = False
                     Else
                         tsec.Istopp = True
