@@ -112,20 +112,18 @@ Public Class Edit_Design_Slab
     End Sub
     Dim updone As Boolean = True
     Public Sub up()
-        Dim ck As Boolean = True
-        Dim myDS As Results.DesignSlabArea = CType(DesignSlabAreasListBindingSource.Current, Results.DesignSlabArea)
         ' Members are read through Object with late binding, so a missing member or a Nothing
         ' value fails only at run time.
         Try
             ' Clearing both lists first means every run rebuilds the spans from scratch instead of
             ' appending to the old ones.
-            DirectCast(DesignSlabAreasListBindingSource.Current, Object).myDesignSlabs.Clear()
-            DirectCast(DesignSlabAreasListBindingSource.Current, Object).breaks.Clear()
+            DesignSlabAreasListBindingSource.Current.myDesignSlabs.Clear()
+            DesignSlabAreasListBindingSource.Current.breaks.Clear()
         Catch ex As Exception
 
         End Try
         Dim j As Integer = 0
-        Select Case DirectCast(DesignSlabAreasListBindingSource.Current, Object).MajorDesignParameterID
+        Select Case DesignSlabAreasListBindingSource.Current.MajorDesignParameterID
             Case Results.SmartPoint.AResult.Mxx
                 j = 7
             Case Results.SmartPoint.AResult.Mxy
@@ -150,16 +148,16 @@ Public Class Edit_Design_Slab
         Dim oldm As Double = 0.0
         Dim currm As Double = 0.0
         Dim comp As Boolean = False
-        Dim sp1x As Double = DirectCast(DesignSlabAreasListBindingSource.Current, Object).Strip.StartPoint.X
-        Dim sp1y As Double = DirectCast(DesignSlabAreasListBindingSource.Current, Object).Strip.StartPoint.Y
-        Dim ep1x As Double = DirectCast(DesignSlabAreasListBindingSource.Current, Object).Strip.EndPoint.X
-        Dim ep1y As Double = DirectCast(DesignSlabAreasListBindingSource.Current, Object).Strip.EndPoint.Y
+        Dim sp1x As Double = DesignSlabAreasListBindingSource.Current.Strip.StartPoint.X
+        Dim sp1y As Double = DesignSlabAreasListBindingSource.Current.Strip.StartPoint.Y
+        Dim ep1x As Double = DesignSlabAreasListBindingSource.Current.Strip.EndPoint.X
+        Dim ep1y As Double = DesignSlabAreasListBindingSource.Current.Strip.EndPoint.Y
         Dim n1 As Integer
         Dim hmt As Boolean
         Try
             ' Reading Count through late binding throws when StripList is Nothing. In that case
             ' hmt is False and the edges are built from Strip and Width instead.
-            n1 = CType(DirectCast(DesignSlabAreasListBindingSource.Current, Object).StripList.Count, Integer)
+            n1 = CType(DesignSlabAreasListBindingSource.Current.StripList.Count, Integer)
             hmt = True
         Catch ex As Exception
             hmt = False
@@ -174,8 +172,8 @@ Public Class Edit_Design_Slab
         Dim perpanga As Double
         Dim perpangs As Double
         If hmt = False Then
-            Dim SW As Double = DirectCast(DesignSlabAreasListBindingSource.Current, Object).Width
-            slope = DirectCast(DesignSlabAreasListBindingSource.Current, Object).Strip.Slope
+            Dim SW As Double = DesignSlabAreasListBindingSource.Current.Width
+            slope = DesignSlabAreasListBindingSource.Current.Strip.Slope
             ' For a strip with slope 0, -1 / 0 evaluates to -Infinity in Double, so Atan returns
             ' -pi/2 and no exception is raised. A horizontal strip of width 2 then puts sp0 at
             ' ep1y - 1 and ep0 at sp1y - 1.
@@ -195,14 +193,14 @@ Public Class Edit_Design_Slab
             If hmt = True Then
                 ' This branch reads StripList items 0 and 1, so it needs at least two entries in
                 ' the list.
-                sp0x = DirectCast(DesignSlabAreasListBindingSource.Current, Object).StripList.Item(1).StartPoint.X
-                sp0y = DirectCast(DesignSlabAreasListBindingSource.Current, Object).StripList.Item(1).StartPoint.Y
-                ep0x = DirectCast(DesignSlabAreasListBindingSource.Current, Object).StripList.Item(1).EndPoint.X
-                ep0y = DirectCast(DesignSlabAreasListBindingSource.Current, Object).StripList.Item(1).EndPoint.Y
-                sp1x = DirectCast(DesignSlabAreasListBindingSource.Current, Object).StripList.Item(0).EndPoint.X
-                sp1y = DirectCast(DesignSlabAreasListBindingSource.Current, Object).StripList.Item(0).EndPoint.Y
-                ep1x = DirectCast(DesignSlabAreasListBindingSource.Current, Object).StripList.Item(0).StartPoint.X
-                ep1y = DirectCast(DesignSlabAreasListBindingSource.Current, Object).StripList.Item(0).StartPoint.Y
+                sp0x = DesignSlabAreasListBindingSource.Current.StripList.Item(1).StartPoint.X
+                sp0y = DesignSlabAreasListBindingSource.Current.StripList.Item(1).StartPoint.Y
+                ep0x = DesignSlabAreasListBindingSource.Current.StripList.Item(1).EndPoint.X
+                ep0y = DesignSlabAreasListBindingSource.Current.StripList.Item(1).EndPoint.Y
+                sp1x = DesignSlabAreasListBindingSource.Current.StripList.Item(0).EndPoint.X
+                sp1y = DesignSlabAreasListBindingSource.Current.StripList.Item(0).EndPoint.Y
+                ep1x = DesignSlabAreasListBindingSource.Current.StripList.Item(0).StartPoint.X
+                ep1y = DesignSlabAreasListBindingSource.Current.StripList.Item(0).StartPoint.Y
             End If
         End If
 
@@ -211,36 +209,36 @@ Public Class Edit_Design_Slab
         Dim dsp0y As Double = sp0y - sp1y
         Dim dep0y As Double = ep0y - sp1y
 
-        Dim L As Double = DirectCast(DesignSlabAreasListBindingSource.Current, Object).Strip.Length
-        For Each S As Results.SmartPoint In DirectCast(DesignSlabAreasListBindingSource.Current, Object).DesSlabResult
+        Dim L As Double = DesignSlabAreasListBindingSource.Current.Strip.Length
+        For Each S As Results.SmartPoint In DesignSlabAreasListBindingSource.Current.DesSlabResult
             ' The result column is j - 4. For example, Mxx gives 7 - 4 = 3. The second index is
             ' the position of the area's load case in childform.Cases.
-            currm = S.Result(j - 4, childform.Cases.IndexOf(DirectCast(DesignSlabAreasListBindingSource.Current, Object).LC))
+            currm = S.Result(j - 4, childform.Cases.IndexOf(DesignSlabAreasListBindingSource.Current.LC))
             ' A span boundary is taken where oldm / currm <= 0, that is, where the moment changes
             ' sign or touches zero. Because oldm starts at 0, the first point always gives 0 <= 0
             ' and opens the first boundary. Example: oldm = 5 and currm = -3 gives -1.67, so a
             ' boundary is added. The last result point always adds a boundary, so the final span
             ' closes at the end of the point list.
-            If (comp = True) OrElse oldm / currm <= 0 OrElse DirectCast(DesignSlabAreasListBindingSource.Current, Object).DesSlabResult.IndexOf(S) = DirectCast(DesignSlabAreasListBindingSource.Current, Object).DesSlabResult.Count - 1 Then
+            If (comp = True) OrElse oldm / currm <= 0 OrElse DesignSlabAreasListBindingSource.Current.DesSlabResult.IndexOf(S) = DesignSlabAreasListBindingSource.Current.DesSlabResult.Count - 1 Then
                 Dim followingpoint As New PointF(S.X, S.Y)
                 ' If breaks is Nothing, Add throws and the catch replaces it with a new
                 ' one-element list. myDesignSlabs below is handled the same way.
                 Try
-                    DirectCast(DesignSlabAreasListBindingSource.Current, Object).breaks.Add(followingpoint)
+                    DesignSlabAreasListBindingSource.Current.breaks.Add(followingpoint)
                 Catch ex As Exception
                     Dim myL As New List(Of PointF)
                     myL.Add(followingpoint)
-                    DirectCast(DesignSlabAreasListBindingSource.Current, Object).breaks = myL
+                    DesignSlabAreasListBindingSource.Current.breaks = myL
                 End Try
-                If (DirectCast(DesignSlabAreasListBindingSource.Current, Object).breaks.Count > 1 OrElse DirectCast(DesignSlabAreasListBindingSource.Current, Object).DesSlabResult.IndexOf(S) = DirectCast(DesignSlabAreasListBindingSource.Current, Object).DesSlabResult.Count - 1) Then
+                If (DesignSlabAreasListBindingSource.Current.breaks.Count > 1 OrElse DesignSlabAreasListBindingSource.Current.DesSlabResult.IndexOf(S) = DesignSlabAreasListBindingSource.Current.DesSlabResult.Count - 1) Then
                     ' The span number is the boundary count minus one, so the second boundary
                     ' produces "Design span 1".
-                    Dim tit As String = "Design span " & (DirectCast(DesignSlabAreasListBindingSource.Current, Object).breaks.Count - 1).ToString
+                    Dim tit As String = "Design span " & (DesignSlabAreasListBindingSource.Current.breaks.Count - 1).ToString
                     ' x1 and x2 are distances from the strip start divided by the strip length,
                     ' giving fractions along the strip. Example: a boundary 3 from the start with
                     ' L = 10 gives 0.3.
-                    Dim x1 As Double = Math.Sqrt((DirectCast(DesignSlabAreasListBindingSource.Current, Object).breaks.Item(DirectCast(DesignSlabAreasListBindingSource.Current, Object).breaks.Count - 2).X - DirectCast(DesignSlabAreasListBindingSource.Current, Object).Strip.StartPoint.X) ^ 2 + (DirectCast(DesignSlabAreasListBindingSource.Current, Object).breaks.Item(DirectCast(DesignSlabAreasListBindingSource.Current, Object).breaks.Count - 2).Y - DirectCast(DesignSlabAreasListBindingSource.Current, Object).Strip.StartPoint.Y) ^ 2) / L
-                    Dim x2 As Double = Math.Sqrt((followingpoint.X - DirectCast(DesignSlabAreasListBindingSource.Current, Object).Strip.StartPoint.X) ^ 2 + (followingpoint.Y - DirectCast(DesignSlabAreasListBindingSource.Current, Object).Strip.StartPoint.Y) ^ 2) / L
+                    Dim x1 As Double = Math.Sqrt((DesignSlabAreasListBindingSource.Current.breaks.Item(DesignSlabAreasListBindingSource.Current.breaks.Count - 2).X - DesignSlabAreasListBindingSource.Current.Strip.StartPoint.X) ^ 2 + (DesignSlabAreasListBindingSource.Current.breaks.Item(DesignSlabAreasListBindingSource.Current.breaks.Count - 2).Y - DesignSlabAreasListBindingSource.Current.Strip.StartPoint.Y) ^ 2) / L
+                    Dim x2 As Double = Math.Sqrt((followingpoint.X - DesignSlabAreasListBindingSource.Current.Strip.StartPoint.X) ^ 2 + (followingpoint.Y - DesignSlabAreasListBindingSource.Current.Strip.StartPoint.Y) ^ 2) / L
                     Dim np0x As Double = x1 + dsp0x
                     Dim np1x As Double = x2 + dsp0x
                     Dim np0y As Double = x1 + dsp0y
@@ -257,11 +255,11 @@ Public Class Edit_Design_Slab
                     ' quadrilateral instead of crossing it.
                     Dim dv As New Results.DesignSlab(tit, P1, P2, P4, P3)
                     Try
-                        DirectCast(DesignSlabAreasListBindingSource.Current, Object).myDesignSlabs.Add(dv)
+                        DesignSlabAreasListBindingSource.Current.myDesignSlabs.Add(dv)
                     Catch ex As Exception
                         Dim myL As New List(Of Results.DesignSlab)
                         myL.Add(dv)
-                        DirectCast(DesignSlabAreasListBindingSource.Current, Object).myDesignSlabs = myL
+                        DesignSlabAreasListBindingSource.Current.myDesignSlabs = myL
                     End Try
 
                 End If

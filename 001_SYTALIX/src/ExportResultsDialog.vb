@@ -133,17 +133,17 @@ Public Class ExportResultsDialog
             ' Every cell is padded to 50 characters, then followed by a tab, so the columns line
             ' up in plain text. For example, "Mx" becomes "Mx" plus 48 spaces and a tab. Longer
             ' values are not cut. Numbers use the current culture's format.
-            Dim textline As String = New String("")
+            Dim textline As String = ""
             If ExportingColumns = True Then
                 ' Header cells and row cells must stay in the same order and count in each branch.
                 ' Each line ends with vbNewLine instead of a tab.
-                textline += New String("Loadcase").PadRight(50) + vbTab
-                textline += New String("Column ID").PadRight(50) + vbTab
-                textline += New String("Center X").PadRight(50) + vbTab
-                textline += New String("Center Y").PadRight(50) + vbTab
-                textline += New String("Mx").PadRight(50) + vbTab
-                textline += New String("My").PadRight(50) + vbTab
-                textline += New String("Fz").PadRight(50) + vbNewLine
+                textline += "Loadcase".PadRight(50) + vbTab
+                textline += "Column ID".PadRight(50) + vbTab
+                textline += "Center X".PadRight(50) + vbTab
+                textline += "Center Y".PadRight(50) + vbTab
+                textline += "Mx".PadRight(50) + vbTab
+                textline += "My".PadRight(50) + vbTab
+                textline += "Fz".PadRight(50) + vbNewLine
                 For Each loadcase In CasestoExport
                     For Each column In mycolumns
                         textline += loadcase.Name.PadRight(50) + vbTab
@@ -160,24 +160,24 @@ Public Class ExportResultsDialog
                     Next
                 Next
             ElseIf ExportingAssembly = True Then
-                textline += New String("Loadcase").PadRight(50) + vbTab
-                textline += New String("Assembly ID").PadRight(50) + vbTab
-                textline += New String("Area").PadRight(50) + vbTab
-                textline += New String("Center X").PadRight(50) + vbTab
-                textline += New String("Center Y").PadRight(50) + vbTab
-                textline += New String("Ix").PadRight(50) + vbTab
-                textline += New String("Ixy").PadRight(50) + vbTab
-                textline += New String("Iy").PadRight(50) + vbTab
-                textline += New String("Mx").PadRight(50) + vbTab
-                textline += New String("My").PadRight(50) + vbTab
-                textline += New String("Fz").PadRight(50) + vbTab
-                textline += New String("theta").PadRight(50) + vbTab
-                textline += New String("IxL").PadRight(50) + vbTab
-                textline += New String("IxyL").PadRight(50) + vbTab
-                textline += New String("IyL").PadRight(50) + vbTab
-                textline += New String("MxL").PadRight(50) + vbTab
-                textline += New String("MyL").PadRight(50) + vbTab
-                textline += New String("FzL").PadRight(50) + vbNewLine
+                textline += "Loadcase".PadRight(50) + vbTab
+                textline += "Assembly ID".PadRight(50) + vbTab
+                textline += "Area".PadRight(50) + vbTab
+                textline += "Center X".PadRight(50) + vbTab
+                textline += "Center Y".PadRight(50) + vbTab
+                textline += "Ix".PadRight(50) + vbTab
+                textline += "Ixy".PadRight(50) + vbTab
+                textline += "Iy".PadRight(50) + vbTab
+                textline += "Mx".PadRight(50) + vbTab
+                textline += "My".PadRight(50) + vbTab
+                textline += "Fz".PadRight(50) + vbTab
+                textline += "theta".PadRight(50) + vbTab
+                textline += "IxL".PadRight(50) + vbTab
+                textline += "IxyL".PadRight(50) + vbTab
+                textline += "IyL".PadRight(50) + vbTab
+                textline += "MxL".PadRight(50) + vbTab
+                textline += "MyL".PadRight(50) + vbTab
+                textline += "FzL".PadRight(50) + vbNewLine
                 For Each loadcase In CasestoExport
                     ' Currentcase is assigned before any property is read for this row, so keep
                     ' the reads after it. After the loop the assembly is left on the last exported
@@ -203,24 +203,24 @@ Public Class ExportResultsDialog
                     textline += myAssembly.Fz.ToString.PadRight(50) + vbNewLine
                 Next
             ElseIf ExportingAllAssemblies = True Then
-                textline += New String("Loadcase").PadRight(50) + vbTab
-                textline += New String("Assembly ID").PadRight(50) + vbTab
-                textline += New String("Area").PadRight(50) + vbTab
-                textline += New String("Center X").PadRight(50) + vbTab
-                textline += New String("Center Y").PadRight(50) + vbTab
-                textline += New String("Ix").PadRight(50) + vbTab
-                textline += New String("Ixy").PadRight(50) + vbTab
-                textline += New String("Iy").PadRight(50) + vbTab
-                textline += New String("Mx").PadRight(50) + vbTab
-                textline += New String("My").PadRight(50) + vbTab
-                textline += New String("Fz").PadRight(50) + vbTab
-                textline += New String("theta").PadRight(50) + vbTab
-                textline += New String("IxL").PadRight(50) + vbTab
-                textline += New String("IxyL").PadRight(50) + vbTab
-                textline += New String("IyL").PadRight(50) + vbTab
-                textline += New String("MxL").PadRight(50) + vbTab
-                textline += New String("MyL").PadRight(50) + vbTab
-                textline += New String("FzL").PadRight(50) + vbNewLine
+                textline += "Loadcase".PadRight(50) + vbTab
+                textline += "Assembly ID".PadRight(50) + vbTab
+                textline += "Area".PadRight(50) + vbTab
+                textline += "Center X".PadRight(50) + vbTab
+                textline += "Center Y".PadRight(50) + vbTab
+                textline += "Ix".PadRight(50) + vbTab
+                textline += "Ixy".PadRight(50) + vbTab
+                textline += "Iy".PadRight(50) + vbTab
+                textline += "Mx".PadRight(50) + vbTab
+                textline += "My".PadRight(50) + vbTab
+                textline += "Fz".PadRight(50) + vbTab
+                textline += "theta".PadRight(50) + vbTab
+                textline += "IxL".PadRight(50) + vbTab
+                textline += "IxyL".PadRight(50) + vbTab
+                textline += "IyL".PadRight(50) + vbTab
+                textline += "MxL".PadRight(50) + vbTab
+                textline += "MyL".PadRight(50) + vbTab
+                textline += "FzL".PadRight(50) + vbNewLine
                 ' Each assembly's Currentcase is changed in turn. Each one ends on the last
                 ' exported case.
                 For Each assembly In myAssemblies
@@ -247,22 +247,22 @@ Public Class ExportResultsDialog
                     Next
                 Next
             ElseIf ExportingBeams = True Then
-                textline += New String("Loadcase").PadRight(50) + vbTab
-                textline += New String("Beam ID").PadRight(50) + vbTab
-                textline += New String("From node").PadRight(50) + vbTab
-                textline += New String("UbL").PadRight(50) + vbTab
-                textline += New String("UtL").PadRight(50) + vbTab
-                textline += New String("UzL").PadRight(50) + vbTab
-                textline += New String("MbL").PadRight(50) + vbTab
-                textline += New String("MtL").PadRight(50) + vbTab
-                textline += New String("FzL").PadRight(50) + vbTab
-                textline += New String("To node").PadRight(50) + vbTab
-                textline += New String("UbL").PadRight(50) + vbTab
-                textline += New String("UtL").PadRight(50) + vbTab
-                textline += New String("UzL").PadRight(50) + vbTab
-                textline += New String("MbL").PadRight(50) + vbTab
-                textline += New String("MtL").PadRight(50) + vbTab
-                textline += New String("FzL").PadRight(50) + vbNewLine
+                textline += "Loadcase".PadRight(50) + vbTab
+                textline += "Beam ID".PadRight(50) + vbTab
+                textline += "From node".PadRight(50) + vbTab
+                textline += "UbL".PadRight(50) + vbTab
+                textline += "UtL".PadRight(50) + vbTab
+                textline += "UzL".PadRight(50) + vbTab
+                textline += "MbL".PadRight(50) + vbTab
+                textline += "MtL".PadRight(50) + vbTab
+                textline += "FzL".PadRight(50) + vbTab
+                textline += "To node".PadRight(50) + vbTab
+                textline += "UbL".PadRight(50) + vbTab
+                textline += "UtL".PadRight(50) + vbTab
+                textline += "UzL".PadRight(50) + vbTab
+                textline += "MbL".PadRight(50) + vbTab
+                textline += "MtL".PadRight(50) + vbTab
+                textline += "FzL".PadRight(50) + vbNewLine
 
                 For Each loadcase In CasestoExport
                     ' The case index is computed once per case and shared by every beam row below.
@@ -293,24 +293,24 @@ Public Class ExportResultsDialog
                 Next
 
             Else
-                textline += New String("Loadcase").PadRight(50) + vbTab
-                textline += New String("X").PadRight(50) + vbTab
-                textline += New String("Y").PadRight(50) + vbTab
-                textline += New String("Rx").PadRight(50) + vbTab
-                textline += New String("Ry").PadRight(50) + vbTab
-                textline += New String("Uz").PadRight(50) + vbTab
-                textline += New String("Mxx").PadRight(50) + vbTab
-                textline += New String("Mxy").PadRight(50) + vbTab
-                textline += New String("Myy").PadRight(50) + vbTab
-                textline += New String("Mii").PadRight(50) + vbTab
-                textline += New String("Mij").PadRight(50) + vbTab
-                textline += New String("Mjj").PadRight(50) + vbTab
-                textline += New String("Qx").PadRight(50) + vbTab
-                textline += New String("Qy").PadRight(50) + vbTab
-                textline += New String("Mxxdes").PadRight(50) + vbTab
-                textline += New String("Myydes").PadRight(50) + vbTab
-                textline += New String("Miides").PadRight(50) + vbTab
-                textline += New String("Mjjdes").PadRight(50) + vbNewLine
+                textline += "Loadcase".PadRight(50) + vbTab
+                textline += "X".PadRight(50) + vbTab
+                textline += "Y".PadRight(50) + vbTab
+                textline += "Rx".PadRight(50) + vbTab
+                textline += "Ry".PadRight(50) + vbTab
+                textline += "Uz".PadRight(50) + vbTab
+                textline += "Mxx".PadRight(50) + vbTab
+                textline += "Mxy".PadRight(50) + vbTab
+                textline += "Myy".PadRight(50) + vbTab
+                textline += "Mii".PadRight(50) + vbTab
+                textline += "Mij".PadRight(50) + vbTab
+                textline += "Mjj".PadRight(50) + vbTab
+                textline += "Qx".PadRight(50) + vbTab
+                textline += "Qy".PadRight(50) + vbTab
+                textline += "Mxxdes".PadRight(50) + vbTab
+                textline += "Myydes".PadRight(50) + vbTab
+                textline += "Miides".PadRight(50) + vbTab
+                textline += "Mjjdes".PadRight(50) + vbNewLine
                 For Each loadcase In CasestoExport
                     ' One row per point per selected case, grouped by case.
                     For Each Point As Results.SmartPoint In myPoints

@@ -261,7 +261,7 @@ Partial Public Class Geometry
         If ct.Enabled = False Then Exit Sub
         For Each li As GraphicsObjects.Line In ct.MainPolygon.Lines
 
-            mygraph.DrawLine(Pens.Black, ScPoint(li.StartPointF), CType(ScPoint(li.EndPointF), Drawing.Point))
+            mygraph.DrawLine(Pens.Black, ScPoint(li.StartPointF), ScPoint(li.EndPointF))
         Next
         If ct.Status = Results.SolStatus.Solved Then
             ' Bands are computed once, and only for a solved contour. Later redraws reuse them.
@@ -312,7 +312,7 @@ Partial Public Class Geometry
             Dim stripBoundaryPoints(band.Tris.Count * 3 - 1) As Point
             Dim stripboundaryNumbers(band.Tris.Count - 1) As Integer
             ' RGB packs red into the low byte, the COLORREF layout that GDI expects.
-            GraphicsObjects.oldGDI.SetDCBrushColor(myWindowHandle, RGB(CInt(band.Color.R), CInt(band.Color.G), CInt(band.Color.B)))
+            GraphicsObjects.oldGDI.SetDCBrushColor(myWindowHandle, RGB(band.Color.R, band.Color.G, band.Color.B))
             For j = 0 To band.Tris.Count - 1
                 stripBoundaryPoints(3 * j) = ScPoint(band.Tris(j).Points(0).Center)
                 stripBoundaryPoints(3 * j + 1) = ScPoint(band.Tris(j).Points(1).Center)

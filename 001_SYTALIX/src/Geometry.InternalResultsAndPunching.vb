@@ -83,8 +83,8 @@ Partial Public Class Geometry
             solverProcess.WaitForExit()
             ' The leading "1" becomes "2" only after the solver has exited. Later calls then take
             ' the "2" branch and skip this extra solver run.
-            reader = CStr(reader.Remove(0, 1))
-            reader = CStr(reader.Insert(0, "2"))
+            reader = reader.Remove(0, 1)
+            reader = reader.Insert(0, "2")
 
             Dim filewriter As New System.IO.StreamWriter(run)
             filewriter.Write(reader.ToCharArray)

@@ -106,25 +106,25 @@ Partial Public Class Geometry
             End If
         Next
         slabexportWriter.WriteLine(countS)
-        Dim str As String = New String("")
-        str += New String(CStr("Loadcase")).PadRight(50) & vbTab
-        str += New String(CStr("X")).PadRight(50) & vbTab
-        str += New String(CStr("Y")).PadRight(50) & vbTab
-        str += New String(CStr("Rx")).PadRight(50) & vbTab
-        str += New String(CStr("Ry")).PadRight(50) & vbTab
-        str += New String(CStr("Uz")).PadRight(50) & vbTab
-        str += New String(CStr("Mxx")).PadRight(50) & vbTab
-        str += New String(CStr("Mxy")).PadRight(50) & vbTab
-        str += New String(CStr("Myy")).PadRight(50) & vbTab
-        str += New String(CStr("Mii")).PadRight(50) & vbTab
-        str += New String(CStr("Mij")).PadRight(50) & vbTab
-        str += New String(CStr("Mjj")).PadRight(50) & vbTab
-        str += New String(CStr("Qx")).PadRight(50) & vbTab
-        str += New String(CStr("Qy")).PadRight(50) & vbTab
-        str += New String(CStr("Mxxdes")).PadRight(50) & vbTab
-        str += New String(CStr("Myydes")).PadRight(50) & vbTab
-        str += New String(CStr("Miides")).PadRight(50) & vbTab
-        str += New String(CStr("Mjjdes")).PadRight(50) & vbCrLf
+        Dim str As String = ""
+        str += "Loadcase".PadRight(50) & vbTab
+        str += "X".PadRight(50) & vbTab
+        str += "Y".PadRight(50) & vbTab
+        str += "Rx".PadRight(50) & vbTab
+        str += "Ry".PadRight(50) & vbTab
+        str += "Uz".PadRight(50) & vbTab
+        str += "Mxx".PadRight(50) & vbTab
+        str += "Mxy".PadRight(50) & vbTab
+        str += "Myy".PadRight(50) & vbTab
+        str += "Mii".PadRight(50) & vbTab
+        str += "Mij".PadRight(50) & vbTab
+        str += "Mjj".PadRight(50) & vbTab
+        str += "Qx".PadRight(50) & vbTab
+        str += "Qy".PadRight(50) & vbTab
+        str += "Mxxdes".PadRight(50) & vbTab
+        str += "Myydes".PadRight(50) & vbTab
+        str += "Miides".PadRight(50) & vbTab
+        str += "Mjjdes".PadRight(50) & vbCrLf
         Dim lc As LoadCase = aDStrip.LC
         For Each sm As SmartPoint In aDStrip.DesSlabResult
             If isInside(sm.X, sm.Y, adesignSpan) Then

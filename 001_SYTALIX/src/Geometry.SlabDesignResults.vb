@@ -33,16 +33,16 @@ Partial Public Class Geometry
                         ' Converts the area by the square of the length factor, subtracts a1,
                         ' floors at zero and rounds to 7 places. For example, 1500 with ConvFactor
                         ' 10 and a1 of 5 gives 1500 / 100 - 5 = 10; with a1 of 20 it gives 0.
-                        tsteelmaj(0) = Math.Round(Math.Max(CDbl(Val(slabexportReader.ReadLine)) / Math.Pow(childLength.ConvFactor, 2) - a1, 0), 7)
-                        bsteelmaj(0) = Math.Round(Math.Max(CDbl(Val(slabexportReader.ReadLine)) / Math.Pow(childLength.ConvFactor, 2) - a2, 0), 7)
+                        tsteelmaj(0) = Math.Round(Math.Max(Val(slabexportReader.ReadLine) / Math.Pow(childLength.ConvFactor, 2) - a1, 0), 7)
+                        bsteelmaj(0) = Math.Round(Math.Max(Val(slabexportReader.ReadLine) / Math.Pow(childLength.ConvFactor, 2) - a2, 0), 7)
                     Case Else
                         aDSlab.HasErrorMajor = True
                 End Select
                 flexstat(1) = CInt(Val(slabexportReader.ReadLine))
                 Select Case flexstat(1)
                     Case 0
-                        tsteelmin(0) = Math.Round(Math.Max(CDbl(Val(slabexportReader.ReadLine)) / Math.Pow(childLength.ConvFactor, 2) - a3, 0), 7)
-                        bsteelmin(0) = Math.Round(Math.Max(CDbl(Val(slabexportReader.ReadLine)) / Math.Pow(childLength.ConvFactor, 2) - a4, 0), 7)
+                        tsteelmin(0) = Math.Round(Math.Max(Val(slabexportReader.ReadLine) / Math.Pow(childLength.ConvFactor, 2) - a3, 0), 7)
+                        bsteelmin(0) = Math.Round(Math.Max(Val(slabexportReader.ReadLine) / Math.Pow(childLength.ConvFactor, 2) - a4, 0), 7)
                     Case Else
                         aDSlab.HasErrorMinor = True
                 End Select
@@ -51,16 +51,16 @@ Partial Public Class Geometry
                 flexstat(2) = CInt(Val(slabexportReader.ReadLine))
                 Select Case flexstat(2)
                     Case 0
-                        tsteelmaj(1) = Math.Round(Math.Max(CDbl(Val(slabexportReader.ReadLine)) / Math.Pow(childLength.ConvFactor, 2) - a1, 0), 7)
-                        bsteelmaj(1) = Math.Round(Math.Max(CDbl(Val(slabexportReader.ReadLine)) / Math.Pow(childLength.ConvFactor, 2) - a2, 0), 7)
+                        tsteelmaj(1) = Math.Round(Math.Max(Val(slabexportReader.ReadLine) / Math.Pow(childLength.ConvFactor, 2) - a1, 0), 7)
+                        bsteelmaj(1) = Math.Round(Math.Max(Val(slabexportReader.ReadLine) / Math.Pow(childLength.ConvFactor, 2) - a2, 0), 7)
                     Case Else
                         aDSlab.HasErrorMajor = True
                 End Select
                 flexstat(3) = CInt(Val(slabexportReader.ReadLine))
                 Select Case flexstat(3)
                     Case 0
-                        tsteelmin(1) = Math.Round(Math.Max(CDbl(Val(slabexportReader.ReadLine)) / Math.Pow(childLength.ConvFactor, 2) - a3, 0), 7)
-                        bsteelmin(1) = Math.Round(Math.Max(CDbl(Val(slabexportReader.ReadLine)) / Math.Pow(childLength.ConvFactor, 2) - a4, 0), 7)
+                        tsteelmin(1) = Math.Round(Math.Max(Val(slabexportReader.ReadLine) / Math.Pow(childLength.ConvFactor, 2) - a3, 0), 7)
+                        bsteelmin(1) = Math.Round(Math.Max(Val(slabexportReader.ReadLine) / Math.Pow(childLength.ConvFactor, 2) - a4, 0), 7)
                     Case Else
                         aDSlab.HasErrorMinor = True
                 End Select
@@ -134,8 +134,8 @@ Partial Public Class Geometry
                             ' Same conversion as in SDDRreaderE: divide by ConvFactor squared,
                             ' subtract a1 (a2, a3 or a4 for the others), floor at 0 and round to 7
                             ' places.
-                            aDSlab.TopSteelAreaMajor = Math.Round(Math.Max(CDbl(Val(slabexportReader.ReadLine)) / Math.Pow(childLength.ConvFactor, 2) - a1, 0), 7)
-                            aDSlab.BotSteelAreaMajor = Math.Round(Math.Max(CDbl(Val(slabexportReader.ReadLine)) / Math.Pow(childLength.ConvFactor, 2) - a2, 0), 7)
+                            aDSlab.TopSteelAreaMajor = Math.Round(Math.Max(Val(slabexportReader.ReadLine) / Math.Pow(childLength.ConvFactor, 2) - a1, 0), 7)
+                            aDSlab.BotSteelAreaMajor = Math.Round(Math.Max(Val(slabexportReader.ReadLine) / Math.Pow(childLength.ConvFactor, 2) - a2, 0), 7)
                         End If
                         ' With isBasAdd False, a 0 status keeps whatever steel areas the slab
                         ' already held.
@@ -173,8 +173,8 @@ Partial Public Class Geometry
                 Select Case flexstati
                     Case 0
                         If isBasAdd Then
-                            aDSlab.TopSteelAreaMinor = Math.Round(Math.Max(CDbl(Val(slabexportReader.ReadLine)) / Math.Pow(childLength.ConvFactor, 2) - a3, 0), 7)
-                            aDSlab.BotSteelAreaMinor = Math.Round(Math.Max(CDbl(Val(slabexportReader.ReadLine)) / Math.Pow(childLength.ConvFactor, 2) - a4, 0), 7)
+                            aDSlab.TopSteelAreaMinor = Math.Round(Math.Max(Val(slabexportReader.ReadLine) / Math.Pow(childLength.ConvFactor, 2) - a3, 0), 7)
+                            aDSlab.BotSteelAreaMinor = Math.Round(Math.Max(Val(slabexportReader.ReadLine) / Math.Pow(childLength.ConvFactor, 2) - a4, 0), 7)
                         End If
                         aDSlab.ErrMsgMinor = "No errors."
                     Case -1

@@ -39,8 +39,7 @@ Partial Public Class Geometry
             Dim combo1 As Results.LoadCasesList = collection(7)
             For Each combo As LoadCase In combo1
                 If combo.IsaCombo Then
-                    Dim co As LoadCase = combo
-                    Cases.Add(co)
+                    Cases.Add(combo)
                     For Each entry As ComboEntry In combo.ComboEntries
                         For Each cs As LoadCase In Cases
                             If entry.Loadcase.Name = cs.Name Then

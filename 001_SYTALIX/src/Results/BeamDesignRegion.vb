@@ -542,8 +542,7 @@ Public Class BeamDesignRegion
     ReadOnly Property StirrupAreaRequired As Double
         Get
             ' The same sum is used by StirrupTag as the required stirrup area.
-            Dim ASTot As Double = Me.ShearRFT + Me.TorsionRFTStirrup
-            Return ASTot
+            Return Me.ShearRFT + Me.TorsionRFTStirrup
         End Get
     End Property
     Property TorsionRFTLong As Double

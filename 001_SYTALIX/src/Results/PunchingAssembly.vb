@@ -166,8 +166,7 @@ Namespace Results
         Public ReadOnly Property Qratio2() As Double
             Get
                 ' This is the same check using QcriticalBE instead of Qcritical.
-                Dim myval = Math.Abs((QcriticalBE) / Qallowable)
-                Return myval
+                Return Math.Abs((QcriticalBE) / Qallowable)
             End Get
         End Property
 
@@ -182,8 +181,7 @@ Namespace Results
         Public ReadOnly Property Qratio() As Double
             Get
                 ' A zero Qallowable makes the ratio Infinity or NaN, and both show as "UNSAFE".
-                Dim myval = Math.Abs((Qcritical) / Qallowable)
-                Return myval
+                Return Math.Abs((Qcritical) / Qallowable)
             End Get
         End Property
 
