@@ -1470,27 +1470,26 @@ Public Class Form1
                     End If
                 Else
 
-                    Dim xu_deff As Double
+                    Dim blockDepth As Double
                     ' Smaller root of 335·fcu·x² − 670·fcu·d·x + γc·M = 0, which is γc·M =
                     ' 0.67·fcu·1000·x·(d − x/2). The denominator 1.34·fcu·500 equals 670·fcu.
-                    ' Despite its name, the result is a block depth, not a ratio to deff.
-                    xu_deff = (0.67 * fcu * 1000 * (h - coverm) - ((0.67 * fcu * 1000 * (h - coverm)) ^ 2 - 4 * (0.67 * fcu * 1000) * (gamm_concrete * (msd / 2))) ^ 0.5) / (1.34 * fcu * 500)
+                    blockDepth = (0.67 * fcu * 1000 * (h - coverm) - ((0.67 * fcu * 1000 * (h - coverm)) ^ 2 - 4 * (0.67 * fcu * 1000) * (gamm_concrete * (msd / 2))) ^ 0.5) / (1.34 * fcu * 500)
 
                     ' The block depth is never taken below 0.1·deff. With deff = 130, a computed
                     ' depth of 8 becomes 13.
-                    If xu_deff < 0.1 * deff Then
-                        xu_deff = 0.1 * deff
+                    If blockDepth < 0.1 * deff Then
+                        blockDepth = 0.1 * deff
                     Else
-                        xu_deff = xu_deff
+                        blockDepth = blockDepth
                     End If
 
                     If toexport = True Then
-                        mysheet.Cells(31, 3).Value = xu_deff
+                        mysheet.Cells(31, 3).Value = blockDepth
                     End If
                     Dim del As Double
                     ' Dividing the block depth by 0.8 gives the neutral axis depth, and dividing
                     ' by deff gives the c/d ratio that is compared with betalim.
-                    del = xu_deff / 0.8 / deff
+                    del = blockDepth / 0.8 / deff
 
                     If toexport = True Then
                         mysheet.Cells(41, 3).Value = del
@@ -1521,7 +1520,7 @@ Public Class Form1
                         Dim ase1 As Double '500*XU/FY 'cm^2/m
                         ' Force balance: the block at 0.67·fcu/γc over b = 1000 equals the steel
                         ' force at fy/γs.
-                        ase1 = ((0.67 * fcu * 1000 * xu_deff) * gamm_steel) / (gamm_concrete * fy)
+                        ase1 = ((0.67 * fcu * 1000 * blockDepth) * gamm_steel) / (gamm_concrete * fy)
                         If toexport = True Then
                             mysheet.Cells(46, 3).Value = ase1
                         End If
@@ -1720,24 +1719,24 @@ Public Class Form1
                         aslab.ErrorMin = -1
                     End If
                 Else
-                    Dim XU_deff As Double
-                    XU_deff = (0.67 * fcu * 1000 * deff - ((0.67 * fcu * 1000 * deff) ^ 2 - 4 * (0.67 * fcu * 1000) * (gamm_concrete * (msd / 2))) ^ 0.5) / (1.34 * fcu * 500)
+                    Dim blockDepth As Double
+                    blockDepth = (0.67 * fcu * 1000 * deff - ((0.67 * fcu * 1000 * deff) ^ 2 - 4 * (0.67 * fcu * 1000) * (gamm_concrete * (msd / 2))) ^ 0.5) / (1.34 * fcu * 500)
 
-                    If XU_deff < 0.1 * deff Then
-                        XU_deff = 0.1 * deff
+                    If blockDepth < 0.1 * deff Then
+                        blockDepth = 0.1 * deff
                     Else
-                        XU_deff = XU_deff
+                        blockDepth = blockDepth
                     End If
 
                     If toexport = True Then
-                        mysheet.Cells(29, 10).Value = XU_deff
+                        mysheet.Cells(29, 10).Value = blockDepth
                     End If
                     Dim As_tension As Double
-                    As_tension = ((0.67 * fcu * 1000 * XU_deff) * gamm_steel) / (gamm_concrete * fy)
+                    As_tension = ((0.67 * fcu * 1000 * blockDepth) * gamm_steel) / (gamm_concrete * fy)
 
                     Dim delta As Double 'compression or tension steel (Mu/b*deff^deff = ku <= 0.15 no compression force assumed) (2.6.3.5)
                     ' c/d ratio: block depth / 0.8 / deff, as in the singly branch.
-                    delta = XU_deff / 0.8 / deff
+                    delta = blockDepth / 0.8 / deff
                     If toexport = True Then
                         mysheet.Cells(36, 5).Value = delta
                     End If
@@ -1818,7 +1817,7 @@ Public Class Form1
 
                         Else
                             'calculate As_tension and As_prim again
-                            As_tension = (0.67 * fcu * 1000 * XU_deff * gamm_steel) / (gamm_concrete * fy)
+                            As_tension = (0.67 * fcu * 1000 * blockDepth * gamm_steel) / (gamm_concrete * fy)
                             ' The moment needs no compression steel. A forced-double slab scales
                             ' the tension steel by the alpha of its direction; otherwise the
                             ' moment is flagged −5.
