@@ -277,18 +277,18 @@ Partial Public Class Geometry
         For i = 0 To ct.MainPolygon.Lines.Count - 1
             Allpoints(i) = ScPoint(CType(ct.MainPolygon.Lines(i).StartPointF, PointF))
         Next
-        ' Win32 region fill mode 1 is ALTERNATE. Each polygon is built from the start point of
-        ' every line, so the polyline is taken as closed.
-        OuterRgn = GraphicsObjects.oldGDI.CreatePolygonRgn(Allpoints, Allpoints.Length, 1)
+        ' Each polygon is built from the start point of every line, so the polyline is taken as
+        ' closed.
+        OuterRgn = GraphicsObjects.oldGDI.CreatePolygonRgn(Allpoints, Allpoints.Length, GraphicsObjects.oldGDI.ALTERNATE)
         For Each po As GraphicsObjects.Polyline In ct.Openings
             Dim pointsOp(po.Lines.Count - 1) As Point
             For i = 0 To po.Lines.Count - 1
                 pointsOp(i) = ScPoint(CType(po.Lines(i).StartPointF, PointF))
             Next
-            ' Combine mode 3 is RGN_XOR, which cuts each opening out of the contour area when it
-            ' lies inside the main polygon.
-            Dim OpRgn As Integer = GraphicsObjects.oldGDI.CreatePolygonRgn(pointsOp, pointsOp.Length, 1)
-            GraphicsObjects.oldGDI.CombineRgn(OuterRgn, OuterRgn, OpRgn, 3)
+            ' RGN_XOR cuts each opening out of the contour area when it lies inside the main
+            ' polygon.
+            Dim OpRgn As Integer = GraphicsObjects.oldGDI.CreatePolygonRgn(pointsOp, pointsOp.Length, GraphicsObjects.oldGDI.ALTERNATE)
+            GraphicsObjects.oldGDI.CombineRgn(OuterRgn, OuterRgn, OpRgn, GraphicsObjects.oldGDI.RGN_XOR)
             GraphicsObjects.oldGDI.DeleteObject(OpRgn)
         Next
 
@@ -296,17 +296,16 @@ Partial Public Class Geometry
         For i = 0 To SlabPolygon.Lines.Count - 1
             BoundPoints(i) = ScPoint(CType(SlabPolygon.Lines(i).StartPointF, PointF))
         Next
-        ' Combine mode 1 is RGN_AND, which trims the contour area to the slab outline so bands
-        ' never spill past the slab edge.
-        Dim BoundRgn As Integer = GraphicsObjects.oldGDI.CreatePolygonRgn(BoundPoints, BoundPoints.Length, 1)
-        GraphicsObjects.oldGDI.CombineRgn(OuterRgn, OuterRgn, BoundRgn, 1)
+        ' RGN_AND trims the contour area to the slab outline so bands never spill past the slab
+        ' edge.
+        Dim BoundRgn As Integer = GraphicsObjects.oldGDI.CreatePolygonRgn(BoundPoints, BoundPoints.Length, GraphicsObjects.oldGDI.ALTERNATE)
+        GraphicsObjects.oldGDI.CombineRgn(OuterRgn, OuterRgn, BoundRgn, GraphicsObjects.oldGDI.CombineRgnStyles.RGN_AND)
         GraphicsObjects.oldGDI.DeleteObject(BoundRgn)
-        ' Stock object 8 is NULL_PEN, so the band triangles are filled with no outline and
-        ' adjacent ones show no seams.
-        GraphicsObjects.oldGDI.SelectObject(myWindowHandle, GraphicsObjects.oldGDI.GetStockObject(8))
-        ' Stock object 18 is DC_BRUSH, which is what makes SetDCBrushColor below change the fill
-        ' colour of each band.
-        GraphicsObjects.oldGDI.SelectObject(myWindowHandle, GraphicsObjects.oldGDI.GetStockObject(18))
+        ' With NULL_PEN the band triangles are filled with no outline and adjacent ones show no
+        ' seams.
+        GraphicsObjects.oldGDI.SelectObject(myWindowHandle, GraphicsObjects.oldGDI.GetStockObject(GraphicsObjects.oldGDI.NULL_PEN))
+        ' DC_BRUSH is what makes SetDCBrushColor below change the fill colour of each band.
+        GraphicsObjects.oldGDI.SelectObject(myWindowHandle, GraphicsObjects.oldGDI.GetStockObject(GraphicsObjects.oldGDI.DC_BRUSH))
         GraphicsObjects.oldGDI.SelectClipRgn(CInt(myWindowHandle), OuterRgn)
         For Each band As Results.ContourBand In ct.Bands
             Dim stripBoundaryPoints(band.Tris.Count * 3 - 1) As Point

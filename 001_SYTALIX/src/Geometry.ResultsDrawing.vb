@@ -401,13 +401,13 @@ Partial Public Class Geometry
                 For i = 0 To plotContour.MainPolygon.Lines.Count - 1
                     mainpoints(i) = ScPoint(plotContour.MainPolygon.Lines(i).StartPointF)
                 Next
-                Dim rgn1 As Integer = oldGDI.CreatePolygonRgn(mainpoints, mainpoints.Length, 1)
+                Dim rgn1 As Integer = oldGDI.CreatePolygonRgn(mainpoints, mainpoints.Length, oldGDI.ALTERNATE)
                 For Each opening As Polyline In plotContour.Openings
                     Dim OpeningPoints(opening.Lines.Count - 1) As Point
                     For i = 0 To opening.Lines.Count - 1
                         OpeningPoints(i) = ScPoint(opening.Lines(i).StartPointF)
                     Next
-                    Dim rgn As Integer = oldGDI.CreatePolygonRgn(OpeningPoints, OpeningPoints.Length, 1)
+                    Dim rgn As Integer = oldGDI.CreatePolygonRgn(OpeningPoints, OpeningPoints.Length, oldGDI.ALTERNATE)
                     ' Each opening is cut out of the contour region.
                     oldGDI.CombineRgn(rgn1, rgn1, rgn, oldGDI.CombineRgnStyles.RGN_DIFF)
                     oldGDI.DeleteObject(rgn)
@@ -419,11 +419,11 @@ Partial Public Class Geometry
                 Next
                 ' Intersecting with the slab outline keeps the bands inside the slab even where
                 ' the contour polygon reaches beyond it.
-                Dim rgnSlab As Integer = oldGDI.CreatePolygonRgn(slabpoints, slabpoints.Length, 1)
+                Dim rgnSlab As Integer = oldGDI.CreatePolygonRgn(slabpoints, slabpoints.Length, oldGDI.ALTERNATE)
                 oldGDI.CombineRgn(rgn1, rgn1, rgnSlab, oldGDI.CombineRgnStyles.RGN_AND)
                 oldGDI.DeleteObject(rgnSlab)
-                oldGDI.SelectObject(dc, oldGDI.GetStockObject(8))
-                oldGDI.SelectObject(dc, oldGDI.GetStockObject(18))
+                oldGDI.SelectObject(dc, oldGDI.GetStockObject(oldGDI.NULL_PEN))
+                oldGDI.SelectObject(dc, oldGDI.GetStockObject(oldGDI.DC_BRUSH))
                 oldGDI.SelectClipRgn(dc, rgn1)
                 For Each Band As ContourBand In plotContour.Bands
                     ' Triangles go to PolyPolygon as one flat point list with a count of 3 per
