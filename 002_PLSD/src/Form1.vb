@@ -466,9 +466,9 @@ Public Class Form1
                         mysheet.Cells(62, 9).Value = Asmin
                     End If
                     ' Written to the note only; it does not enter the stored area.
-                    Dim As2min As Double = 0.04 * (h - coverm) * 1000
+                    Dim Asmax As Double = 0.04 * (h - coverm) * 1000
                     If toexport = True Then
-                        mysheet.Cells(68, 6).Value = As2min
+                        mysheet.Cells(68, 6).Value = Asmax
                     End If
 
                     ' Each face keeps the largest area over all moments of the slab through
@@ -730,11 +730,11 @@ Public Class Form1
                         aslab2.ErrorMaj = -5
                     End If
 
-                    ' Here Asmin is 0.04·b·d and acts as an upper cap: an A1 above it is stored as
+                    ' Asmax is 0.04·b·d and acts as an upper cap: an A1 above it is stored as
                     ' this value instead.
-                    Dim Asmin As Double = 0.04 * (h - coverm) * 1000
+                    Dim Asmax As Double = 0.04 * (h - coverm) * 1000
                     If toexport = True Then
-                        mysheet.Cells(75, 5).Value = Asmin
+                        mysheet.Cells(75, 5).Value = Asmax
                     End If
 
                     If aslab2.Istopp = False Then
@@ -743,16 +743,16 @@ Public Class Form1
 
                         'Assign required areas
                         If k = 1 Or k = 3 Then 'major
-                            If A1 > Asmin Then
-                                aslab2.BotSteelAreaMajor = Asmin
+                            If A1 > Asmax Then
+                                aslab2.BotSteelAreaMajor = Asmax
                             Else
                                 aslab2.BotSteelAreaMajor = Math.Max(aslab2.BotSteelAreaMajor, A1)
                             End If
 
                             aslab2.TopSteelAreaMajor = Math.Max(aslab2.TopSteelAreaMajor, A2)
                         Else 'minor
-                            If A1 > Asmin Then
-                                aslab2.BotSteelAreaMinor = Asmin
+                            If A1 > Asmax Then
+                                aslab2.BotSteelAreaMinor = Asmax
                             Else
                                 aslab2.BotSteelAreaMinor = Math.Max(aslab2.BotSteelAreaMinor, A1)
                             End If
@@ -766,15 +766,15 @@ Public Class Form1
 
                         'Assign required areas
                         If k = 1 Or k = 3 Then 'major
-                            If A1 > Asmin Then
-                                aslab2.TopSteelAreaMajor = Asmin
+                            If A1 > Asmax Then
+                                aslab2.TopSteelAreaMajor = Asmax
                             Else
                                 aslab2.TopSteelAreaMajor = Math.Max(aslab2.TopSteelAreaMajor, A1)
                             End If
                             aslab2.BotSteelAreaMajor = Math.Max(aslab2.BotSteelAreaMajor, A2)
                         Else 'minor
-                            If A1 > Asmin Then
-                                aslab2.TopSteelAreaMinor = Asmin
+                            If A1 > Asmax Then
+                                aslab2.TopSteelAreaMinor = Asmax
                             Else
                                 aslab2.TopSteelAreaMinor = Math.Max(aslab2.TopSteelAreaMinor, A1)
                             End If
@@ -1000,9 +1000,9 @@ Public Class Form1
                     End If
 
                     ' 0.04·b·d, written to the note only.
-                    Dim Asmin As Double = 0.04 * (39.37 * (d1 - d4))
+                    Dim Asmax As Double = 0.04 * (39.37 * (d1 - d4))
                     If toexport = True Then
-                        mysheet.Cells(44, 5).Value = Asmin
+                        mysheet.Cells(44, 5).Value = Asmax
                     End If
                     ' Floor of 0.0018·b·d in in². Below it the face is set to this floor outright,
                     ' not through Math.Max.

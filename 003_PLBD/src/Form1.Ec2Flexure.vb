@@ -157,8 +157,8 @@ Partial Public Class Form1
 
                     If toexport Then EC2DesignWS.Cells(62, 4).Value = zbal
 
-                    Dim Amin = 0.04 * b * d
-                    If toexport Then EC2DesignWS.Cells(68, 6).Value = Amin
+                    Dim Asmax = 0.04 * b * d
+                    If toexport Then EC2DesignWS.Cells(68, 6).Value = Asmax
 
                     ' Minimum area. Example: b = 300, d = 500 gives 0.0013 * 500 * 300 = 195.
                     Dim Aconc As Double = 0.0013 * d * b
@@ -395,8 +395,8 @@ Partial Public Class Form1
 
                 End If
 
-                Dim Amin = 0.04 * b * d
-                If toexport Then EC2DesignWS.Cells(75, 5).Value = Amin
+                Dim Asmax = 0.04 * b * d
+                If toexport Then EC2DesignWS.Cells(75, 5).Value = Asmax
 
                 ' Export Double Flexure Calculation
                 If toexport Then
