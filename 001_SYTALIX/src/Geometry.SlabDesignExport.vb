@@ -22,53 +22,53 @@ Partial Public Class Geometry
             slabexportWriter.WriteLine(sr)
         End If
         Dim Maj As Integer = 0
-        ' Maps the design result index to its 1-based column in the table written below: index 3
-        ' (Mxx) is column 7, 8 (Mii) is column 10, and 15 to 18 keep their numbers. Any other ID
+        ' Maps the design result to its 1-based column in the table written below: Mxx is column
+        ' 7, Mii is column 10, and Mxxdes to Mjjdes keep their numbers 15 to 18. Any other result
         ' writes 0.
         Select Case aDStrip.MajorDesignParameterID
-            Case 3
+            Case SmartPoint.AResult.Mxx
                 Maj = 7
-            Case 4
+            Case SmartPoint.AResult.Mxy
                 Maj = 8
-            Case 5
+            Case SmartPoint.AResult.Myy
                 Maj = 9
-            Case 8
+            Case SmartPoint.AResult.Mii
                 Maj = 10
-            Case 9
+            Case SmartPoint.AResult.Mij
                 Maj = 11
-            Case 10
+            Case SmartPoint.AResult.Mjj
                 Maj = 12
-            Case 15
+            Case SmartPoint.AResult.Mxxdes
                 Maj = 15
-            Case 16
+            Case SmartPoint.AResult.Myydes
                 Maj = 16
-            Case 17
+            Case SmartPoint.AResult.Miides
                 Maj = 17
-            Case 18
+            Case SmartPoint.AResult.Mjjdes
                 Maj = 18
         End Select
         slabexportWriter.WriteLine(Maj)
         Dim Min As Integer = 0
         Select Case aDStrip.MinorDesignParameterID
-            Case 3
+            Case SmartPoint.AResult.Mxx
                 Min = 7
-            Case 4
+            Case SmartPoint.AResult.Mxy
                 Min = 8
-            Case 5
+            Case SmartPoint.AResult.Myy
                 Min = 9
-            Case 8
+            Case SmartPoint.AResult.Mii
                 Min = 10
-            Case 9
+            Case SmartPoint.AResult.Mij
                 Min = 11
-            Case 10
+            Case SmartPoint.AResult.Mjj
                 Min = 12
-            Case 15
+            Case SmartPoint.AResult.Mxxdes
                 Min = 15
-            Case 16
+            Case SmartPoint.AResult.Myydes
                 Min = 16
-            Case 17
+            Case SmartPoint.AResult.Miides
                 Min = 17
-            Case 18
+            Case SmartPoint.AResult.Mjjdes
                 Min = 18
         End Select
         slabexportWriter.WriteLine(Min)
@@ -191,49 +191,49 @@ Partial Public Class Geometry
         End If
         Dim Maj As Integer = 0
         Select Case aDStrip.MajorDesignParameterID
-            Case 3
+            Case SmartPoint.AResult.Mxx
                 Maj = 7
-            Case 4
+            Case SmartPoint.AResult.Mxy
                 Maj = 8
-            Case 5
+            Case SmartPoint.AResult.Myy
                 Maj = 9
-            Case 8
+            Case SmartPoint.AResult.Mii
                 Maj = 10
-            Case 9
+            Case SmartPoint.AResult.Mij
                 Maj = 11
-            Case 10
+            Case SmartPoint.AResult.Mjj
                 Maj = 12
-            Case 15
+            Case SmartPoint.AResult.Mxxdes
                 Maj = 15
-            Case 16
+            Case SmartPoint.AResult.Myydes
                 Maj = 16
-            Case 17
+            Case SmartPoint.AResult.Miides
                 Maj = 17
-            Case 18
+            Case SmartPoint.AResult.Mjjdes
                 Maj = 18
         End Select
         slabexportWriter.WriteLine(Maj)
         Dim Min As Integer = 0
         Select Case aDStrip.MinorDesignParameterID
-            Case 3
+            Case SmartPoint.AResult.Mxx
                 Min = 7
-            Case 4
+            Case SmartPoint.AResult.Mxy
                 Min = 8
-            Case 5
+            Case SmartPoint.AResult.Myy
                 Min = 9
-            Case 8
+            Case SmartPoint.AResult.Mii
                 Min = 10
-            Case 9
+            Case SmartPoint.AResult.Mij
                 Min = 11
-            Case 10
+            Case SmartPoint.AResult.Mjj
                 Min = 12
-            Case 15
+            Case SmartPoint.AResult.Mxxdes
                 Min = 15
-            Case 16
+            Case SmartPoint.AResult.Myydes
                 Min = 16
-            Case 17
+            Case SmartPoint.AResult.Miides
                 Min = 17
-            Case 18
+            Case SmartPoint.AResult.Mjjdes
                 Min = 18
         End Select
         slabexportWriter.WriteLine(Min)
