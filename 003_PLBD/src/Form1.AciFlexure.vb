@@ -70,7 +70,7 @@ Partial Public Class Form1
                 Dim ES As Double
                 Dim Phi As Double
                 Dim Mud As Double
-                Dim Da, a, ybar, Ac, TotalAs, At, As1max, Atot As Double
+                Dim Da, a, beta1, Ac, TotalAs, At, As1min, Atot As Double
                 'get all unit in correct sysem
                 Bw = Val(abeam.Breadth) / 25.4
                 D = Val(abeam.Depth) / 25.4
@@ -111,27 +111,27 @@ Partial Public Class Form1
 
                 ' Beta1 falls 0.05 per 1000 psi above 4000 and is clamped to 0.65–0.85. For
                 ' example, fcu 5000 gives 0.80, and fcu 3000 gives 0.85.
-                ybar = 0.85 - 0.05 * ((fcu - 4000) / 1000)
+                beta1 = 0.85 - 0.05 * ((fcu - 4000) / 1000)
 
-                If ybar < 0.65 Then
-                    ybar = 0.65
+                If beta1 < 0.65 Then
+                    beta1 = 0.65
                 Else
-                    ybar = ybar
+                    beta1 = beta1
                 End If
 
-                If ybar > 0.85 Then
-                    ybar = 0.85
+                If beta1 > 0.85 Then
+                    beta1 = 0.85
                 Else
-                    ybar = ybar
+                    beta1 = beta1
                 End If
 
                 If toexport Then
-                    ws.Cells(33, 11).Value = ybar
+                    ws.Cells(33, 11).Value = beta1
                 End If
 
                 ' Largest stress-block depth allowed before the section must be treated as over
                 ' reinforced.
-                Ac = ybar * a
+                Ac = beta1 * a
 
                 If toexport Then
                     ws.Cells(35, 4).Value = Ac
@@ -148,18 +148,18 @@ Partial Public Class Form1
                         ws.Cells(39, 5).Value = TotalAs * (25.4 ^ 2)
                     End If
 
-                    ' The larger of this and As1max is the minimum steel. For example, fy 60000,
-                    ' Bw 12 and D 20 give 0.8 here against about 0.76 for As1max at fcu 4000.
+                    ' The larger of this and As1min is the minimum steel. For example, fy 60000,
+                    ' Bw 12 and D 20 give 0.8 here against about 0.76 for As1min at fcu 4000.
                     At = 200 / fy * Bw * D
 
                     If toexport Then
                         ws.Cells(48, 5).Value = At
                     End If
 
-                    As1max = 3 * fcu ^ 0.5 / fy * Bw * D
+                    As1min = 3 * fcu ^ 0.5 / fy * Bw * D
 
                     If toexport Then
-                        ws.Cells(51, 5).Value = As1max
+                        ws.Cells(51, 5).Value = As1min
                     End If
 
                     Atot = 0.004 * Bw * D
@@ -172,10 +172,10 @@ Partial Public Class Form1
                     If Not asection.Istopp Then
                         Dim asstemp As Double
 
-                        If At > As1max Then
+                        If At > As1min Then
                             asstemp = At
                         Else
-                            asstemp = As1max
+                            asstemp = As1min
                         End If
 
                         If TotalAs > asstemp Then
@@ -190,10 +190,10 @@ Partial Public Class Form1
                     Else
                         Dim asstemp As Double
 
-                        If At > As1max Then
+                        If At > As1min Then
                             asstemp = At
                         Else
-                            asstemp = As1max
+                            asstemp = As1min
                         End If
 
                         If TotalAs > asstemp Then
@@ -255,7 +255,7 @@ Partial Public Class Form1
                 Dim Phi As Double
                 Dim ESteel As Double
                 Dim Mud As Double
-                Dim Da, a, ybar, Ac, AsBot, At, As1max, Atot, AsTop, Asst As Double
+                Dim Da, a, beta1, Ac, AsBot, At, As1min, Atot, AsTop, Asst As Double
                 Asst = 0
                 'get all unit in correct sysem
                 Bw = Val(abeam.Breadth) / 25.4
@@ -296,25 +296,25 @@ Partial Public Class Form1
                     ws.Cells(32, 6).Value = a
                 End If
 
-                ybar = 0.85 - 0.05 * ((fcu - 4000) / 1000)
+                beta1 = 0.85 - 0.05 * ((fcu - 4000) / 1000)
 
-                If ybar < 0.65 Then
-                    ybar = 0.65
+                If beta1 < 0.65 Then
+                    beta1 = 0.65
                 Else
-                    ybar = ybar
+                    beta1 = beta1
                 End If
 
-                If ybar > 0.85 Then
-                    ybar = 0.85
+                If beta1 > 0.85 Then
+                    beta1 = 0.85
                 Else
-                    ybar = ybar
+                    beta1 = beta1
                 End If
 
                 If toexport Then
-                    ws.Cells(32, 12).Value = ybar
+                    ws.Cells(32, 12).Value = beta1
                 End If
 
-                Ac = ybar * a
+                Ac = beta1 * a
 
                 If toexport Then
                     ws.Cells(36, 4).Value = Ac
@@ -391,10 +391,10 @@ Partial Public Class Form1
                     ws.Cells(62, 5).Value = At
                 End If
 
-                As1max = 3 * fcu ^ 0.5 / fy * Bw * D
+                As1min = 3 * fcu ^ 0.5 / fy * Bw * D
 
                 If toexport Then
-                    ws.Cells(62, 9).Value = As1max
+                    ws.Cells(62, 9).Value = As1min
                 End If
 
                 ' Upper limit on the tension steel. For example, Bw 12 and D 20 give 9.6.
@@ -406,10 +406,10 @@ Partial Public Class Form1
 
                 Dim asstemp As Double
 
-                If At > As1max Then
+                If At > As1min Then
                     asstemp = At
                 Else
-                    asstemp = As1max
+                    asstemp = As1min
                 End If
 
                 If AsBot > asstemp Then
