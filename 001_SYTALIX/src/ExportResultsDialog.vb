@@ -317,24 +317,21 @@ Public Class ExportResultsDialog
                         textline += loadcase.Name.PadRight(50) + vbTab
                         textline += Point.X.ToString.PadRight(50) + vbTab
                         textline += Point.Y.ToString.PadRight(50) + vbTab
-                        ' The result slots are not in column order. Rx to Myy are slots 0 to 5,
-                        ' Mii to Mjj are 8 to 10, Qx and Qy are 6 and 7, and the design moments
-                        ' are 15 to 18. Moving a header must move its matching slot too.
-                        textline += Point.Result(0, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(1, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(2, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(3, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(4, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(5, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(8, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(9, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(10, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(6, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(7, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(15, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(16, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(17, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
-                        textline += Point.Result(18, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbNewLine
+                        textline += Point.Result(Results.SmartPoint.AResult.Rx, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Ry, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Uz, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Mxx, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Mxy, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Myy, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Mii, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Mij, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Mjj, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Qx, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Qy, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Mxxdes, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Myydes, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Miides, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbTab
+                        textline += Point.Result(Results.SmartPoint.AResult.Mjjdes, MultipleFormsAccess.childform.Cases.IndexOf(loadcase)).ToString.PadRight(50) + vbNewLine
                     Next
                 Next
             End If

@@ -128,40 +128,38 @@ Partial Public Class Geometry
         Dim lc As LoadCase = aDStrip.LC
         For Each sm As SmartPoint In aDStrip.DesSlabResult
             If isInside(sm.X, sm.Y, adesignSpan) Then
-                ' Column order is not index order: moments 3, 4, 5, 8, 9, 10 come first, then
-                ' shears 6 and 7, then 15 to 18. Rx and Ry are written unconverted, Uz takes the
-                ' length factor, moments take force times length, and shears take force over
-                ' length.
+                ' Rx and Ry are written unconverted, Uz takes the length factor, moments take force
+                ' times length, and shears take force over length.
                 str += lc.Name.PadRight(50) & vbTab
                 str += sm.X.ToString().PadRight(50) & vbTab
                 str += sm.Y.ToString().PadRight(50) & vbTab
-                str += sm.Result(0, childform.Cases.IndexOf(lc)).ToString().PadRight(50) & vbTab
-                str += sm.Result(1, childform.Cases.IndexOf(lc)).ToString().PadRight(50) & vbTab
-                Dim tostream As Double = sm.Result(2, childform.Cases.IndexOf(lc)) * childLength.ConvFactor
+                str += sm.Result(SmartPoint.AResult.Rx, childform.Cases.IndexOf(lc)).ToString().PadRight(50) & vbTab
+                str += sm.Result(SmartPoint.AResult.Ry, childform.Cases.IndexOf(lc)).ToString().PadRight(50) & vbTab
+                Dim tostream As Double = sm.Result(SmartPoint.AResult.Uz, childform.Cases.IndexOf(lc)) * childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbTab
-                tostream = sm.Result(3, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
+                tostream = sm.Result(SmartPoint.AResult.Mxx, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbTab
-                tostream = sm.Result(4, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
+                tostream = sm.Result(SmartPoint.AResult.Mxy, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbTab
-                tostream = sm.Result(5, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
+                tostream = sm.Result(SmartPoint.AResult.Myy, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbTab
-                tostream = sm.Result(8, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
+                tostream = sm.Result(SmartPoint.AResult.Mii, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbTab
-                tostream = sm.Result(9, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
+                tostream = sm.Result(SmartPoint.AResult.Mij, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbTab
-                tostream = sm.Result(10, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
+                tostream = sm.Result(SmartPoint.AResult.Mjj, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbTab
-                tostream = sm.Result(6, childform.Cases.IndexOf(lc)) * childForce.ConvFactor / childLength.ConvFactor
+                tostream = sm.Result(SmartPoint.AResult.Qx, childform.Cases.IndexOf(lc)) * childForce.ConvFactor / childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbTab
-                tostream = sm.Result(7, childform.Cases.IndexOf(lc)) * childForce.ConvFactor / childLength.ConvFactor
+                tostream = sm.Result(SmartPoint.AResult.Qy, childform.Cases.IndexOf(lc)) * childForce.ConvFactor / childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbTab
-                tostream = sm.Result(15, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
+                tostream = sm.Result(SmartPoint.AResult.Mxxdes, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbTab
-                tostream = sm.Result(16, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
+                tostream = sm.Result(SmartPoint.AResult.Myydes, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbTab
-                tostream = sm.Result(17, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
+                tostream = sm.Result(SmartPoint.AResult.Miides, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbTab
-                tostream = sm.Result(18, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
+                tostream = sm.Result(SmartPoint.AResult.Mjjdes, childform.Cases.IndexOf(lc)) * childForce.ConvFactor * childLength.ConvFactor
                 str += tostream.ToString().PadRight(50) & vbCrLf
             End If
         Next
