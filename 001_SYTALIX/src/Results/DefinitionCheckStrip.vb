@@ -122,14 +122,13 @@ Public Class DefinitionCheckStrip
     End Property
 
     ''' <summary>
-    ''' Smallest value in result column 2 (the column Uz maps to) over the strip points for LC. An
-    ''' empty strip returns the 99999999 start value.
+    ''' Smallest Uz over the strip points for LC. An empty strip returns the 99999999 start value.
     ''' </summary>
     ReadOnly Property CRDeflection() As Double
         Get
             Dim MaxZ As Double = 99999999.0
             For Each sp As SmartPoint In myStrip.Points
-                Dim defl = sp.Result(2, childform.Cases.IndexOf(LC))
+                Dim defl = sp.Result(SmartPoint.AResult.Uz, childform.Cases.IndexOf(LC))
                 If defl < MaxZ Then MaxZ = defl
             Next
             Return MaxZ
@@ -150,7 +149,7 @@ Public Class DefinitionCheckStrip
             Dim i = 0
             Dim LoadCasa As Results.LoadCase = LC()
             For Each sp As SmartPoint In myStrip.Points
-                ResultDeri(i, 0) = sp.Result(2, childform.Cases.IndexOf(LoadCasa))
+                ResultDeri(i, 0) = sp.Result(SmartPoint.AResult.Uz, childform.Cases.IndexOf(LoadCasa))
                 i += 1
             Next
             For i = 1 To NumOfPoints - 1
@@ -170,7 +169,7 @@ Public Class DefinitionCheckStrip
                     Dim CF = sp.Result(MajorDesignParameterID, childform.Cases.IndexOf(LC))
                     If CF < 0 Then LEff += 1
                 Else
-                    Dim CF = sp.Result(2, childform.Cases.IndexOf(LC))
+                    Dim CF = sp.Result(SmartPoint.AResult.Uz, childform.Cases.IndexOf(LC))
                     If ResultDeri(Strip.Points.IndexOf(sp), 2) > 0 Then
                         LEff += 1
                     End If
