@@ -58,7 +58,7 @@ Partial Public Class Form1
         Dim fcu As Double 'Concrete strength(N/mm2)
         Dim fyv As Double 'Yield stirrup (N/mm2)
         Dim fy As Double  'Yield longitudinal (N/mm2)  
-        Dim d_dash As Double 'Effective(mm)
+        Dim perMetre As Double 'Run length for areas per metre (mm)
         Dim cover As Double  'Cover of beam(mm)
         Dim phist As Double  'ACI Phist
         Dim Vu As Double     'Shear Action(kN)
@@ -82,7 +82,7 @@ Partial Public Class Form1
         fy = Val(asection.Fyield)
         ' Steel areas are worked per 1000 mm of beam. With b=300 and fyv=420, Ammin_tor =
         ' 0.175*300/420*1000 = 125.
-        d_dash = 1000
+        perMetre = 1000
         cover = Val(asection.CoverBot)
         phist = ACIPhiST
         Vu = asection.Shear
@@ -149,12 +149,12 @@ Partial Public Class Form1
                 'Let theta = 45 deg
                 Dim AcpAss_eq17 As Double
 
-                AcpAss_eq17 = Tu * d_dash / (2 * Ph * fyv)
+                AcpAss_eq17 = Tu * perMetre / (2 * Ph * fyv)
 
                 If toexport Then ExcelWs.Cells(48, 5).Value = AcpAss_eq17
 
                 Dim Ammin_tor As Double
-                Ammin_tor = 0.175 * b / fyv * d_dash
+                Ammin_tor = 0.175 * b / fyv * perMetre
                 If toexport Then ExcelWs.Cells(54, 5).Value = Ammin_tor
 
                 If AcpAss_eq17 > Ammin_tor Then
@@ -167,7 +167,7 @@ Partial Public Class Form1
 
                 Dim eq20 As Double
 
-                eq20 = AcpAss_eq17 / d_dash * Aoh * (fyv / fy)
+                eq20 = AcpAss_eq17 / perMetre * Aoh * (fyv / fy)
 
                 If toexport Then ExcelWs.Cells(59, 5).Value = eq20
 
@@ -176,7 +176,7 @@ Partial Public Class Form1
 
                 Dim eq21 As Double
 
-                eq21 = eqn13 / fy - AcpAss_eq17 / d_dash * Aoh * (fyv / fy)
+                eq21 = eqn13 / fy - AcpAss_eq17 / perMetre * Aoh * (fyv / fy)
 
                 If toexport Then ExcelWs.Cells(63, 5).Value = eq21
 
@@ -252,7 +252,7 @@ Partial Public Class Form1
         Dim fcu As Double 'Concrete strength(N/mm2)
         Dim fyv As Double 'Yield stirrup (N/mm2)
         Dim fy As Double  'Yield longitudinal (N/mm2)  
-        Dim d_dash As Double 'Effective(mm)
+        Dim perMetre As Double 'Run length for areas per metre (mm)
         Dim cover As Double  'Cover of beam(mm)
         Dim Vu As Double 'Shear
 
@@ -265,7 +265,7 @@ Partial Public Class Form1
         fcu = Val(asection.fcu)
         fyv = Val(asection.Fyieldstirrups)
         fy = Val(asection.Fyield)
-        d_dash = 1000
+        perMetre = 1000
         cover = Val(asection.CoverBot)
         Vu = asection.Shear
         gammaC = EC2GamC
@@ -360,7 +360,7 @@ Partial Public Class Form1
             Dim AswOnS As Double
 
             ' This is per 1000 mm of beam, like the ACI stirrup area.
-            AswOnS = (Ed / (2 * Ph * 0.87 * fyv * 2.5)) * d_dash
+            AswOnS = (Ed / (2 * Ph * 0.87 * fyv * 2.5)) * perMetre
             asection.TorsionStirReinf = AswOnS
             If toexport Then
                 ExcelWs.Cells(51, 5).Value = AswOnS

@@ -44,7 +44,7 @@ Partial Public Class Form1
 		Dim gams As Double = Val(ECPGamS)
 
 		Dim cover As Double = Val(asection.CoverBot)
-		Dim fy1000 As Double = 1000.0R
+		Dim perMetre As Double = 1000.0R
 		Dim htot As Double = Depth + cover
 
 		' Cell positions are (row, column) and follow the ECP template layout, so moving a cell in
@@ -96,14 +96,14 @@ Partial Public Class Form1
 				xlWorkSheet.Cells(32, 9).Value = Vdd
 			End If
 
-			Dim Asprov1 As Double = (Vdd * breadth * fy1000 / (fy / gams))
+			Dim Asprov1 As Double = (Vdd * breadth * perMetre / (fy / gams))
 			If toexport = True Then
 				xlWorkSheet.Cells(36, 8).Value = Asprov1
 			End If
 
 			' Minimum stirrup area. fy = 240 and breadth = 250 give about 416.7. The larger of
 			' this and Asprov1 is stored.
-			Dim Aspminonly As Double = 0.4 / fy * breadth * fy1000
+			Dim Aspminonly As Double = 0.4 / fy * breadth * perMetre
 			If toexport = True Then
 				xlWorkSheet.Cells(42, 5).Value = Aspminonly
 			End If
@@ -166,7 +166,7 @@ Partial Public Class Form1
 
 		Dim fcu As Double = Val(asection.fcu)
 		Dim fys As Double = Val(asection.Fyieldstirrups)
-		Dim fyt1000 As Double = 1000.0R
+		Dim perMetre As Double = 1000.0R
 		Dim feta As Double = ACIPhiST
 
 		Dim htot As Double = Depth + cover
@@ -204,8 +204,8 @@ Partial Public Class Form1
 		Else
 			asection.ErrorShear = 0
 
-			Dim vcc As Double = 0.062 * fcu ^ 0.5 * (breadth * fyt1000 / fys)
-			Dim vcmin As Double = 0.35 * (breadth * fyt1000 / fys)
+			Dim vcc As Double = 0.062 * fcu ^ 0.5 * (breadth * perMetre / fys)
+			Dim vcmin As Double = 0.35 * (breadth * perMetre / fys)
 			Dim vc1 As Double
 
 			If vcc > vcmin Then
@@ -218,13 +218,13 @@ Partial Public Class Form1
 				xlWorkSheet.Cells(36, 6).Value = vcc
 			End If
 
-			Dim Asprov1 As Double = (As1ef - feta * Vc) / (feta * fys * Depth) * fyt1000
+			Dim Asprov1 As Double = (As1ef - feta * Vc) / (feta * fys * Depth) * perMetre
 			If toexport = True Then
 				xlWorkSheet.Cells(45, 7).Value = Asprov1
 			End If
 
 			' Converts the area back to the steel shear force, (As1ef - feta × Vc) / feta.
-			Dim AsprovAlt = Asprov1 * fys * Depth / fyt1000
+			Dim AsprovAlt = Asprov1 * fys * Depth / perMetre
 			If toexport = True Then
 				xlWorkSheet.Cells(27, 9).Value = AsprovAlt
 			End If
