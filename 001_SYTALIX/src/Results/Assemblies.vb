@@ -271,7 +271,7 @@ Public Class ResultsAssembly
             Dim myfz As Single
             For Each column In Columns
                 'get force
-                myfz += column.Reaction(2, theLoadcases.IndexOf(theCurrentCase)) * column.Area
+                myfz += column.Reaction(ValueName.FZ, theLoadcases.IndexOf(theCurrentCase)) * column.Area
 
             Next
             Return myfz
@@ -284,8 +284,8 @@ Public Class ResultsAssembly
             For Each column In Columns
                 'get force
 
-                mymx += column.Reaction(0, theLoadcases.IndexOf(theCurrentCase)) * column.Area _
-                    - column.Reaction(2, theLoadcases.IndexOf(theCurrentCase)) * column.Area * (column.CG.x - CG.x)
+                mymx += column.Reaction(ValueName.MX, theLoadcases.IndexOf(theCurrentCase)) * column.Area _
+                    - column.Reaction(ValueName.FZ, theLoadcases.IndexOf(theCurrentCase)) * column.Area * (column.CG.x - CG.x)
 
 
             Next
@@ -298,8 +298,8 @@ Public Class ResultsAssembly
             For Each column In Columns
                 'get force
 
-                mymy += column.Reaction(1, theLoadcases.IndexOf(theCurrentCase)) * column.Area _
-                    - column.Reaction(2, theLoadcases.IndexOf(theCurrentCase)) * column.Area * (column.CG.y - CG.y)
+                mymy += column.Reaction(ValueName.MY, theLoadcases.IndexOf(theCurrentCase)) * column.Area _
+                    - column.Reaction(ValueName.FZ, theLoadcases.IndexOf(theCurrentCase)) * column.Area * (column.CG.y - CG.y)
 
 
             Next

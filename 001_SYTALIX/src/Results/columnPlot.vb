@@ -110,17 +110,17 @@ Public Class SmartColumn
 
     Public ReadOnly Property Mx(CaseIndex As Integer) As Single
         Get
-            Return Reaction(0, CaseIndex) * Area
+            Return Reaction(ValueName.MX, CaseIndex) * Area
         End Get
     End Property
     Public ReadOnly Property My(CaseIndex As Integer) As Single
         Get
-            Return Reaction(1, CaseIndex) * Area
+            Return Reaction(ValueName.MY, CaseIndex) * Area
         End Get
     End Property
     Public ReadOnly Property Fz(CaseIndex As Integer) As Single
         Get
-            Return Reaction(2, CaseIndex) * Area
+            Return Reaction(ValueName.FZ, CaseIndex) * Area
         End Get
     End Property
 
