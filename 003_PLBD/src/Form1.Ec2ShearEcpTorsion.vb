@@ -46,7 +46,7 @@ Partial Public Class Form1
             thissheet.Unprotect(pass)
         End If
         'Set up variables
-        Dim b, d, cover, Vst, fcu, fyw, kCH, sigmasd, gamm As Double
+        Dim b, d, cover, Vst, fcu, fyw, kCH, gams, gamm As Double
         ' Val reads the leading number and gives 0 for blank or non-numeric text. A zero d or fyw
         ' makes the divisions below give Infinity or NaN rather than throw.
         b = Val(abeam.Breadth)
@@ -58,7 +58,7 @@ Partial Public Class Form1
         kCH = 1000
 
         gamm = EC2GamC
-        sigmasd = EC2GamS
+        gams = EC2GamS
 
 
         Dim defaultweb As Double
@@ -78,7 +78,7 @@ Partial Public Class Form1
             thissheet.Cells(17, 9).Value = fyw
             thissheet.Cells(18, 9).Value = fcu
             thissheet.Cells(19, 9).Value = gamm
-            thissheet.Cells(20, 9).Value = sigmasd
+            thissheet.Cells(20, 9).Value = gams
         End If
 
         ' Capacity at the shallowest strut. For example, b=300, d=500, fcu=30 gives
@@ -161,7 +161,7 @@ Partial Public Class Form1
 
 
         'prerequisite data
-        Dim fcu, fyv, fyw, b, d, Vst, gammc, gammsd, consp As Double
+        Dim fcu, fyv, fyw, b, d, Tu, gammc, gammsd, consp As Double
         Dim cover, drange, Ak, s As Double
 
 
@@ -204,7 +204,7 @@ Partial Public Class Form1
         fyv = Val(asection.Fyield)
         b = Val(abeam.Breadth)
         d = Val(abeam.Depth)
-        Vst = Val(asection.Torsion)
+        Tu = Val(asection.Torsion)
         gammc = Val(ECPGamC)
         gammsd = Val(ECPGamS)
         consp = 1000
@@ -217,7 +217,7 @@ Partial Public Class Form1
             thissheet.Cells(6, 8).Value = abeam.BeamName
             thissheet.Cells(7, 8).Value = asection.SectionName
 
-            thissheet.Cells(17, 4).Value = Vst
+            thissheet.Cells(17, 4).Value = Tu
             thissheet.Cells(18, 4).Value = b
             thissheet.Cells(19, 4).Value = cover
             thissheet.Cells(20, 4).Value = drange
@@ -260,7 +260,7 @@ Partial Public Class Form1
         'calculate stirrups from table on stirrup dia to depth of section
 
         Dim stirrupsT As Double
-        stirrupsT = Vst / (2 * Aef * s)
+        stirrupsT = Tu / (2 * Aef * s)
         If toexport = True Then thissheet.Cells(37, 4).Value = stirrupsT
 
         'ecompare with code table stirrups req:
@@ -282,7 +282,7 @@ Partial Public Class Form1
         Else
             asection.ErrorTorsion = 0
             Dim asw As Double
-            asw = Vst * consp / (2 * Aef * (fyw / gammsd))
+            asw = Tu * consp / (2 * Aef * (fyw / gammsd))
             If toexport = True Then thissheet.Cells(45, 5).Value = asw
 
             Dim aswmin As Double

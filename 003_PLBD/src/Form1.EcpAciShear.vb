@@ -162,7 +162,7 @@ Partial Public Class Form1
 		Dim breadth As Double = Val(abeam.Breadth)
 		Dim Depth As Double = Val(abeam.Depth)
 		Dim cover As Double = Val(asection.CoverBot)
-		Dim As1ef As Double = Val(asection.Shear)
+		Dim Vu As Double = Val(asection.Shear)
 
 		Dim fcu As Double = Val(asection.fcu)
 		Dim fys As Double = Val(asection.Fyieldstirrups)
@@ -176,7 +176,7 @@ Partial Public Class Form1
 		If toexport = True Then
 			xlWorkSheet.Cells(7, 8).Value = abeam.BeamName
 			xlWorkSheet.Cells(8, 8).Value = asection.SectionName
-			xlWorkSheet.Cells(19, 4).Value = As1ef
+			xlWorkSheet.Cells(19, 4).Value = Vu
 			xlWorkSheet.Cells(20, 4).Value = breadth
 			xlWorkSheet.Cells(21, 4).Value = htot
 			xlWorkSheet.Cells(22, 4).Value = cover
@@ -199,7 +199,7 @@ Partial Public Class Form1
 
 		' A section that meets this condition gets ErrorShear -7 and keeps its previous
 		' ShearReinf.
-		If (Vc / 2) * 0.85 > As1ef Then
+		If (Vc / 2) * 0.85 > Vu Then
 			asection.ErrorShear = -7
 		Else
 			asection.ErrorShear = 0
@@ -218,12 +218,12 @@ Partial Public Class Form1
 				xlWorkSheet.Cells(36, 6).Value = vcc
 			End If
 
-			Dim Asprov1 As Double = (As1ef - feta * Vc) / (feta * fys * Depth) * perMetre
+			Dim Asprov1 As Double = (Vu - feta * Vc) / (feta * fys * Depth) * perMetre
 			If toexport = True Then
 				xlWorkSheet.Cells(45, 7).Value = Asprov1
 			End If
 
-			' Converts the area back to the steel shear force, (As1ef - feta × Vc) / feta.
+			' Converts the area back to the steel shear force, (Vu - feta × Vc) / feta.
 			Dim AsprovAlt = Asprov1 * fys * Depth / perMetre
 			If toexport = True Then
 				xlWorkSheet.Cells(27, 9).Value = AsprovAlt
