@@ -232,7 +232,7 @@ Partial Public Class Form1
                 Dim fcu, fy, breadth, D As Double
                 Dim GamC, GamS, Ecmax, Ec As Double
                 Dim d0, lnz, x, zcomp, zten, Usteelarea, Lsteelarea As Double
-                Dim normstese, MomArm, normlimstress, MCREpoint As Double
+                Dim MomArm, normlimstress, MCREpoint As Double
 
                 fcu = Val(asection.fcu)
                 fy = Val(asection.Fyield)
@@ -279,7 +279,6 @@ Partial Public Class Form1
                     If toexport = True Then xlWorkSheet.Cells(36, 5).Value = zcomp
                     zten = 2 / 3 * (Ecmax / (Ecmax + fy / GamS / Ec))
                     If toexport = True Then xlWorkSheet.Cells(32, 7).Value = zten
-                    normstese = 0.8 * zten * D
 
                     If fy <= 240 Then
                         MomArm = 0.2
