@@ -275,7 +275,7 @@ Partial Public Class Geometry
         Dim myWindowHandle = mygraph.gethdc
         Dim Allpoints(ct.MainPolygon.Lines.Count - 1) As Point
         For i = 0 To ct.MainPolygon.Lines.Count - 1
-            Allpoints(i) = ScPoint(CType(ct.MainPolygon.Lines(i).StartPointF, PointF))
+            Allpoints(i) = ScPoint(ct.MainPolygon.Lines(i).StartPointF)
         Next
         ' Each polygon is built from the start point of every line, so the polyline is taken as
         ' closed.
@@ -283,7 +283,7 @@ Partial Public Class Geometry
         For Each po As GraphicsObjects.Polyline In ct.Openings
             Dim pointsOp(po.Lines.Count - 1) As Point
             For i = 0 To po.Lines.Count - 1
-                pointsOp(i) = ScPoint(CType(po.Lines(i).StartPointF, PointF))
+                pointsOp(i) = ScPoint(po.Lines(i).StartPointF)
             Next
             ' RGN_XOR cuts each opening out of the contour area when it lies inside the main
             ' polygon.
@@ -294,7 +294,7 @@ Partial Public Class Geometry
 
         Dim BoundPoints(SlabPolygon.Lines.Count - 1) As Point
         For i = 0 To SlabPolygon.Lines.Count - 1
-            BoundPoints(i) = ScPoint(CType(SlabPolygon.Lines(i).StartPointF, PointF))
+            BoundPoints(i) = ScPoint(SlabPolygon.Lines(i).StartPointF)
         Next
         ' RGN_AND trims the contour area to the slab outline so bands never spill past the slab
         ' edge.
