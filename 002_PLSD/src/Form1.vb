@@ -152,13 +152,13 @@ Public Class Form1
                     mslab.SinglyRFdBool = False
             End Select
 
-            Dim majorminor_moment As Integer = Val(sd2.ReadLine)
-            Dim Singlemoment As Integer = Val(sd2.ReadLine)
-            Dim save As String
-            save = sd2.ReadLine
+            Dim majorColumn As Integer = Val(sd2.ReadLine)
+            Dim minorColumn As Integer = Val(sd2.ReadLine)
+            Dim forcedFlag As String
+            forcedFlag = sd2.ReadLine
             ' Case-sensitive: only "F" marks the slab as forced double, and only then do two alpha
             ' lines follow in the file.
-            Select Case save
+            Select Case forcedFlag
                 Case "F"
                     mslab.IsForcedDouble = True
                     mslab.AlphaMajor = Val(sd2.ReadLine)
@@ -183,17 +183,17 @@ Public Class Form1
                     mslab.myy2 = Val(sd2.ReadLine)
                     MySlabs.Add(mslab)
                 Case Else
-                    Dim Factor As Integer
-                    Factor = Val(momenttype)
+                    Dim lastRow As Integer
+                    lastRow = Val(momenttype)
 
                     Dim Mom(,) As Double
-                    ' Rows run 0..Factor, so Factor + 1 lines are read. Columns 1..18 take fields
+                    ' Rows run 0..lastRow, so lastRow + 1 lines are read. Columns 1..18 take fields
                     ' 0..17 (SYTALIX writes 18, and its column numbers reach 18), and column 0
                     ' stays unused. A line with fewer than 18 fields throws.
-                    ReDim Mom(Factor, 18)
+                    ReDim Mom(lastRow, 18)
                     Dim i As Integer
                     i = 0
-                    For i = 0 To Factor
+                    For i = 0 To lastRow
                         Dim sline As String = sd2.ReadLine
                         Dim mline() As String = Split(sline, vbTab)
                         Dim col As Integer = 1
@@ -203,34 +203,34 @@ Public Class Form1
                         Loop
                     Next
 
-                    Dim XMaxMinor As Double = 0
+                    Dim largestMajor As Double = 0
                     ' Row 0 is read but never searched, so the first table line does not affect
                     ' the moments. The loop keeps the value of largest magnitude with its sign:
                     ' for 12, −30, 25 it keeps −30. Ties keep the first value, and all zeros give
-                    ' 0. majorminor_moment must lie in 0..18.
-                    For i = 1 To Factor
-                        If Abs(Mom(i, majorminor_moment)) > Abs(XMaxMinor) Then
-                            XMaxMinor = Mom(i, majorminor_moment)
+                    ' 0. majorColumn must lie in 0..18.
+                    For i = 1 To lastRow
+                        If Abs(Mom(i, majorColumn)) > Abs(largestMajor) Then
+                            largestMajor = Mom(i, majorColumn)
                         End If
                     Next
 
-                    Dim YMaxM As Double
+                    Dim largestMinor As Double
                     i = 0
-                    If Singlemoment = -1 Then
-                        YMaxM = "-x"
+                    If minorColumn = -1 Then
+                        largestMinor = "-x"
                     Else
-                        YMaxM = 0
-                        ' Same largest-magnitude search, on the column given by Singlemoment.
-                        For i = 1 To Factor
-                            If Abs(Mom(i, Singlemoment)) > Abs(YMaxM) Then
-                                YMaxM = Mom(i, Singlemoment)
+                        largestMinor = 0
+                        ' Same largest-magnitude search, on the column given by minorColumn.
+                        For i = 1 To lastRow
+                            If Abs(Mom(i, minorColumn)) > Abs(largestMinor) Then
+                                largestMinor = Mom(i, minorColumn)
                             End If
                         Next
                     End If
 
                     ' Table input assigns only mx and myy; mx2 and myy2 are not set here.
-                    mslab.mx = XMaxMinor
-                    mslab.myy = YMaxM
+                    mslab.mx = largestMajor
+                    mslab.myy = largestMinor
 
                     MySlabs.Add(mslab)
             End Select
