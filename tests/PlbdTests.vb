@@ -1,4 +1,4 @@
-' PLBD (jobs B1, B2): $CDF$ + path.txt + $BDD$ -> $BDDR$, and calculation notes when asked.
+' PLBD: $CDF$ + path.txt + $BDD$ -> $BDDR$, and calculation notes when asked.
 Public Class PlbdTests
 
     ' One beam 250 x 500 (depth to the steel), two singly reinforced sections: S1 positive moment,

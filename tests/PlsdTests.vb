@@ -1,6 +1,6 @@
 Imports ClosedXML.Excel
 
-' PLSD (jobs S1, S2): $CDF$ + path.txt + $SDD$ -> $SDDR$, and the calculation notes.
+' PLSD: $CDF$ + path.txt + $SDD$ -> $SDDR$, and the calculation notes.
 Public Class PlsdTests
 
     ' One span as SYTALIX writes it: name, h, cover, top cover, 1 singly, major and minor

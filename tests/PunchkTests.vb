@@ -1,4 +1,4 @@
-' PUNCHK (job K1): $CDF$ + $PUN$ -> $PUNR$, the least of three capacities.
+' PUNCHK: $CDF$ + $PUN$ -> $PUNR$, the least of three capacities.
 Public Class PunchkTests
 
     ' name, Beta, Bo, D, Alpha, fcu, Ro1, Ro2, SAxial

@@ -3,8 +3,8 @@ Imports ClosedXML.Excel
 Imports SYTALIX.Results
 
 ' A "Basic + Additional reinforcement areas" region of the example model with an additional area
-' (Edit design slab > Add additional reinforcement batches), designed through plsd.exe (job D4):
-' the additional area gets the steel it needs beyond the region's basic mesh.
+' (Edit design slab > Add additional reinforcement batches), designed through plsd.exe: the
+' additional area gets the steel it needs beyond the region's basic mesh.
 Public Class SytalixAdditionalAreaTests
 
     ' Design slabs (panel menu) with answer run on the slab manager, which is closed afterwards.

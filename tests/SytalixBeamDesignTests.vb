@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' SYTALIX beam design through PLBD (job D5): Design beams > Read beam data (the example's .basm,
+' SYTALIX beam design through PLBD: Design beams > Read beam data (the example's .basm,
 ' $blog$, .drp), Define design regions, Edit design beam, Start beam design -> $CDF$, path.txt,
 ' $BDD$ -> plbd.exe -> $BDDR$ read back onto the regions.
 Public Class SytalixBeamDesignTests

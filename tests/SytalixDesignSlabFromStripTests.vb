@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports SYTALIX.Results
 
-' SYTALIX design slab made from a result strip (job D2): Design slabs > Add strip to main model
+' SYTALIX design slab made from a result strip: Design slabs > Add strip to main model
 ' > From strips, on the strip of a solved strip based region of the example model (kN, m).
 Public Class SytalixDesignSlabFromStripTests
 

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports SYTALIX.Results
 
 ' SYTALIX design file, assemblies, beams results, paths, deflection strips and design data
-' export on the example model (jobs M5, M10, M11, M12, D7, D8).
+' export on the example model.
 Public Class SytalixFilesAndExportsTests
 
     <Fact>

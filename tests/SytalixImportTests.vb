@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' SYTALIX import of the example model and what follows it (jobs M3, M7, M8).
+' SYTALIX import of the example model and what follows it.
 Public Class SytalixImportTests
 
     <Fact>

@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Windows.Forms
 
-' SYTALIX print preview (job M13) and Help > About (M14).
+' SYTALIX print preview and Help > About.
 Public Class SytalixPrintTests
 
     ' The page is the model window's back buffer copied by BitBlt (stubs/gdi32 under Mono).

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' SYTALIX punching check on the example model (job D6): Design > Punching check, Add
+' SYTALIX punching check on the example model: Design > Punching check, Add
 ' assemblies, solve critical sections (pl.exe), check punching (punchk.exe).
 Public Class SytalixPunchingTests
 

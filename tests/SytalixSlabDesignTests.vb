@@ -2,8 +2,8 @@ Imports System.Drawing
 Imports ClosedXML.Excel
 Imports SYTALIX.Results
 
-' SYTALIX slab design through plsd.exe (job D4) and the basic steel moment through mcalc.exe
-' (job D3), on a region of the example model, in the example's units (kN, m).
+' SYTALIX slab design through plsd.exe and the basic steel moment through mcalc.exe, on a
+' region of the example model, in the example's units (kN, m).
 Public Class SytalixSlabDesignTests
 
     ' Runs test in kN and m with the programs SYTALIX starts beside it in its folder (out/)

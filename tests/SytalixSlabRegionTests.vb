@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 
 ' SYTALIX slab design regions solved through the pl.exe stand-in, design codes and units, and
-' the results manager with its .tsv export (jobs D1, D2, M9).
+' the results manager with its .tsv export.
 Public Class SytalixSlabRegionTests
 
     ' Messages shown by MsgBox since the last call, answered (closed) as they show.

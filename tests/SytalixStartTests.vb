@@ -1,4 +1,4 @@
-' SYTALIX start and New (jobs M1, M2).
+' SYTALIX start and New.
 Public Class SytalixStartTests
 
     <Fact>

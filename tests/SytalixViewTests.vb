@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' SYTALIX view of the example model (job M6): toolbar and menu toggles, paint, mouse pan.
+' SYTALIX view of the example model: toolbar and menu toggles, paint, mouse pan.
 Public Class SytalixViewTests
 
     ' Paints the model window the way its Paint event does and returns what reached the panel.
