@@ -3,8 +3,6 @@ Imports System.Math
 Partial Public Class Geometry
     Inherits System.Windows.Forms.Form
 
-    Private codeFileFailed As Boolean
-
     Friend Sub readBeamAssemblies()
         If ImportFileDialog.ShowDialog() = DialogResult.OK Then
             Dim fileName As String = ImportFileDialog.FileName
@@ -164,8 +162,7 @@ Partial Public Class Geometry
     Friend Sub startBeamDesign()
         ' The code file is written before the units check, so it exists even if the export stops
         ' below.
-        CDFExporter()
-        If codeFileFailed Then Exit Sub
+        If Not CDFExporter() Then Exit Sub
         Dim beamdesignpath As String = My.Application.Info.DirectoryPath & "\$BDD$"
         Dim forceFactor As Double
         ' A missing force unit is caught here, before the design file is opened.
@@ -510,10 +507,9 @@ Partial Public Class Geometry
 
     End Sub
 
-    Friend Sub CDFExporter()
+    Friend Function CDFExporter() As Boolean
         Dim cdfpath As String = My.Application.Info.DirectoryPath & "\$CDF$"
         Dim CDF As New IO.StreamWriter(cdfpath)
-        codeFileFailed = False
         Try
             ' The code id is 1, 2 or 3, followed by its parameters. "ACI" writes four parameters
             ' and the others three. Any other name leaves the file empty.
@@ -540,9 +536,11 @@ Partial Public Class Geometry
             ' The file is still closed after this message, holding whatever was written before the
             ' failure.
             MsgBox("Please define the design code.")
-            codeFileFailed = True
+            Return False
+        Finally
+            CDF.Close()
         End Try
-        CDF.Close()
-    End Sub
+        Return True
+    End Function
 
 End Class

@@ -109,8 +109,7 @@ Partial Public Class Geometry
     End Property
 
     Public Sub calculateBasicSteelMoment(ByVal mySlabArea As Results.DesignSlabArea)
-        CDFExporter()
-        If codeFileFailed Then Exit Sub
+        If Not CDFExporter() Then Exit Sub
         Dim PROPPath As String = My.Application.Info.DirectoryPath
         PROPPath += "\$PROP$"
         ' mcalc.exe reads this file from the application folder. The order is thickness, cover,
@@ -267,8 +266,7 @@ Partial Public Class Geometry
     End Sub
     Public Sub startPunchAnalysis()
 
-        CDFExporter()
-        If codeFileFailed Then Exit Sub
+        If Not CDFExporter() Then Exit Sub
         Dim numpunchs As Integer
         numpunchs = 0
 

@@ -277,8 +277,7 @@ Partial Public Class Geometry
     Friend Sub startslabdesign(ByVal slabs As List(Of DesignSlabArea), isBasAdd As Boolean, Optional ByVal A1 As Double = 0, Optional ByVal A2 As Double = 0, Optional ByVal A3 As Double = 0, Optional ByVal A4 As Double = 0)
 
         '1.CDF TO *FCC
-        CDFExporter()
-        If codeFileFailed Then Exit Sub
+        If Not CDFExporter() Then Exit Sub
         '2.SDDs TO *SDD
         Dim sw As IO.StreamWriter
         Dim address As String = My.Application.Info.DirectoryPath
