@@ -165,26 +165,9 @@ Partial Public Class Geometry
 
         For Each apoint As Results.SmartPoint In astrip.Points
 
-            Dim Maxval As Double = 10 ^ 9 * (-1)
-            Dim index1 As Integer
+            Dim index1, index2 As Integer
             Dim factor1, factor2 As Double
-            Dim Minval As Double = 10 ^ 9
-            Dim index2 As Integer
-
-            factor1 = 0
-            factor2 = 0
-            For Each myloadcase As Results.factoredcase In childform.currentEnvelope.Loadcases
-                If apoint.Result(plotresult, Cases.IndexOf(myloadcase.Lcase)) * (myloadcase.factor) < Minval Then
-                    Minval = apoint.Result(plotresult, Cases.IndexOf(myloadcase.Lcase)) * (myloadcase.factor)
-                    index1 = Cases.IndexOf(myloadcase.Lcase)
-                    factor1 = myloadcase.factor
-                End If
-                If apoint.Result(plotresult, Cases.IndexOf(myloadcase.Lcase)) * (myloadcase.factor) > Maxval Then
-                    Maxval = apoint.Result(plotresult, Cases.IndexOf(myloadcase.Lcase)) * (myloadcase.factor)
-                    index2 = Cases.IndexOf(myloadcase.Lcase)
-                    factor2 = myloadcase.factor
-                End If
-            Next
+            EnvelopeGoverning(apoint, plotresult, index1, factor1, index2, factor2)
 
             If apoint.IsInside = True Then
 
