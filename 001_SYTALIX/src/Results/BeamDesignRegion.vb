@@ -316,13 +316,17 @@ Public Class BeamDesignRegion
             ErrorMessage = value
         End Set
     End Property
+    ' The case at a stored index; an index outside the case list gives the first case.
+    Private Function CaseOrFirst(ByVal index As Integer) As LoadCase
+        If index < 0 OrElse index >= MultipleFormsAccess.childform.Cases.Count Then index = 0
+        Return MultipleFormsAccess.childform.Cases(index)
+    End Function
+
     Property LCMoment As LoadCase
         Get
             ' The getter resolves the load case through the stored index, so it follows whatever
             ' case sits at that list position now.
-            Dim Idx As Integer = Me.LCindexMoment
-            If Idx < 0 OrElse Idx >= MultipleFormsAccess.childform.Cases.Count Then Idx = 0
-            myMLoadcase = MultipleFormsAccess.childform.Cases(Idx)
+            myMLoadcase = CaseOrFirst(Me.LCindexMoment)
             Return myMLoadcase
         End Get
         Set(value As LoadCase)
@@ -334,9 +338,7 @@ Public Class BeamDesignRegion
     End Property
     Property LCShear As LoadCase
         Get
-            Dim Idx As Integer = Me.LCindexShear
-            If Idx < 0 OrElse Idx >= MultipleFormsAccess.childform.Cases.Count Then Idx = 0
-            mySLoadcase = MultipleFormsAccess.childform.Cases(Idx)
+            mySLoadcase = CaseOrFirst(Me.LCindexShear)
             Return mySLoadcase
         End Get
         Set(value As LoadCase)
@@ -346,9 +348,7 @@ Public Class BeamDesignRegion
     End Property
     Property LCTorsion As LoadCase
         Get
-            Dim Idx As Integer = Me.LCindexTorsion
-            If Idx < 0 OrElse Idx >= MultipleFormsAccess.childform.Cases.Count Then Idx = 0
-            myTLoadcase = MultipleFormsAccess.childform.Cases(Idx)
+            myTLoadcase = CaseOrFirst(Me.LCindexTorsion)
             Return myTLoadcase
         End Get
         Set(value As LoadCase)
