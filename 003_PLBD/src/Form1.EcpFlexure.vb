@@ -46,7 +46,7 @@ Partial Public Class Form1
                     Dim stemp = My.Application.Info.DirectoryPath
                     stemp = stemp + "\ECP Single Flexure Beam.xlsx"
                     Dim path = Exportpath
-                    path = path + "\Single-Flexure-" + abeam.BeamName + asection.SectionName + ".xlsx"
+                    path = path + "\Single-Flexure-" + abeam.BeamName + asection.SectionName + If(i = 2, "2", "") + ".xlsx"
 
                     Dim FSO As Object
                     FSO = CreateObject("Scripting.FileSystemObject")
@@ -219,7 +219,7 @@ Partial Public Class Form1
                     Dim stemp = My.Application.Info.DirectoryPath
                     stemp = stemp + "\ECP Double Flexure Beam.xlsx"
                     Dim path = Exportpath
-                    path = path + "\Double-Flexure-" + abeam.BeamName + asection.SectionName + ".xlsx"
+                    path = path + "\Double-Flexure-" + abeam.BeamName + asection.SectionName + If(i = 2, "2", "") + ".xlsx"
                     ' The overwrite flag replaces any earlier report with the same name.
                     System.IO.File.Copy(stemp, path, True)
                     xlApp = New Microsoft.Office.Interop.Excel.Application
@@ -307,6 +307,7 @@ Partial Public Class Form1
                         If toexport = True Then xlWorkSheet.Cells(43, 9).Value = MCREpoint
 
                         'Linear Transition
+                        Dim xcr, lincof As Double
                         If Msd > MCREpoint Then
                             ' Above the balanced capacity, a section that is forced to be double
                             ' fails here with -4.
@@ -314,7 +315,6 @@ Partial Public Class Form1
                                 asection.ErrorFlexure = -4
 
                             Else
-                                Dim xcr, lincof As Double
                                 xcr = 0.67 * fcu * breadth * x * GamS / (GamC * fy)
                                 ' The moment above MCREpoint is carried by a steel couple with
                                 ' lever arm D − ct. For example, an excess of 2e7 with GamS =
@@ -331,7 +331,6 @@ Partial Public Class Form1
                             ' Below the balanced capacity, a double design is made only when it is
                             ' forced, scaled by Alpha. Otherwise the section fails with -5.
                             If asection.IsForcedDouble Then
-                                Dim xcr, lincof As Double
                                 xcr = 0.67 * fcu * breadth * x * GamS / (GamC * fy)
                                 lincof = (Msd - MCREpoint) * GamS / (fy * (D - ct)) * Val(asection.Alpha)
                                 asection.ErrorFlexure = 0
@@ -347,7 +346,7 @@ Partial Public Class Form1
                         End If
 
                         If Not asection.Istopp Then
-                            Dim Asmax, Astmin, lincof, xcr As Double
+                            Dim Asmax, Astmin As Double
                             If (fy >= 240) And (fy < 280) Then Astmin = 0.000856
                             If (fy >= 280) And (fy < 360) Then Astmin = 0.0007
                             If (fy >= 360) And (fy < 400) Then Astmin = 0.0005
@@ -366,14 +365,14 @@ Partial Public Class Form1
 
                             asection.TopSteelAreaMajor = Math.Max(lincof, asection.TopSteelAreaMajor)
                         Else
-                            Dim TAsmax, TAstmin, linaddcof, xcr As Double
+                            Dim TAsmax, TAstmin As Double
                             If (fy >= 240) And (fy < 280) Then TAstmin = 0.000856
                             If (fy >= 280) And (fy < 360) Then TAstmin = 0.0007
                             If (fy >= 360) And (fy < 400) Then TAstmin = 0.0005
                             If (fy >= 400) And (fy < 450) Then TAstmin = 0.000431
                             If (fy >= 450) And (fy < 500) Then TAstmin = 0.000365
 
-                            TAsmax = TAstmin * fcu * (breadth * D) + linaddcof
+                            TAsmax = TAstmin * fcu * (breadth * D) + lincof
                             If toexport = True Then xlWorkSheet.Cells(52, 9).Value = TAsmax
                             If xcr > TAsmax Then
                                 asection.TopSteelAreaMajor = Math.Max(TAsmax, asection.TopSteelAreaMajor)
@@ -381,7 +380,7 @@ Partial Public Class Form1
                                 asection.TopSteelAreaMajor = Math.Max(xcr, asection.TopSteelAreaMajor)
                             End If
 
-                            asection.BotSteelAreaMajor = Math.Max(linaddcof, asection.BotSteelAreaMajor)
+                            asection.BotSteelAreaMajor = Math.Max(lincof, asection.BotSteelAreaMajor)
                         End If
                     End If
                 End If
