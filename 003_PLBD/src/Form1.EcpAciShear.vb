@@ -198,9 +198,11 @@ Partial Public Class Form1
 		End If
 
 		' A section that meets this condition gets ErrorShear -7 and keeps its previous
-		' ShearReinf.
+		' ShearReinf. One whose steel share would pass Vmax gets -8.
 		If (Vc / 2) * 0.85 > Vu Then
 			asection.ErrorShear = -7
+		ElseIf Vu - feta * Vc > feta * Vmax Then
+			asection.ErrorShear = -8
 		Else
 			asection.ErrorShear = 0
 
@@ -209,9 +211,9 @@ Partial Public Class Form1
 			Dim vc1 As Double
 
 			If vcc > vcmin Then
-				vc1 = vcmin
-			Else
 				vc1 = vcc
+			Else
+				vc1 = vcmin
 			End If
 
 			If toexport = True Then
