@@ -106,7 +106,7 @@ Partial Public Class Form1
                 thetatan_deg = 0.5 * thetainrad
                 If toexport = True Then thissheet.Cells(38, 4).Value = thetatan_deg
 
-                thisStRacking = Vst / (0.78 * d * fyw * (1 / thetatan_deg)) * kCH
+                thisStRacking = Vst / (0.78 * d * fyw * (1 / Math.Tan(thetatan_deg))) * kCH
                 If toexport = True Then thissheet.Cells(42, 6).Value = thisStRacking
 
             Else 'slab thickness is insufficent
