@@ -43,7 +43,7 @@ Partial Public Class Form1
                     excel_file = My.Application.Info.DirectoryPath
                     excel_file = excel_file & "\ACI Single Flexure Beam.xlsx"
                     Dim strFileName As String = Exportpath
-                    strFileName = strFileName & "\Single-Flexure-" & abeam.BeamName & asection.SectionName & ".xlsx"
+                    strFileName = strFileName & "\Single-Flexure-" & abeam.BeamName & asection.SectionName & If(index = 2, "2", "") & ".xlsx"
                     ' The old export is deleted first, because File.Copy without overwrite throws
                     ' if the target exists. Each export starts from a fresh template.
                     With CreateObject("Scripting.FileSystemObject")
@@ -231,7 +231,7 @@ Partial Public Class Form1
                     excel_file = My.Application.Info.DirectoryPath
                     excel_file = excel_file & "\ACI Double Flexure Beam.xlsx"
                     Dim strFileName As String = Exportpath
-                    strFileName = strFileName & "\Double-Flexure-" & abeam.BeamName & asection.SectionName & ".xlsx"
+                    strFileName = strFileName & "\Double-Flexure-" & abeam.BeamName & asection.SectionName & If(index = 2, "2", "") & ".xlsx"
                     With CreateObject("Scripting.FileSystemObject")
                         If .fileexists(strFileName) = True Then
                             Kill(strFileName)

@@ -50,10 +50,10 @@ Partial Public Class Form1
                     strFileName = strFileName & "\EC Single Flexure Beam.xlsx"
 
                     Dim exportnameandfilepath As String = Exportpath
-                    ' The file name is only the prefix plus beam and section name, so both
-                    ' envelope passes, and any sections with the same names, write to the same
+                    ' The file name is the prefix plus beam and section name, with 2 after it for
+                    ' an envelope's second pass. Sections with the same names write to the same
                     ' file and the later one replaces the earlier.
-                    exportnameandfilepath = exportnameandfilepath & "\" & "Single-Flexure-" & abeam.BeamName & asection.SectionName & ".xlsx"
+                    exportnameandfilepath = exportnameandfilepath & "\" & "Single-Flexure-" & abeam.BeamName & asection.SectionName & If(sectypei = 2, "2", "") & ".xlsx"
 
                     Dim fs As Object = CreateObject("Scripting.FileSystemObject")
                     Dim vbFlagExcelFileExists As Object = fs.fileexists(exportnameandfilepath)
@@ -213,7 +213,7 @@ Partial Public Class Form1
                     strFileName = strFileName & "\EC Double Flexure Beam.xlsx"
 
                     Dim exportnameandfilepath As String = Exportpath
-                    exportnameandfilepath = exportnameandfilepath & "\" & "Double-Flexure-" & abeam.BeamName & asection.SectionName & ".xlsx"
+                    exportnameandfilepath = exportnameandfilepath & "\" & "Double-Flexure-" & abeam.BeamName & asection.SectionName & If(sectypei = 2, "2", "") & ".xlsx"
 
                     Dim fs As Object = CreateObject("Scripting.FileSystemObject")
                     Dim vbFlagExcelFileExists As Object = fs.fileexists(exportnameandfilepath)
