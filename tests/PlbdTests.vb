@@ -62,26 +62,42 @@ Public Class PlbdTests
         Dim shear = Function(v As Double) (v - 0.75 * vc) / (0.75 * 240 * 500) * 1000
         ' S2 torsion: Tu / (2 x 0.85 core area x fyv) per metre; longitudinal over the core perimeter
         Dim stir = 20000000.0 * 1000 / (2 * 0.85 * 150 * 450 * 240)
-        ' S1 torsion 0 is below the cracking torsion: -12
+        ' S1 torsion 0 is below the cracking torsion: -12. Its shear needs less than the larger
+        ' minimum, 0.35 b / fys, which governs.
         Expect(r, "1", "B1", "2",
-               "S1", "0", 0, steel(100000000.0), "0", shear(100000.0), "-12",
+               "S1", "0", 0, steel(100000000.0), "0", 0.35 * 250 / 240 * 1000, "-12",
                "S2", "0", steel(150000000.0), 0, "0", shear(150000.0), "0", stir, stir / 1000 * 2 * (150 + 450) * 240 / 400)
     End Sub
 
     ' S1 forced doubly (alpha 0.5) below the block limit: the tension area and alpha times it, both
-    ' in mm2. S2 singly with a moment beyond the section (no real block depth): over reinforced, -2.
+    ' in mm2. S2 singly with a moment beyond the section (no real block depth): over reinforced, -2;
+    ' its shear needs more steel than Vmax allows: -8.
     <Fact>
     Public Sub AciDoublySectionAreasAreInMm2AndAMomentBeyondTheSectionIsFlagged()
         Dim r = Design({2, 0.9, 0.75, 0.003, 0.005}, {1, "B1", 250, 500, 2,
             "S1", 50, 40, 0, "F", 0.5, 25000, 200000, 400, 240, 25, 100000000.0, 100000.0, 0,
-            "S2", 50, 40, 1, "NF", 25000, 200000, 400, 240, 25, 1000000000.0, 100000.0, 0})
+            "S2", 50, 40, 1, "NF", 25000, 200000, 400, 240, 25, 1000000000.0, 1000000.0, 0})
         Dim bw = 250 / 25.4, d = 500 / 25.4, fc = 25 / 0.00689476, fy = 400 / 0.00689476
         Dim mud = 100000000.0 * 0.00885074579349056 * 0.9
         Dim need = mud / (0.9 * fy * (d - (d - Math.Sqrt(d ^ 2 - 2 * mud / (0.85 * fc * 0.9 * bw))) / 2))
         Assert.Equal({"S1", "0"}, r.Skip(3).Take(2))
         Assert.Equal(need * 0.5 * 25.4 ^ 2, Val(r(5)), 6)
         Assert.Equal(Math.Max(need, Math.Max(200 / fy * bw * d, 3 * Math.Sqrt(fc) / fy * bw * d)) * 25.4 ^ 2, Val(r(6)), 6)
-        Assert.Equal({"S2", "-2"}, r.SkipWhile(Function(l) l <> "S2").Take(2))
+        Assert.Equal({"S2", "-2", "-8"}, r.SkipWhile(Function(l) l <> "S2").Take(3))
+    End Sub
+
+    ' ECP doubly, not forced, above the balanced moment (about 1.96e8): tension steel on the
+    ' moment's face and the couple's steel on the other, for a positive and a negative moment.
+    <Fact>
+    Public Sub EcpDoublySectionAboveTheBalancedMomentGetsBothFaces()
+        Dim r = Design({1, 1.5, 1.15, 0.003}, {1, "B1", 250, 500, 2,
+            "S1", 50, 40, 0, "NF", 25000, 200000, 400, 240, 25, 250000000.0, 100000.0, 0,
+            "S2", 50, 40, 0, "NF", 25000, 200000, 400, 240, 25, -250000000.0, 100000.0, 0})
+        Assert.Equal({"S1", "0"}, r.Skip(3).Take(2))
+        Assert.True(Val(r(6)) > Val(r(5)) AndAlso Val(r(5)) > 0, r(5) & " / " & r(6))
+        Dim s2 = Array.IndexOf(r, "S2")
+        Assert.Equal("0", r(s2 + 1))
+        Assert.True(Val(r(s2 + 2)) > Val(r(s2 + 3)) AndAlso Val(r(s2 + 3)) > 0, r(s2 + 2) & " / " & r(s2 + 3))
     End Sub
 
     ' A doubly section not forced, with kbal (400 kN.m: 0.384) above kz (0.294): the tension and
@@ -104,6 +120,18 @@ Public Class PlbdTests
         Expect(r, "1", "B1", "2",
                "S1", "0", steel(100000000.0), 0, "0", shear(100000.0), "-13",
                "S2", "0", 0, steel(150000000.0), "0", shear(150000.0), "-13")
+    End Sub
+
+    ' Shear between the 45 degree and the shallow-strut capacities: the strut angle from
+    ' sin 2 theta = V / VRd,max(45), and the stirrups over its cotangent.
+    <Fact>
+    Public Sub Ec2ShearAboveTheShallowStrutCapacityUsesTheStrutAngle()
+        Dim r = Design({3, 1.5, 1.15, 0.0035}, {1, "B1", 250, 500, 1,
+            "S1", 50, 40, 1, "NF", 25000, 200000, 400, 240, 25, 100000000.0, 400000.0, 0})
+        Dim theta = 0.5 * Math.Asin(400000.0 / (0.18 * 250 * 500 * (1 - 25 / 250) * 25))
+        Assert.Equal({"S1", "0"}, r.Skip(3).Take(2))
+        Assert.Equal("0", r(7))
+        Assert.Equal(400000.0 / (0.78 * 500 * 240 / Math.Tan(theta)) * 1000, Val(r(8)), 6)
     End Sub
 
     <Fact>
@@ -131,6 +159,24 @@ Public Class PlbdTests
             Dim sheet = book.Worksheet("sheet1")
             Assert.Equal("B1", sheet.Cell(6, 8).GetString())
             Assert.Equal(EcpAst(100000000.0), sheet.Cell(46, 3).GetDouble(), 6)
+        End Using
+    End Sub
+
+    ' An envelope section's second pass (the negative moment) has its own notes beside the first's.
+    <Fact>
+    Public Sub EnvelopeNotesKeepBothPasses()
+        Dim folder = NewRunFolder()
+        Dim notes = Path.Combine(folder, "notes")
+        Directory.CreateDirectory(notes)
+        WriteLines(folder, "$CDF$", 1, 1.5, 1.15, 0.003)
+        WriteLines(folder, "path.txt", 1, notes)
+        WriteLines(folder, "$BDD$", 1, "B1", 250, 500, 1,
+            "S1", 50, 40, 1, "NF", 25000, 200000, 400, 240, 25, "Envelope", 100000000.0, -150000000.0, 100000.0, 0)
+        Run(folder, "plbd.exe")
+        Using first As New ClosedXML.Excel.XLWorkbook(Path.Combine(notes, "Single-Flexure-B1S1.xlsx")),
+              second As New ClosedXML.Excel.XLWorkbook(Path.Combine(notes, "Single-Flexure-B1S12.xlsx"))
+            Assert.Equal(EcpAst(100000000.0), first.Worksheet("sheet1").Cell(46, 3).GetDouble(), 6)
+            Assert.Equal(EcpAst(150000000.0), second.Worksheet("sheet1").Cell(46, 3).GetDouble(), 6)
         End Using
     End Sub
 
