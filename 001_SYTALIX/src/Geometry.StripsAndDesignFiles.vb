@@ -397,7 +397,7 @@ Partial Public Class Geometry
 
     Friend Sub OpenDESResults(ByVal filename As String)
         Dim bformatter As System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
-        bformatter = New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        bformatter = New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter With {.Binder = New Results.ResultsFileBinder}
         Dim MyReader As System.IO.StreamReader
         MyReader = New System.IO.StreamReader(filename)
 

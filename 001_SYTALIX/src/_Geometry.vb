@@ -12,7 +12,7 @@ Partial Public Class Geometry
 
     Friend Sub OpenResults(ByVal filename As String)
         '########### IMPORTING SMARTOBJECTS #################
-        Dim formatter As New BinaryFormatter
+        Dim formatter As New BinaryFormatter With {.Binder = New Results.ResultsFileBinder}
         Using reader As New StreamReader(filename)
         Dim collection As New Collection
         collection = formatter.Deserialize(reader.BaseStream())
