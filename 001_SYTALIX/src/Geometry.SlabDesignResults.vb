@@ -78,38 +78,38 @@ Partial Public Class Geometry
                 Else
                     ' These checks run in order and later ones overwrite the message, so -1 wins
                     ' over the cover and alpha messages. Codes not listed, such as -2, leave the
-                    ' message unchanged. Major messages come from statuses 0 and 1, minor from 2
+                    ' message unchanged. Major messages come from statuses 0 and 2, minor from 1
                     ' and 3.
-                    If flexstat(0) = -5 Or flexstat(1) = -5 Then
+                    If flexstat(0) = -5 Or flexstat(2) = -5 Then
                         aDSlab.ErrMsgMajor = "Please force doubly reinforced section and define alpha or use a singly reinforced section."
                     End If
-                    If flexstat(2) = -5 Or flexstat(3) = -5 Then
+                    If flexstat(1) = -5 Or flexstat(3) = -5 Then
                         aDSlab.ErrMsgMinor = "Please force doubly reinforced section and define alpha or use a singly reinforced section."
                     End If
                     ' The cover message needs both statuses of the pair at -3. A -3 paired with
                     ' -4, in either order, gets the combined message below.
-                    If flexstat(0) = -3 And flexstat(1) = -3 Then
+                    If flexstat(0) = -3 And flexstat(2) = -3 Then
                         aDSlab.ErrMsgMajor = "Please use a lower value of cover for double reinforcement steel."
                     End If
-                    If flexstat(2) = -3 And flexstat(3) = -3 Then
+                    If flexstat(1) = -3 And flexstat(3) = -3 Then
                         aDSlab.ErrMsgMinor = "Please use a lower value of cover for double reinforcement steel."
                     End If
-                    If flexstat(0) = -3 And flexstat(1) = -4 Then
+                    If flexstat(0) = -3 And flexstat(2) = -4 Then
                         aDSlab.ErrMsgMajor = "Please use a lower value of cover for double reinforcement steel. &" & ChrW(10) & "Bending moment too high, alpha can not be predefined and doubly reinforced section can not be forced."
                     End If
-                    If flexstat(2) = -3 And flexstat(3) = -4 Then
+                    If flexstat(1) = -3 And flexstat(3) = -4 Then
                         aDSlab.ErrMsgMinor = "Please use a lower value of cover for double reinforcement steel. &" & ChrW(10) & "Bending moment too high, alpha can not be predefined and doubly reinforced section can not be forced."
                     End If
-                    If flexstat(0) = -4 And flexstat(1) = -3 Then
+                    If flexstat(0) = -4 And flexstat(2) = -3 Then
                         aDSlab.ErrMsgMajor = "Please use a lower value of cover for double reinforcement steel. &" & ChrW(10) & "Bending moment too high, alpha can not be predefined and doubly reinforced section can not be forced."
                     End If
-                    If flexstat(2) = -4 And flexstat(3) = -3 Then
+                    If flexstat(1) = -4 And flexstat(3) = -3 Then
                         aDSlab.ErrMsgMinor = "Please use a lower value of cover for double reinforcement steel. &" & ChrW(10) & "Bending moment too high, alpha can not be predefined and doubly reinforced section can not be forced."
                     End If
-                    If flexstat(0) = -1 Or flexstat(1) = -1 Then
+                    If flexstat(0) = -1 Or flexstat(2) = -1 Then
                         aDSlab.ErrMsgMajor = "Bending moment is too high, please increse slab thickness."
                     End If
-                    If flexstat(2) = -1 Or flexstat(3) = -1 Then
+                    If flexstat(1) = -1 Or flexstat(3) = -1 Then
                         aDSlab.ErrMsgMinor = "Bending moment is too high, please increse slab thickness."
                     End If
 
@@ -550,6 +550,7 @@ Partial Public Class Geometry
         Dim i As Integer = Cases.IndexOf(CurrentCase)
         Dim mypoints As New List(Of Results.SmartPoint)
         Dim lcontours As New Results.ContoursList
+        Dim lregions As New List(Of Region)
         Dim mysolveregion As New Region
         Dim myeraseregion As New Drawing2D.GraphicsPath
         Dim myhaloregion As New Drawing2D.GraphicsPath
@@ -631,6 +632,7 @@ Partial Public Class Geometry
 
                 Next apt
                 lcontours.Add(acont)
+                lregions.Add(mysolveregion)
             End If
         Next acont
 
@@ -641,7 +643,7 @@ Partial Public Class Geometry
         For Each acont As Results.Contour In lcontours  ' calculate results interploalting values
 
             acont.Status = Results.SolStatus.Solved
-            DataFitExtPts(acont, mysolveregion)
+            DataFitExtPts(acont, lregions(lcontours.IndexOf(acont)))
             ' Extremes are taken for the current case index found at the start.
             acont.CalculateMaxMin(i)
 
