@@ -285,7 +285,7 @@ Public Class ResultsAssembly
                 'get force
 
                 mymx += column.Reaction(ValueName.MX, theLoadcases.IndexOf(theCurrentCase)) * column.Area _
-                    - column.Reaction(ValueName.FZ, theLoadcases.IndexOf(theCurrentCase)) * column.Area * (column.CG.x - CG.x)
+                    - column.Reaction(ValueName.FZ, theLoadcases.IndexOf(theCurrentCase)) * column.Area * (column.CG.y - CG.y)
 
 
             Next
@@ -299,7 +299,7 @@ Public Class ResultsAssembly
                 'get force
 
                 mymy += column.Reaction(ValueName.MY, theLoadcases.IndexOf(theCurrentCase)) * column.Area _
-                    - column.Reaction(ValueName.FZ, theLoadcases.IndexOf(theCurrentCase)) * column.Area * (column.CG.y - CG.y)
+                    - column.Reaction(ValueName.FZ, theLoadcases.IndexOf(theCurrentCase)) * column.Area * (column.CG.x - CG.x)
 
 
             Next
@@ -333,7 +333,7 @@ Public Class ResultsAssembly
     Sub UsePrincipal()
 
         ' Atan2 keeps the angle between -90 and 90 degrees, and Theta then reports it in degrees.
-        mytheta = 0.5 * Math.Atan2(2 * InertiaXY, InertiaX - InertiaY)
+        mytheta = 0.5 * Math.Atan2(-2 * InertiaXY, InertiaX - InertiaY)
     End Sub
 
     Sub test(ByVal columnList As List(Of SmartColumn))
