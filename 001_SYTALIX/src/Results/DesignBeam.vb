@@ -506,6 +506,8 @@ Public Class DesignBeam
             ' right for x > 0
             Dim PtX As Single
             Dim PtY As Single
+            ' Each read starts the list afresh, so the numbers match the current design regions.
+            ReqBeamCellListNO = Nothing
             Try
                 ' Any exception in the loop, for example when DesignRegions is Nothing, is caught
                 ' by the outer Catch. The list gathered so far is still returned, and it may be
@@ -539,7 +541,7 @@ Public Class DesignBeam
             Catch ex As Exception
 
             End Try
-            ' Entries are added to the list already held, not to a fresh one.
+            ' Entries are added to the list started by this read.
             Return (ReqBeamCellListNO)
         End Get
     End Property
@@ -555,6 +557,8 @@ Public Class DesignBeam
             ' root coordinate system
             Dim absStartPtX As Double = Me.BeamStartPtX
             Dim absStartPtY As Double = Me.BeamStartPtY
+            ' The length is taken from the end point worked out now, not from the cached one.
+            Dim beamLength As Double = Math.Sqrt((Me.BeamEndPtX - absStartPtX) ^ 2 + (Me.BeamEndPtY - absStartPtY) ^ 2)
 
             Dim absBreakPtX As Double
             Dim absBreakPtY As Double
@@ -571,7 +575,7 @@ Public Class DesignBeam
                 ' Example: a break 750 from the start on a beam of Length 3000 gives 750 / 3000 =
                 ' 0.25. Division is in Double, so Length 0 gives Infinity, or NaN when AbsDistance
                 ' is also 0, and Math.Round leaves both unchanged.
-                br.RelDistance = Math.Round((br.AbsDistance / Me.Length), 4)
+                br.RelDistance = Math.Round((br.AbsDistance / beamLength), 4)
             Next
 
             Return BeamBreakList
