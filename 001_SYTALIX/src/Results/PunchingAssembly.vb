@@ -341,8 +341,9 @@ Namespace Results
 
                                 Dim devCos = ((py2 - py1) / (px2 - px1)) * ((py3 - py2) / (px3 - px2))
                                 ' Here the perpendicular tolerance is 0.01, tighter than the 0.02
-                                ' used for columns.
-                                If Math.Abs(d1 - d3) < 0.01 And Math.Abs(d2 - d4) < 0.01 And Math.Abs(devCos + 1) < 0.01 Then 'RETTANGOLO
+                                ' used for columns. As for columns, a vertical first or second side
+                                ' also passes.
+                                If Math.Abs(d1 - d3) < 0.01 And Math.Abs(d2 - d4) < 0.01 And (Math.Abs(devCos + 1) < 0.01 Or Math.Abs(px2 - px1) < 0.01 Or Math.Abs(px3 - px2) < 0.01) Then 'RETTANGOLO
                                     mycanCalcProps = True
                                 Else
                                     mycanCalcProps = False
@@ -511,14 +512,14 @@ Namespace Results
                     If iscircular Then
                         Select Case myIsSupport
                             Case False
-                                ' In a circular cell, items 2 and 3 of the cell give the two
-                                ' points whose midpoint is the centre.
+                                ' In a circular cell, items 2 and 3 of the cell give the centre
+                                ' and a point on the rim. The circle grows by D times the factor.
                                 Dim nCell As Integer = Val(myLasm.AssemblyCells.Replace(",", ""))
                                 Dim enum1 As Integer = MultipleFormsAccess.childform.MyDataset.Cells.Item(nCell).Item(2)
                                 Dim enum2 As Integer = MultipleFormsAccess.childform.MyDataset.Cells.Item(nCell).Item(3)
-                                Dim centerX As Double = (MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum1 - 1).Item(0) + MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum2 - 1).Item(0)) / 2
-                                Dim centerY As Double = (MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum1 - 1).Item(1) + MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum2 - 1).Item(1)) / 2
-                                Dim radius = Math.Sqrt(((MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum1 - 1).Item(0) - MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum2 - 1).Item(0)) ^ 2) + ((MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum1 - 1).Item(1) - MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum2 - 1).Item(1)) ^ 2))
+                                Dim centerX As Double = MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum1 - 1).Item(0)
+                                Dim centerY As Double = MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum1 - 1).Item(1)
+                                Dim radius = Math.Sqrt(((MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum1 - 1).Item(0) - MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum2 - 1).Item(0)) ^ 2) + ((MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum1 - 1).Item(1) - MultipleFormsAccess.childform.MyDataset.Extreme_Points.Item(enum2 - 1).Item(1)) ^ 2)) + D * distF
                                 Dim ptt1 As New PointF(centerX + radius, centerY)
                                 Dim ptt2 As New PointF(centerX - radius, centerY)
                                 Dim ll1 As New GraphicsObjects.Line(ptt1, ptt2, 1)
@@ -924,7 +925,7 @@ Namespace Results
                 ' A value entered by the user is kept as it is. Otherwise Bo is recomputed on
                 ' every read, and that also re-evaluates canCalcProps.
                 If Not IsBoUser Then
-                    If canCalcProps Then
+                    If canCalcProps And Not iscircular Then
                         Select Case myType
                             Case "Interior"
                                 ' This is the perimeter at D/2 from each face. For example, a =
@@ -940,8 +941,8 @@ Namespace Results
                                 myBo = (myB + D / 2) + (myA + D / 2)
                         End Select
                     Else
-                        ' Used only when canCalcProps is False. Arc lengths are summed for a
-                        ' circle and chord lengths otherwise.
+                        ' Used when canCalcProps is False, and for a circle. Arc lengths are
+                        ' summed for a circle and chord lengths otherwise.
                         myBo = 0
                         For Each l As GraphicsObjects.Line In PrimaryCriticalSection.Lines
                             If iscircular Then
