@@ -97,9 +97,10 @@ Public Class PathForm
 
         'calculate value
         result1 = result1 - AllDataArray(3, nrPTstrt) - AllDataArray(3, nrPTend)
-        ' Trapezoid sum over points, not distance. Example: values 1, 2, 3 over a length of 4 give
-        ' (12 - 1 - 3) * 4 / (2 * 3) = 5.33. A path with no points divides by zero.
-        result1 = result1 * result2 / (2 * (nrPTend - nrPTstrt + 1))
+        ' Trapezoid sum over points, not distance: n points make n - 1 intervals. Example: values
+        ' 1, 2, 3 over a length of 4 give (12 - 1 - 3) * 4 / (2 * 2) = 8. A path with one point
+        ' divides by zero.
+        result1 = result1 * result2 / (2 * (nrPTend - nrPTstrt))
         ValArray(2, totalPathsNo - 1) = result1
         TotalValueTextBox.Text = ValArray(2, totalPathsNo - 1).ToString
         ValArray(3, totalPathsNo - 1) = 150
