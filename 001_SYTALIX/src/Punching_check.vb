@@ -156,13 +156,14 @@ Public Class Punching_check
                         End If
 
                         Dim qMax As Double = -1.0E+18
-                        For Each tempD As Double In Mxlist
+                        For k As Integer = 0 To Mxlist.Count - 1
+                            Dim tempD As Double = Mxlist(k)
                             Dim qx, qy, q As Double
                             ' Converts each moment to a stress as 3M/(2d) and keeps the larger of
                             ' the two directions. For example, Mx = 30 with D = 0.2 gives 30 × 3 /
                             ' 0.4 = 225.
                             qx = tempD * 3 / (2 * tempA.D)
-                            qy = Mylist(Mxlist.IndexOf(tempD)) * 3 / (2 * tempA.D)
+                            qy = Mylist(k) * 3 / (2 * tempA.D)
                             q = Math.Max(Math.Abs(qx), Math.Abs(qy))
                             If q > qMax Then
                                 qMax = q
@@ -202,6 +203,9 @@ Public Class Punching_check
                 Dim Myytot As Double = 0
                 Dim Mxxtot As Double = 0
                 For Each tLine As GraphicsObjects.Line In tempA.PrimaryCriticalSection.Lines
+                    ' Each line adds its own inertia, not the running total.
+                    Icx = 0
+                    Icy = 0
                     Icx += tLine.Length * tempA.D ^ 3 / 12
                     Icx += tempA.D * tLine.Length ^ 3 / 12
                     Icx += tLine.Length * tempA.D * (tLine.MidPointf.Y - Yc) ^ 2
@@ -275,7 +279,9 @@ Public Class Punching_check
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' The binding's current check, not the list's selection: the binding sets this box while
         ' the list has no selection yet. The chosen type is written to it before its alpha is read.
+        ' With no assembly in the list there is nothing to write to.
         Dim tempA As Results.PunchingAssembly = PunchingAssembliesBindingSource.Current
+        If tempA Is Nothing Then Exit Sub
         ComboBox1.DataBindings("SelectedItem").WriteValue()
         tempA.updateAlpha()
 
