@@ -298,7 +298,7 @@ Partial Public Class Geometry
                 aDstrip.myDesignSlabs(0).BotSteelAreaMajor = A2
                 aDstrip.myDesignSlabs(0).TopSteelAreaMinor = A3
                 aDstrip.myDesignSlabs(0).BotSteelAreaMinor = A4
-                numOfDesSt -= 1
+                If aDstrip.myDesignSlabs(0).Status = SolStatus.ToBeSolved Then numOfDesSt -= 1
             Next
         End If
         ' This count must equal the number of records written below. The loop below skips the same
