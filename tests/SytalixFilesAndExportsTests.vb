@@ -57,6 +57,25 @@ Public Class SytalixFilesAndExportsTests
              End Sub)
     End Sub
 
+    ' A design file that names a type of no results file is refused before any object is built.
+    <Fact>
+    Public Sub DesignFileNamingAnotherTypeIsRefused()
+        OnUi(Sub()
+                 Dim model = ImportedExample()
+                 Dim file = Path.Combine(ExampleFolder, "Other.des0")
+                 Dim col As New Collection
+                 col.Add(New Version(1, 0))
+                 Using stream = IO.File.Create(file)
+                     Dim formatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                     formatter.Serialize(stream, col)
+                 End Using
+                 Dim regions = model.SmartSlabRegions.Count
+                 AnswerFileDialog(Nothing, file)
+                 Assert.Throws(Of Runtime.Serialization.SerializationException)(Sub() SYTALIX.My.MyProject.Forms.Parent.Opendes0ToolStripMenuItem.PerformClick())
+                 Assert.Equal(regions, model.SmartSlabRegions.Count)
+             End Sub)
+    End Sub
+
     <Fact>
     Public Sub AssembliesLoadedFromAFileGetTheColumnsForces()
         OnUi(Sub()
@@ -90,7 +109,8 @@ Public Class SytalixFilesAndExportsTests
                  WhenShown(Of SYTALIX.PathForm)(Sub(paths)
                                                     AnswerFileDialog(Nothing, Path.Combine(ExampleFolder, "Example.pth"))
                                                     paths.LoadPathButton.PerformClick()
-                                                    Assert.Equal("9.039999", paths.TotalValueTextBox.Text)
+                                                    ' Trapezoids over the four 1 m intervals.
+                                                    Assert.Equal("11.3", paths.TotalValueTextBox.Text)
                                                     Assert.Equal("6", paths.MaxValueTextBox.Text)
                                                     AnswerFileDialog(Nothing, saved)
                                                     paths.Button1.PerformClick()
