@@ -128,6 +128,19 @@ Public Class SytalixPunchingTests
                  Finally
                      model.setcode(code)
                  End Try
+                 ' With no check in the list, a type picked in the box has no check to go to.
+                 Dim failure As Exception = Nothing
+                 WhenShown(Of SYTALIX.Punching_check)(Sub(dialog)
+                                                          Try
+                                                              dialog.ComboBox1.SelectedItem = "Corner"
+                                                          Catch ex As Exception
+                                                              failure = ex
+                                                          End Try
+                                                          dialog.Button3.PerformClick()
+                                                      End Sub)
+                 Assert.Empty(model.PunchAsms)
+                 SYTALIX.My.MyProject.Forms.Parent.ToolStripButton6.PerformClick()
+                 Assert.Null(failure)
              End Sub)
     End Sub
 
