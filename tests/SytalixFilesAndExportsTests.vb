@@ -97,6 +97,17 @@ Public Class SytalixFilesAndExportsTests
                  Assert.Equal(2 * fz(c, 1) * 0.16, model.Assemblies(1).Fz, 2)
                  Assert.Equal("3,4", model.Assemblies(1).Assemblycells)
                  Assert.Equal(3.0, model.Assemblies(1).CG.y)
+                 ' Columns 1 and 3, one above the other (y 1 and 3): the axial forces' moment about x
+                 ' comes from their y offsets. Columns 1 and 4 lie on a diagonal: the principal axes
+                 ' leave no product of inertia.
+                 Dim stacked As New SYTALIX.Results.ResultsAssembly("Stacked", "1,3", model.SmartColumns, model.CurrentCase, model.Cases)
+                 Dim columns = {model.SmartColumns(0), model.SmartColumns(2)}
+                 Dim expected = columns.Sum(Function(k) k.Reaction(SYTALIX.Results.ValueName.MX, c) * k.Area - k.Reaction(SYTALIX.Results.ValueName.FZ, c) * k.Area * (k.CG.y - 2))
+                 Assert.Equal(expected, stacked.Mx, 1)
+                 Dim diagonal As New SYTALIX.Results.ResultsAssembly("Diagonal", "1,4", model.SmartColumns, model.CurrentCase, model.Cases)
+                 Assert.NotEqual(0.0, diagonal.InertiaXY)
+                 diagonal.UsePrincipal()
+                 Assert.Equal(0.0, diagonal.InertiaXYL / diagonal.InertiaX, 4)
              End Sub)
     End Sub
 
