@@ -145,15 +145,21 @@ Public Class PlbdTests
                "S1", "0", EcpAst(100000000.0), EcpAst(150000000.0), "0", 0.4 / 240 * 250 * 1000, "0", stir, lng)
     End Sub
 
-    <Fact>
-    Public Sub WritesCalculationNotesWhenAsked()
+    ' An ECP design with calculation notes asked for; returns the notes folder.
+    Private Shared Function NotesOfEcpDesign(ByVal bdd() As Object) As String
         Dim folder = NewRunFolder()
         Dim notes = Path.Combine(folder, "notes")
         Directory.CreateDirectory(notes)
         WriteLines(folder, "$CDF$", 1, 1.5, 1.15, 0.003)
         WriteLines(folder, "path.txt", 1, notes)
-        WriteLines(folder, "$BDD$", Beam)
+        WriteLines(folder, "$BDD$", bdd)
         Run(folder, "plbd.exe")
+        Return notes
+    End Function
+
+    <Fact>
+    Public Sub WritesCalculationNotesWhenAsked()
+        Dim notes = NotesOfEcpDesign(Beam)
         Assert.Equal(2, Directory.GetFiles(notes, "*-Shear.xlsx").Length)
         Using book As New ClosedXML.Excel.XLWorkbook(Path.Combine(notes, "Single-Flexure-B1S1.xlsx"))
             Dim sheet = book.Worksheet("sheet1")
@@ -165,14 +171,8 @@ Public Class PlbdTests
     ' An envelope section's second pass (the negative moment) has its own notes beside the first's.
     <Fact>
     Public Sub EnvelopeNotesKeepBothPasses()
-        Dim folder = NewRunFolder()
-        Dim notes = Path.Combine(folder, "notes")
-        Directory.CreateDirectory(notes)
-        WriteLines(folder, "$CDF$", 1, 1.5, 1.15, 0.003)
-        WriteLines(folder, "path.txt", 1, notes)
-        WriteLines(folder, "$BDD$", 1, "B1", 250, 500, 1,
-            "S1", 50, 40, 1, "NF", 25000, 200000, 400, 240, 25, "Envelope", 100000000.0, -150000000.0, 100000.0, 0)
-        Run(folder, "plbd.exe")
+        Dim notes = NotesOfEcpDesign({1, "B1", 250, 500, 1,
+            "S1", 50, 40, 1, "NF", 25000, 200000, 400, 240, 25, "Envelope", 100000000.0, -150000000.0, 100000.0, 0})
         Using first As New ClosedXML.Excel.XLWorkbook(Path.Combine(notes, "Single-Flexure-B1S1.xlsx")),
               second As New ClosedXML.Excel.XLWorkbook(Path.Combine(notes, "Single-Flexure-B1S12.xlsx"))
             Assert.Equal(EcpAst(100000000.0), first.Worksheet("sheet1").Cell(46, 3).GetDouble(), 6)
