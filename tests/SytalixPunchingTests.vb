@@ -76,6 +76,9 @@ Public Class SytalixPunchingTests
                      Assert.Equal({"40", "30", "40"}, {pun(5), pun(14), pun(23)})
                      Assert.Equal(2400.0, Val(pun(3)), 1)
                      Assert.Equal(20.0, Val(pun(22)), 1)
+                     ' Edge column 400 x 400, d 200: the inner side at d/2 from both ends, the two
+                     ' others from the free edge to d/2 past the column.
+                     Assert.Equal(400 + 200 + 2 * (400 + 100), Val(pun(12)), 1)
                      Assert.Equal("3", punr(0))
                      For i = 0 To 2
                          Assert.Equal(checks(i).Name, punr(1 + 2 * i))

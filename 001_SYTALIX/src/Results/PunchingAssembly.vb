@@ -278,6 +278,8 @@ Namespace Results
                                             mycanCalcProps = True
                                             Exit Select
                                         End If
+                                        mycanCalcProps = False
+                                        Exit Select
                                     Else
                                         mycanCalcProps = False
                                         Exit Select
@@ -932,10 +934,10 @@ Namespace Results
                                 ' 0.4, b = 0.6, D = 0.25 gives 2 * (0.65 + 0.85) = 3.0.
                                 myBo = 2 * (myA + D + myB + D)
                             Case "Exterior - X"
-                                ' For example, 0.6 + 0.125 + 2 * 0.65 = 2.025.
-                                myBo = (myB + D / 2) + 2 * (myA + D)
+                                ' For example, 0.6 + 0.25 + 2 * 0.525 = 1.9.
+                                myBo = (myB + D) + 2 * (myA + D / 2)
                             Case "Exterior - Y"
-                                myBo = (myB + D / 2) + 2 * (myA + D)
+                                myBo = (myB + D) + 2 * (myA + D / 2)
                             Case "Corner"
                                 ' For example, 0.725 + 0.525 = 1.25.
                                 myBo = (myB + D / 2) + (myA + D / 2)
