@@ -126,12 +126,16 @@ Public Class PlbdTests
     ' sin 2 theta = V / VRd,max(45), and the stirrups over its cotangent.
     <Fact>
     Public Sub Ec2ShearAboveTheShallowStrutCapacityUsesTheStrutAngle()
-        Dim r = Design({3, 1.5, 1.15, 0.0035}, {1, "B1", 250, 500, 1,
-            "S1", 50, 40, 1, "NF", 25000, 200000, 400, 240, 25, 100000000.0, 400000.0, 0})
+        Dim r = Design({3, 1.5, 1.15, 0.0035}, {1, "B1", 250, 500, 2,
+            "S1", 50, 40, 1, "NF", 25000, 200000, 400, 240, 25, 100000000.0, 400000.0, 0,
+            "S2", 50, 40, 1, "NF", 25000, 200000, 400, 240, 25, 100000000.0, 600000.0, 0})
         Dim theta = 0.5 * Math.Asin(400000.0 / (0.18 * 250 * 500 * (1 - 25 / 250) * 25))
         Assert.Equal({"S1", "0"}, r.Skip(3).Take(2))
         Assert.Equal("0", r(7))
         Assert.Equal(400000.0 / (0.78 * 500 * 240 / Math.Tan(theta)) * 1000, Val(r(8)), 6)
+        ' Beyond the steepest strut's 506250: the section is too small.
+        Dim s2 = Array.IndexOf(r, "S2")
+        Assert.Equal({"0", "-6"}, {r(s2 + 1), r(s2 + 4)})
     End Sub
 
     <Fact>

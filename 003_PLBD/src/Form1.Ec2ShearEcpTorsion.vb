@@ -6,8 +6,9 @@ Partial Public Class Form1
 
 #Region "Shear Solver"
     ''' <summary>
-    ''' Works out the EC2 shear stirrups for one section and stores them in ShearReinf. It also
-    ''' fills the shear sheet when toexport is set.
+    ''' Works out the EC2 shear stirrups for one section and stores them in ShearReinf, or sets
+    ''' ErrorShear to -6 when the shear passes the steepest strut's capacity. It also fills the
+    ''' shear sheet when toexport is set.
     ''' </summary>
     Public Sub SolveECShear(ByVal abeam As designobjects.DesignBeam, ByVal asection As designobjects.designsection)
         Dim excelsBefore As Process() = Process.GetProcessesByName("EXCEL")
@@ -111,6 +112,7 @@ Partial Public Class Form1
 
             Else 'slab thickness is insufficent
                 asection.ShearReinf = 0 'reset value
+                asection.ErrorShear = -6
             End If
         End If
 
