@@ -54,6 +54,9 @@ Public Class PlsdTests
                              Dim ase1 = a * xu * 1.15 / (1.5 * 360)
                              Return Math.Max(Math.Min(ase1, 0.0005 * 30 * 1000 * d), 1.5 * d)
                          End Function)
+        ' Doubly, fy 240: compression steel 30 deep is within 0.2 d (d = 175).
+        Dim doubly = Design({1, "S1:1", 200, 25, 30, 0, 7, 9, "F", 1, 1, 25000, 200000, 240, 30, "Envelope", -40000000.0, 0, 0, 0}, {0}, 1, 1.5, 1.15, 0.003)
+        Assert.Equal({"S1:1", "0"}, doubly.Skip(1).Take(2))
     End Sub
 
     <Fact>

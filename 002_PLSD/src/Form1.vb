@@ -1758,9 +1758,9 @@ Public Class Form1
                         abar = 0.2
                     End If
 
-                    If fy <= 360 And fy < 400 Then
+                    If fy > 240 And fy <= 360 Then
                         abar = 0.15
-                    Else
+                    ElseIf fy > 360 Then
                         abar = 0.1
 
                     End If
